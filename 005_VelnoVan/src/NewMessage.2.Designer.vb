@@ -1,0 +1,54 @@
+Partial Class NewMessage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SaveAsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsWebPageToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileSearchToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PermissionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VersionsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WebPagePreviewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PageSetUpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPrivewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SentToToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PropertiesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NormalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WebLayoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintLayOutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReadingLayoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaskPaneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolbarsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTNStrip_Attachment As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents HighToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NormalToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripBtnSend As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripbtnCut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripBtnCopy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripBtnPast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PastToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents imgList As System.Windows.Forms.ImageList
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SytleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class NewMessage
+    Inherits System.Windows.Forms.Form
+
+End Class

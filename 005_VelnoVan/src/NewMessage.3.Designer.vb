@@ -1,0 +1,52 @@
+Partial Class NewMessage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboFontStyle As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents cboFontSize As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents btnRightMove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnBold As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnItalic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnUnderLine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSplitButton2 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents submnuBlack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuMaroon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuGreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuNavy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuPruple As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuTeal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuGray As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuSliver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuRed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuYello As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuBlue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuWhite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNumberBullet As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDotBullot As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnLeftMove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnLeftAlign As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCenterAlign As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnRightAlign As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bthJustified As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BTN_InsertLine As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BTN_InsertPicture As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BTH_Bc As System.Windows.Forms.Button
+    Friend WithEvents BTN_CC As System.Windows.Forms.Button
+    Friend WithEvents txtSendCC As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendTo As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtSendSubject As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendBc As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem4Style As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripNormal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripFormated As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripAddress As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripHeading1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripHeading2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripHeading3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripHeading4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripHeading5 As System.Windows.Forms.ToolStripMenuItem
+End Class

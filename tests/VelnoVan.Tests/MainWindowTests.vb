@@ -1,0 +1,112 @@
+Imports System.IO
+Imports System.Xml
+Imports Xunit
+Imports VelnoVan
+
+<Collection("VelnoVan windows")>
+Public Class MainWindowTests
+
+    Private ReadOnly ui As UIThread
+
+    Public Sub New(ByVal ui As UIThread)
+        Me.ui = ui
+    End Sub
+
+    ' CurrentAccount.xml as clsWriteXml.fnWriteCurrentAccount writes it: the account name is the
+    ' namespace of ACCOUNT_NAME. The servers are a closed port on this machine.
+    Private Shared Sub proWriteCurrentAccount(ByVal AccountName As String)
+        File.WriteAllText(Path.Combine(Application.StartupPath, "CurrentAccount.xml"), _
+            "<?xml version=""1.0""?>" & vbCrLf & _
+            "<Accounts><ACCOUNT_NAME xmlns=""" & AccountName & """>" & _
+            "<USER>tester</USER><PASSWORD>secret</PASSWORD><EMAIL>" & AccountName & "</EMAIL>" & _
+            "<SMTP_SERVER>127.0.0.1</SMTP_SERVER><POP_SERVER>127.0.0.1</POP_SERVER>" & _
+            "<SMTP_PORT>1</SMTP_PORT><POP_PORT>1</POP_PORT></ACCOUNT_NAME></Accounts>")
+    End Sub
+
+    <Fact>
+    Public Sub StartShowsTheCurrentAccount()
+        proWriteCurrentAccount("tester@example.org")
+
+        Dim shown As String = ui.Run(Function()
+                                         Dim frm As New outLookExpress
+                                         frm.Show()
+                                         Dim text As String = frm.lblAccountOpen.Text
+                                         frm.Hide()
+                                         Return text
+                                     End Function)
+
+        Assert.Equal("tester@example.org", shown)
+        Assert.Equal("tester@example.org", G_EmailAddress)
+        Assert.Equal("127.0.0.1", G_POP3_Server)
+    End Sub
+
+    <Fact>
+    Public Sub CreateMailOpensTheComposeWindow()
+        Dim opened As Boolean = ui.Run(Function()
+                                           Dim frm As New outLookExpress
+                                           frm.Show()
+                                           frm.StripDpDownButtonCreateMail.PerformClick()
+                                           Dim compose As NewMessage = Application.OpenForms.OfType(Of NewMessage)().FirstOrDefault(Function(m) m.Visible)
+                                           frm.Hide()
+                                           If compose Is Nothing Then Return False
+                                           compose.Close()
+                                           Return True
+                                       End Function)
+
+        Assert.True(opened)
+    End Sub
+
+    <Fact>
+    Public Sub SendRecvShowsTheReceiveWindowUntilTheReceiveEnds()
+        proWriteCurrentAccount("tester@example.org")
+
+        Dim shown As Boolean = ui.Run(Function()
+                                          Dim frm As New outLookExpress
+                                          frm.Show()
+                                          frm.ToolStripButton1.PerformClick()
+                                          frm.Hide()
+                                          Return Application.OpenForms.OfType(Of ReceiveProgress)().Any(Function(r) r.Visible)
+                                      End Function)
+
+        Assert.True(shown)
+        Assert.True(ui.WaitFor(Function() Not Application.OpenForms.OfType(Of ReceiveProgress)().Any(), 30))
+    End Sub
+
+    <Fact>
+    Public Sub NewContactIsStoredWithItsAddresses()
+        Dim book As String = Path.Combine(Application.StartupPath, "AddressBook.xml")
+
+        Dim result As DialogResult = ui.Run(Function()
+                                                If File.Exists(book) Then File.Delete(book)
+                                                Using frm As New AddressBook
+                                                    AddHandler frm.Shown, Sub()
+                                                                              frm.txtFname.Text = "Ada"
+                                                                              frm.txtLname.Text = "Lovelace"
+                                                                              frm.txtSname.Text = "Byron"
+                                                                              frm.txtTitle.Text = "Countess"
+                                                                              frm.txtEmail.Text = "ada@example.org"
+                                                                              frm.BTN_AddEmail.PerformClick()
+                                                                              frm.txtEmail.Text = "ada@example.net"
+                                                                              frm.BTN_OK.PerformClick()
+                                                                          End Sub
+                                                    Return frm.ShowDialog()
+                                                End Using
+                                            End Function)
+
+        Assert.Equal(DialogResult.OK, result)
+        Dim doc As New XmlDocument
+        doc.Load(book)
+        Dim person As XmlNode = doc.SelectSingleNode("/ADDRESSES/PERSON[@PersonId='1']")
+        Assert.Equal("Ada", person.Attributes("PersonName").Value)
+        Assert.Equal("Lovelace", person("Lname").InnerText)
+        Assert.Equal("Byron", person("Sname").InnerText)
+        Assert.Equal("Countess", person("Title").InnerText)
+        Dim emails As XmlNodeList = person.SelectNodes("EmailID/Email")
+        Assert.Equal(2, emails.Count)
+        Assert.Equal("ada@example.org", emails(0).InnerText)
+        Assert.Equal("1", emails(0).Attributes("default").Value)
+        Assert.Equal("ada@example.net", emails(1).InnerText)
+        Assert.Equal("0", emails(1).Attributes("default").Value)
+    End Sub
+
+End Class

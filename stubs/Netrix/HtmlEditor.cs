@@ -110,7 +110,7 @@ namespace GarvaRex.Netrix
             {
                 HtmlNode body = Body(ParseDocument());
                 Place place = body == null ? new Place { InnerEnd = box.Text.Length } : PlaceOf(body);
-                Replace(place.InnerStart, place.InnerEnd - place.InnerStart, value ?? "");
+                Replace(place.InnerStart, place.InnerEnd - place.InnerStart, value);
             }
         }
 
@@ -183,18 +183,23 @@ namespace GarvaRex.Netrix
 
         public void Cut() { Copy(); Replace(box.SelectionStart, SelLength, ""); }
         public void Copy() { if (SelLength > 0) Clipboard.SetText(box.SelectedText); }
-        public void Paste() { if (Clipboard.ContainsText()) Replace(box.SelectionStart, SelLength, Normalize(Clipboard.GetText())); }
+        public void Paste() { if (Clipboard.ContainsText()) Replace(box.SelectionStart, SelLength, Clipboard.GetText()); }
 
-        /// <summary>Inserts the clipboard's image as an img element with the picture inline (data URI).</summary>
+        /// <summary>
+        /// Inserts the clipboard's image as an img element with the picture inline (data URI); when the
+        /// clipboard holds the path of an image file instead (Mono's clipboard keeps no images), an img element for that file.
+        /// </summary>
         public void PasteImage()
         {
-            if (!Clipboard.ContainsImage()) return;
-            using (Image image = Clipboard.GetImage())
-            using (var stream = new MemoryStream())
-            {
-                image.Save(stream, System.Drawing.Imaging.ImageFormat.Png);
-                InsertElementAtCaret("<img src=\"data:image/png;base64," + Convert.ToBase64String(stream.ToArray()) + "\">");
-            }
+            Image image = Clipboard.GetImage();
+            string path = Clipboard.ContainsText() ? Clipboard.GetText().Trim() : "";
+            if (image != null)
+                using (var stream = new MemoryStream())
+                {
+                    image.Save(stream, System.Drawing.Imaging.ImageFormat.Png);
+                    InsertElementAtCaret("<img src=\"data:image/png;base64," + Convert.ToBase64String(stream.ToArray()) + "\">");
+                }
+            else if (File.Exists(path)) InsertElementAtCaret("<img src=\"" + path + "\">");
         }
 
         /// <summary>Deletes the selection, or the character after the caret.</summary>
@@ -219,7 +224,7 @@ namespace GarvaRex.Netrix
         /// <summary>Inserts text (encoded as HTML) at the caret.</summary>
         public void InsertTextAtCaret(string text)
         {
-            Replace(box.SelectionStart, SelLength, Normalize(text).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;"));
+            Replace(box.SelectionStart, SelLength, text.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;"));
         }
 
         /// <summary>Selects the next (or previous) occurrence outside the tags; false when there is none.</summary>
@@ -231,13 +236,44 @@ namespace GarvaRex.Netrix
         }
 
         // ---- printing: the document's text ----
-        public void PrintImmediately() { using (PrintDocument doc = CreatePrintDocument()) doc.Print(); }
+        /// <summary>Prints the text on the default printer (Mono throws InvalidPrinterException when none is installed).</summary>
+        public void PrintImmediately()
+        {
+            using (var doc = new PrintDocument { DefaultPageSettings = PageSettings, DocumentName = fileName ?? "Document" })
+            {
+                string rest = null;
+                doc.BeginPrint += (s, e) => rest = InnerText;
+                doc.PrintPage += (s, e) => e.HasMorePages = (rest = PrintText(e.Graphics, e.MarginBounds, rest)).Length > 0;
+                doc.Print();
+            }
+        }
 
+        /// <summary>Shows the printed pages (drawn here, so no printer is needed) in a modal "Print preview" window with a Print button.</summary>
         public void PrintWithPreview()
         {
-            using (PrintDocument doc = CreatePrintDocument())
-            using (var preview = new PrintPreviewDialog { Document = doc })
+            bool printer = PrinterSettings.InstalledPrinters.Count > 0;
+            Rectangle paper = printer ? PageSettings.Bounds : new Rectangle(0, 0, 850, 1100);
+            Margins margins = printer ? PageSettings.Margins : new Margins(100, 100, 100, 100);
+            Rectangle area = Rectangle.FromLTRB(margins.Left, margins.Top, paper.Width - margins.Right, paper.Height - margins.Bottom);
+            var pages = new List<Bitmap>();
+            string rest = InnerText;
+            do
+            {
+                var page = new Bitmap(paper.Width, paper.Height);
+                using (Graphics g = Graphics.FromImage(page)) { g.Clear(Color.White); rest = PrintText(g, area, rest); }
+                pages.Add(page);
+            } while (rest.Length > 0);
+            using (var preview = new Form { Text = "Print preview", Width = paper.Width + 60, Height = 700, StartPosition = FormStartPosition.CenterParent })
+            {
+                var flow = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true, FlowDirection = FlowDirection.TopDown, WrapContents = false, BackColor = Color.Gray };
+                foreach (Bitmap page in pages) flow.Controls.Add(new PictureBox { Image = page, SizeMode = PictureBoxSizeMode.AutoSize });
+                var print = new Button { Text = "Print", Dock = DockStyle.Top };
+                print.Click += (s, e) => PrintImmediately();
+                preview.Controls.Add(flow);
+                preview.Controls.Add(print);
                 preview.ShowDialog(this);
+            }
+            pages.ForEach(p => p.Dispose());
         }
 
         public void PrintPageSetup()
@@ -248,20 +284,13 @@ namespace GarvaRex.Netrix
 
         PageSettings PageSettings { get { return pageSettings ?? (pageSettings = new PageSettings()); } }
 
-        PrintDocument CreatePrintDocument()
+        /// <summary>Draws as much of the text as fits into the area; returns the rest ("" when nothing more fits).</summary>
+        string PrintText(Graphics g, Rectangle area, string text)
         {
-            var doc = new PrintDocument { DefaultPageSettings = PageSettings, DocumentName = fileName ?? "Document" };
-            string rest = null;
-            doc.BeginPrint += (s, e) => rest = InnerText;
-            doc.PrintPage += (s, e) =>
-            {
-                int chars, lines;
-                e.Graphics.MeasureString(rest, Font, e.MarginBounds.Size, StringFormat.GenericTypographic, out chars, out lines);
-                e.Graphics.DrawString(rest.Substring(0, chars), Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic);
-                rest = rest.Substring(chars);
-                e.HasMorePages = chars > 0 && rest.Length > 0;
-            };
-            return doc;
+            int chars, lines;
+            g.MeasureString(text, Font, area.Size, StringFormat.GenericTypographic, out chars, out lines);
+            g.DrawString(text.Substring(0, chars), Font, Brushes.Black, area, StringFormat.GenericTypographic);
+            return chars == 0 ? "" : text.Substring(chars);
         }
 
         // ---- control plumbing ----
@@ -339,6 +368,7 @@ namespace GarvaRex.Netrix
         /// <summary>Replaces a range of the text as one undo step; the caret goes after the new text (no SelectionChanged).</summary>
         internal void Replace(int start, int length, string text)
         {
+            text = Normalize(text);
             string before = box.Text;
             quiet++;
             box.Select(start, length);

@@ -535,7 +535,7 @@ namespace GarvaRex.EditorDemo
             dockPaneStripToolWindowGradient8.InactiveTabGradient = tabGradient54;
             dockPaneStripSkin8.ToolWindowGradient = dockPaneStripToolWindowGradient8;
             dockPanelSkin8.DockPaneStripSkin = dockPaneStripSkin8;
-            this.dockPanel.Skin = dockPanelSkin8;
+            this.dockPanel.Theme = new DockPanelSkinTheme(dockPanelSkin8, this.dockPanel.Theme);
             this.dockPanel.TabIndex = 8;
             // 
             // syntaxDocument3

@@ -1,0 +1,59 @@
+using System;
+using System.Drawing;
+using System.Windows.Forms;
+using WeifenLuo.WinFormsUI.Docking;
+using GarvaRex.Netrix.WebEditing.HighLighting;
+
+namespace GarvaRex.EditorDemo
+{
+    partial class MainFormXP
+    {
+        private DocumentWindow m_docWindow;
+        private NetrixHtmlEditorDemo.Windows.OutlineWindow m_outlineWindow;
+        private HighLightStyle currentStyle;
+        private GarvaRex.EditorDemo.Dialogs.LineHighLightStyle LineHighLightStyleDialog;
+        private GarvaRex.EditorDemo.Dialogs.Properties PropertiesDialog;
+        private GarvaRex.EditorDemo.Dialogs.ColorSelector ColorSelectorDialog;
+        private GarvaRex.EditorDemo.Dialogs.FontPicker FontPickerDialog;
+        private GarvaRex.EditorDemo.Dialogs.ColorPicker ForeColorDialog;
+
+        public MainFormXP()
+        {
+            InitializeComponent();
+        }
+
+        /// <summary>
+        /// The document window the commands work on. When there is none (at the start, after New
+        /// has closed it, or after the user closed it) a new one is made and docked.
+        /// </summary>
+        private DocumentWindow EditorDocument
+        {
+            get
+            {
+                if (m_docWindow == null)
+                {
+                    DocumentWindow window = new DocumentWindow();
+                    window.FormClosed += delegate(object o, FormClosedEventArgs ea)
+                    {
+                        if (m_docWindow == window)
+                        {
+                            m_docWindow = null;
+                        }
+                    };
+                    m_docWindow = window;
+                    window.Show(dockPanel, DockState.Document);
+                }
+                return m_docWindow;
+            }
+        }
+
+        private void Form1_Load(object sender, EventArgs e)
+        {
+            // Found text is marked on a yellow background until Line Pattern chooses other colours.
+            currentStyle = new HighLightStyle();
+            currentStyle.TextBackgroundColor = new HighlightColor(Color.Yellow, ColorType.TrueColor);
+            EditorDocument.TableDesigner.TableBecomesActive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesActive);
+            EditorDocument.TableDesigner.TableBecomesInactive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesInactive);
+        }
+    }
+}

@@ -1,0 +1,147 @@
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Runtime.ExceptionServices;
+using System.Threading;
+using System.Windows.Forms;
+using GarvaRex.EditorDemo;
+using GarvaRex.Netrix;
+using Xunit;
+
+namespace GarvaRex.Tests
+{
+    /// <summary>Tests that start MainFormXP run one at a time (WinForms under Mono is not for parallel forms).</summary>
+    [CollectionDefinition(FormTestHelper.Collection, DisableParallelization = true)]
+    public class MainFormCollection
+    {
+    }
+
+    /// <summary>
+    /// Starts MainFormXP on an STA thread and works it as a user would: through the controls the
+    /// ribbon renders (each has the RibbonTab or RibbonItem it shows as its Tag) and the editor's
+    /// text box.
+    /// </summary>
+    public static class FormTestHelper
+    {
+        public const string Collection = "MainFormXP";
+
+        /// <summary>Creates and shows MainFormXP (its Load runs), hands it to the test, then closes it.</summary>
+        public static void WithMainForm(Action<MainFormXP> test)
+        {
+            Exception error = null;
+            Thread thread = new Thread(() =>
+            {
+                try
+                {
+                    using (MainFormXP form = new MainFormXP())
+                    {
+                        form.Show();
+                        DoEvents();
+                        test(form);
+                        form.Close();
+                    }
+                }
+                catch (Exception e)
+                {
+                    error = e;
+                }
+            });
+            thread.SetApartmentState(ApartmentState.STA);
+            thread.Start();
+            thread.Join();
+            if (error != null)
+            {
+                ExceptionDispatchInfo.Capture(error).Throw();
+            }
+        }
+
+        /// <summary>Lets queued messages and BeginInvoke calls run.</summary>
+        public static void DoEvents()
+        {
+            for (int i = 0; i < 5; i++)
+            {
+                Application.DoEvents();
+            }
+        }
+
+        /// <summary>Every control under root, depth first.</summary>
+        public static IEnumerable<Control> Controls(Control root)
+        {
+            foreach (Control child in root.Controls)
+            {
+                yield return child;
+                foreach (Control inner in Controls(child))
+                {
+                    yield return inner;
+                }
+            }
+        }
+
+        /// <summary>The captions of the ribbon's tab headers, in the order shown.</summary>
+        public static string[] TabCaptions(MainFormXP form)
+        {
+            return Controls(form).Where(c => c.Visible && c.Tag is RibbonTab).OrderBy(c => c.Left).Select(c => c.Text).ToArray();
+        }
+
+        /// <summary>Clicks the header of the tab with this caption.</summary>
+        public static void SelectTab(MainFormXP form, string caption)
+        {
+            Button header = Controls(form).OfType<Button>().Single(b => b.Tag is RibbonTab && ((RibbonTab)b.Tag).Text == caption);
+            header.PerformClick();
+            DoEvents();
+        }
+
+        /// <summary>
+        /// Clicks the shown ribbon item with this text: a button of the selected tab or of the quick
+        /// access toolbar, else an entry of a shown button's drop-down (the orb's included).
+        /// </summary>
+        public static void ClickItem(MainFormXP form, string text)
+        {
+            List<Control> shown = Controls(form).Where(c => c.Visible && c.Tag is RibbonItem).ToList();
+            Button button = shown.OfType<Button>().FirstOrDefault(b => ((RibbonItem)b.Tag).Text == text);
+            if (button != null)
+            {
+                button.PerformClick();
+            }
+            else
+            {
+                ToolStripItem entry = Controls(form).Where(c => c.Visible && c.ContextMenuStrip != null)
+                    .SelectMany(c => Entries(c.ContextMenuStrip.Items))
+                    .First(i => i.Tag is RibbonItem && ((RibbonItem)i.Tag).Text == text);
+                entry.PerformClick();
+            }
+            DoEvents();
+        }
+
+        private static IEnumerable<ToolStripItem> Entries(ToolStripItemCollection items)
+        {
+            foreach (ToolStripItem item in items)
+            {
+                yield return item;
+                ToolStripMenuItem menuItem = item as ToolStripMenuItem;
+                if (menuItem != null)
+                {
+                    foreach (ToolStripItem inner in Entries(menuItem.DropDownItems))
+                    {
+                        yield return inner;
+                    }
+                }
+            }
+        }
+
+        /// <summary>The editor of the shown document window.</summary>
+        public static HtmlEditor Editor(MainFormXP form)
+        {
+            return Controls(form).OfType<HtmlEditor>().Single(e => e.Visible);
+        }
+
+        /// <summary>Types text at the caret of the editor's text box.</summary>
+        public static void Type(HtmlEditor editor, string text)
+        {
+            TextBoxBase box = Controls(editor).OfType<TextBoxBase>().First();
+            box.Focus();
+            box.SelectedText = text;
+            DoEvents();
+        }
+    }
+}

@@ -502,10 +502,12 @@ namespace GarvaRex.EditorDemo
 
         void tableDesigner1_TableBecomesActive(TableEventArgs e)
         {
+            EnableTableOptions(true);
         }
 
         void tableDesigner1_TableBecomesInactive(TableEventArgs e)
         {
+            EnableTableOptions(false);
         }
 
         private void cmdAnchor_Click(object sender, EventArgs e)
@@ -521,13 +523,14 @@ namespace GarvaRex.EditorDemo
 
         private void cmdbuttonProperties_Click(object sender, EventArgs e)
         {
-            // The dialog and its editor link are made once and then reused for every later
-            // opening.
+            // The dialog is made once and then reused for every later opening.
             if (PropertiesDialog == null)
             {
                 PropertiesDialog = new GarvaRex.EditorDemo.Dialogs.Properties();
                 PropertiesDialog.SetEditor(EditorDocument.HtmlEditor);
             }
+            // New replaces the document window, so the dialog is given the current editor each time.
+            PropertiesDialog.SetEditor(EditorDocument.HtmlEditor);
             PropertiesDialog.ShowDialog(this);
         }
 
@@ -543,7 +546,7 @@ namespace GarvaRex.EditorDemo
 
         private void cmdbuttonSave_Click(object sender, EventArgs e)
         {
-            string path = m_docWindow.FileName;
+            string path = EditorDocument.FileName;
             bool notsavedAs = false;
             // An existing file on disk is saved straight back to its own path; a missing or empty
             // path, or a file that no longer exists, falls through to the save-as dialog.

@@ -24,7 +24,8 @@ namespace GarvaRex.EditorDemo
 
         /// <summary>
         /// The document window the commands work on. When there is none (at the start, after New
-        /// has closed it, or after the user closed it) a new one is made and docked.
+        /// has closed it, or after the user closed it) a new one is made and docked, and its table
+        /// designer's events are joined.
         /// </summary>
         private DocumentWindow EditorDocument
         {
@@ -40,6 +41,8 @@ namespace GarvaRex.EditorDemo
                             m_docWindow = null;
                         }
                     };
+                    window.TableDesigner.TableBecomesActive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesActive);
+                    window.TableDesigner.TableBecomesInactive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesInactive);
                     m_docWindow = window;
                     window.Show(dockPanel, DockState.Document);
                 }
@@ -52,8 +55,8 @@ namespace GarvaRex.EditorDemo
             // Found text is marked on a yellow background until Line Pattern chooses other colours.
             currentStyle = new HighLightStyle();
             currentStyle.TextBackgroundColor = new HighlightColor(Color.Yellow, ColorType.TrueColor);
-            EditorDocument.TableDesigner.TableBecomesActive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesActive);
-            EditorDocument.TableDesigner.TableBecomesInactive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesInactive);
+            // The first document window; EditorDocument joins its table designer's events.
+            EditorDocument.Activate();
         }
     }
 }

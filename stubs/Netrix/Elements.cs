@@ -94,6 +94,13 @@ namespace GarvaRex.Netrix.WebEditing.Elements
     {
         internal BodyElement(HtmlEditor editor) : base(editor, "body", 0) { }
 
+        /// <summary>Sets an attribute of the body (a document always has one: without a body tag the text is wrapped in one).</summary>
+        public new void SetAttribute(string name, string value)
+        {
+            if (Find(Editor.ParseDocument()) == null) Editor.Replace(0, Editor.Html.Length, "<body>" + Editor.Html + "</body>");
+            base.SetAttribute(name, value);
+        }
+
         /// <summary>The body's bgcolor; setting it on a document without a body tag wraps the text in one.</summary>
         public Color bgColor
         {

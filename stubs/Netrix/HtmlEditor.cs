@@ -123,6 +123,21 @@ namespace GarvaRex.Netrix
         /// <summary>The whole HTML text of the document (for a source view).</summary>
         public string GetHtmlSource() { return box.Text; }
 
+        /// <summary>The text of the title element; setting it adds one (in the head, else the html element, else at the start) when there is none.</summary>
+        public string DocumentTitle
+        {
+            get { HtmlNode title = ParseDocument().DocumentNode.Descendants("title").FirstOrDefault(); return title == null ? "" : HtmlEntity.DeEntitize(Inner(title)); }
+            set
+            {
+                HtmlDocument doc = ParseDocument();
+                string text = (value ?? "").Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;");
+                HtmlNode title = doc.DocumentNode.Descendants("title").FirstOrDefault();
+                if (title != null) { Place place = PlaceOf(title); Replace(place.InnerStart, place.InnerEnd - place.InnerStart, text); return; }
+                HtmlNode parent = doc.DocumentNode.Descendants("head").FirstOrDefault() ?? doc.DocumentNode.Descendants("html").FirstOrDefault();
+                Replace(parent == null ? 0 : PlaceOf(parent).InnerStart, 0, "<title>" + text + "</title>");
+            }
+        }
+
         /// <summary>The document parsed; the root is DocumentNode (for an outline of the elements).</summary>
         public HtmlDocument ParseDocument()
         {

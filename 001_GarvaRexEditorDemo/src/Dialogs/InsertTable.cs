@@ -5,22 +5,45 @@ namespace GarvaRex.EditorDemo.Dialogs
 {
     /// <summary>
     /// Asks for the rows, columns, border width, cell padding and cell spacing of a new table.
+    /// OK takes the values; the main window keeps the dialog, so they are offered again next time.
     /// </summary>
-    public class InsertTable : Form
+    public partial class InsertTable : Form
     {
         public InsertTable()
         {
-            // TODO issue 8: the dialog's controls, OK and Cancel.
+            InitializeComponent();
         }
 
-        public int Rows { get; set; }
+        public int Rows
+        {
+            get { return (int)numRows.Value; }
+            set { numRows.Value = value; }
+        }
 
-        public int Columns { get; set; }
+        public int Columns
+        {
+            get { return (int)numColumns.Value; }
+            set { numColumns.Value = value; }
+        }
 
-        public NumericUpDown BorderWidth { get; private set; }
+        /// <summary>
+        /// The border width in pixels; the box takes one decimal place.
+        /// </summary>
+        public NumericUpDown BorderWidth
+        {
+            get { return numBorderWidth; }
+        }
 
-        public int CellPadding { get; set; }
+        public int CellPadding
+        {
+            get { return (int)numCellPadding.Value; }
+            set { numCellPadding.Value = value; }
+        }
 
-        public int CellSpacing { get; set; }
+        public int CellSpacing
+        {
+            get { return (int)numCellSpacing.Value; }
+            set { numCellSpacing.Value = value; }
+        }
     }
 }

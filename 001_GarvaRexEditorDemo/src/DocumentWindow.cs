@@ -21,6 +21,9 @@ namespace GarvaRex.EditorDemo
         {
             InitializeComponent();
             tableDesigner = new TableDesignerPlugin(htmlEditor);
+            // The help lines start hidden, as their ribbon toggles start unchecked.
+            helpLineA.LineVisible = false;
+            helpLineB.LineVisible = false;
         }
 
         public HtmlEditor HtmlEditor

@@ -108,9 +108,9 @@ namespace GarvaRex.EditorDemo
             // ribbonTab7
             // 
             this.ribbonTab7.Panels.Add(this.ribbonPanel29);
-            this.ribbonTab7.Panels.Add(this.ribbonPanel30);
             this.ribbonTab7.Panels.Add(this.ribbonPanel31);
             this.ribbonTab7.Panels.Add(this.ribbonPanel32);
+            this.ribbonTab7.Panels.Add(this.ribbonPanel30);
             this.ribbonTab7.Text = "HelpLine Options";
             // 
             // ribbonPanel29
@@ -128,17 +128,17 @@ namespace GarvaRex.EditorDemo
             // ribbonPanel30
             // 
             this.ribbonPanel30.Items.Add(this.cmdtoggleHelpLineA);
+            this.ribbonPanel30.Items.Add(this.cmdtoggleHelpLineB);
+            this.ribbonPanel30.Items.Add(this.cmdLineDashPattern);
+            this.ribbonPanel30.Items.Add(this.ribbonSeparator5);
             this.ribbonPanel30.Items.Add(this.cmdHelpLineSnap);
             this.ribbonPanel30.Items.Add(this.cmdHelpLineSnapToGrid);
-            this.ribbonPanel30.Items.Add(this.ribbonSeparator5);
-            this.ribbonPanel30.Items.Add(this.cmdLineDashPattern);
-            this.ribbonPanel30.Items.Add(this.ribbonButton1);
-            this.ribbonPanel30.Items.Add(this.ribbonButton11);
-            this.ribbonPanel30.Items.Add(this.ribbonColorChooser2);
+            this.ribbonPanel30.Items.Add(this.ribbonSeparator9);
             this.ribbonPanel30.Items.Add(this.cmdHelpLinePositionXA);
             this.ribbonPanel30.Items.Add(this.cmdHelpLinePositionYA);
-            this.ribbonPanel30.Items.Add(this.ribbonSeparator9);
-            this.ribbonPanel30.Items.Add(this.cmdtoggleHelpLineB);
+            this.ribbonPanel30.Items.Add(this.ribbonColorChooser2);
+            this.ribbonPanel30.Items.Add(this.ribbonButton1);
+            this.ribbonPanel30.Items.Add(this.ribbonButton11);
             this.ribbonPanel30.Text = "Help Lines";
             // 
             // cmdtoggleHelpLineA
@@ -377,6 +377,25 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonLanguageAU.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
             this.cmdbuttonLanguageAU.DropDownArrowSize = new System.Drawing.Size(5, 3);
             this.cmdbuttonLanguageAU.Image = global::GarvaRex.EditorDemo.Properties.Resources.flag_australia1;
+            // 
+            // Adjustments to controls the other parts configure
+            // 
+            // The scroll buttons' images are blank, so they carry their direction as text.
+            this.cmdbuttonScrollbarUp.Text = "Up";
+            this.cmdbuttonScrollbarLeft.Text = "Left";
+            this.cmdbuttonScrollbarDown.Text = "Down";
+            this.cmdbuttonScrollbarRight.Text = "Right";
+            // The IMG handler reads Checked, as the Anchor one does.
+            this.cmdIMG.CheckOnClick = true;
+            // After the outline handler has opened or closed the window the button shows which.
+            this.cmdbuttonDocumentOutline.Click += new System.EventHandler(this.cmdbuttonDocumentOutline_Checked);
+            // The speller ignores HTML from the start.
+            this.cmdtoggleSpellerIgnoreHtml.Checked = true;
+            this.cmdbuttonSpellerCommandBackground.Click += new System.EventHandler(this.cmdbuttonSpellerCommandBackground_ShowOptions);
+            // The Format tab's Info button.
+            this.ribbonButton61.Click += new System.EventHandler(this.cmdhelpButton_Click);
+            // After ShowHideControl has shown the chosen tab's extra controls they are put beside their items.
+            this.ribbon.ActiveTabChanged += new System.EventHandler(this.ribbon_PlaceExtraControls);
         }
     }
 }

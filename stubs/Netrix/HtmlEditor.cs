@@ -45,7 +45,7 @@ namespace GarvaRex.Netrix
 
         public HtmlEditor()
         {
-            box = new RichTextBox { Dock = DockStyle.Fill, AcceptsTab = true, DetectUrls = false, HideSelection = false, BorderStyle = BorderStyle.Fixed3D };
+            box = new MarkedTextBox { Dock = DockStyle.Fill, AcceptsTab = true, DetectUrls = false, HideSelection = false, BorderStyle = BorderStyle.Fixed3D };
             box.TextChanged += BoxTextChanged;
             box.SelectionChanged += BoxSelectionChanged;
             box.MouseUp += (s, e) => RaiseElementEvent("click", ElementAt(box.SelectionStart));
@@ -494,6 +494,47 @@ namespace GarvaRex.Netrix
             box.SelectionColor = fore;
             box.SelectionBackColor = back;
             box.SelectionFont = new Font(box.Font, underline ? FontStyle.Underline : FontStyle.Regular);
+            box.Invalidate();
+        }
+
+        /// <summary>
+        /// The text box: Mono's RichTextBox paints neither a text background nor an underline, so after
+        /// each paint the marks' backgrounds (with their text) and underlines are painted over it.
+        /// </summary>
+        sealed class MarkedTextBox : RichTextBox
+        {
+            protected override void WndProc(ref Message m)
+            {
+                base.WndProc(ref m);
+                HtmlEditor editor = Parent as HtmlEditor;
+                if (m.Msg == 0x000F && editor != null && editor.segments.Count > 0) editor.PaintMarks();
+            }
+        }
+
+        void PaintMarks()
+        {
+            using (Graphics g = box.CreateGraphics())
+            using (var format = new StringFormat(StringFormat.GenericTypographic))
+            {
+                string text = box.Text;
+                format.FormatFlags |= StringFormatFlags.MeasureTrailingSpaces;
+                foreach (HighLightSegment s in segments.Where(s => s.Start + s.Length <= text.Length))
+                    for (int start = s.Start, end; start < s.Start + s.Length; start = end + 1)
+                    {
+                        end = text.IndexOf('\n', start, s.Start + s.Length - start);
+                        if (end < 0) end = s.Start + s.Length;
+                        string piece = text.Substring(start, end - start);
+                        Point at = box.GetPositionFromCharIndex(start);
+                        var area = new RectangleF(at.X, at.Y, g.MeasureString(piece, box.Font, PointF.Empty, format).Width, box.Font.Height);
+                        Color fore = s.Fore(box.ForeColor), back = s.Back(Color.Empty);
+                        if (!back.IsEmpty)
+                        {
+                            using (var brush = new SolidBrush(back)) g.FillRectangle(brush, area);
+                            using (var brush = new SolidBrush(fore)) g.DrawString(piece, box.Font, brush, area.Location, format);
+                        }
+                        if (s.Underline) using (var pen = new Pen(fore)) g.DrawLine(pen, area.Left, area.Bottom - 1, area.Right, area.Bottom - 1);
+                    }
+            }
         }
 
         /// <summary>Keeps the marks on their words when text is inserted or removed elsewhere; new text is unmarked.</summary>

@@ -43,10 +43,13 @@ namespace GarvaRex.Netrix.UserInterface.ColorPicker
         public Color Color { get; private set; }
     }
 
-    /// <summary>Shows the current colour; a click opens a colour dialog.</summary>
+    /// <summary>
+    /// Shows the current colour; a click opens a colour dialog. A bordered label rather than a button:
+    /// Mono's button draws no text at the 21-pixel height the callers give the picker.
+    /// </summary>
     public class ColorPickerUserControl : UserControl
     {
-        readonly Button button = new Button { Dock = DockStyle.Fill, FlatStyle = FlatStyle.Flat };
+        readonly Label button = new Label { Dock = DockStyle.Fill, BorderStyle = BorderStyle.FixedSingle, TextAlign = ContentAlignment.MiddleCenter };
         Color current;
 
         public ColorPickerUserControl()

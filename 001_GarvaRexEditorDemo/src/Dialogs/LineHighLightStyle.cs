@@ -1,24 +1,51 @@
 using System;
 using System.Drawing;
 using System.Windows.Forms;
+using GarvaRex.Netrix.UserInterface.ColorPicker;
 
 namespace GarvaRex.EditorDemo.Dialogs
 {
     /// <summary>
     /// Chooses the colours of the text highlight: text colour (ForeColor), line colour and
-    /// background colour.
+    /// background colour. Apply raises SelecLineStyle; the dialog stays open until it is closed.
     /// </summary>
-    public class LineHighLightStyle : Form
+    public partial class LineHighLightStyle : Form
     {
         public LineHighLightStyle()
         {
-            // TODO issue 9: the colour choices; raise SelecLineStyle when a style is chosen.
+            InitializeComponent();
         }
 
         public event EventHandler SelecLineStyle;
 
-        public Color LineColor { get; set; }
+        public Color LineColor
+        {
+            get { return pickerLineColor.CurrentColor; }
+            set { pickerLineColor.CurrentColor = value; }
+        }
 
-        public Color LineBackColor { get; set; }
+        public Color LineBackColor
+        {
+            get { return pickerLineBackColor.CurrentColor; }
+            set { pickerLineBackColor.CurrentColor = value; }
+        }
+
+        private void pickerTextColor_ColorChanged(object sender, ColorChangedEventArgs e)
+        {
+            ForeColor = e.Color;
+        }
+
+        private void btnApply_Click(object sender, EventArgs e)
+        {
+            if (SelecLineStyle != null)
+            {
+                SelecLineStyle(this, EventArgs.Empty);
+            }
+        }
+
+        private void btnClose_Click(object sender, EventArgs e)
+        {
+            Close();
+        }
     }
 }

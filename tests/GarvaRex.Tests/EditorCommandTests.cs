@@ -68,7 +68,7 @@ namespace GarvaRex.Tests
                 FormTestHelper.Type(editor, "new");
 
                 bool dialogShown = false;
-                using (WhenShown(f => f.GetType().Name == "DialogForm", f => { dialogShown = true; f.Close(); }))
+                using (FormTestHelper.WhenShown(f => f.GetType().Name == "DialogForm", f => { dialogShown = true; f.Close(); }))
                 {
                     FormTestHelper.ClickItem(form, "Save");
                 }
@@ -116,7 +116,7 @@ namespace GarvaRex.Tests
             {
                 FormTestHelper.Type(FormTestHelper.Editor(form), "<p>printed text</p>");
                 int pages = 0;
-                WhenShown(f => f.Text == "Print preview", f =>
+                FormTestHelper.WhenShown(f => f.Text == "Print preview", f =>
                 {
                     pages = FormTestHelper.Controls(f).OfType<PictureBox>().Count();
                     f.Close();
@@ -132,10 +132,10 @@ namespace GarvaRex.Tests
         {
             FormTestHelper.WithMainForm(form =>
             {
-                WhenShown(f => f is Properties, f =>
+                FormTestHelper.WhenShown(f => f is Properties, f =>
                 {
-                    Named<TextBox>(f, "txtTitle").Text = "First";
-                    Named<Button>(f, "btnOK").PerformClick();
+                    FormTestHelper.Named<TextBox>(f, "txtTitle").Text = "First";
+                    FormTestHelper.Named<Button>(f, "btnOK").PerformClick();
                 });
                 OrbItem(form, "Properties");
                 Assert.Equal("<title>First</title>", FormTestHelper.Editor(form).GetHtmlSource());
@@ -145,14 +145,14 @@ namespace GarvaRex.Tests
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "<html><head><title>Draft</title></head><body bgcolor=\"#FFFF00\"><p>x</p></body></html>");
                 string shownTitle = null, shownBackColor = null;
-                WhenShown(f => f is Properties, f =>
+                FormTestHelper.WhenShown(f => f is Properties, f =>
                 {
-                    shownTitle = Named<TextBox>(f, "txtTitle").Text;
-                    shownBackColor = (string)Named<ComboBox>(f, "cboBackColor").SelectedItem;
-                    Named<TextBox>(f, "txtTitle").Text = "Report";
-                    Named<ComboBox>(f, "cboBackColor").SelectedItem = "White";
-                    Named<ComboBox>(f, "cboTextColor").SelectedItem = "Navy";
-                    Named<Button>(f, "btnOK").PerformClick();
+                    shownTitle = FormTestHelper.Named<TextBox>(f, "txtTitle").Text;
+                    shownBackColor = (string)FormTestHelper.Named<ComboBox>(f, "cboBackColor").SelectedItem;
+                    FormTestHelper.Named<TextBox>(f, "txtTitle").Text = "Report";
+                    FormTestHelper.Named<ComboBox>(f, "cboBackColor").SelectedItem = "White";
+                    FormTestHelper.Named<ComboBox>(f, "cboTextColor").SelectedItem = "Navy";
+                    FormTestHelper.Named<Button>(f, "btnOK").PerformClick();
                 });
                 OrbItem(form, "Properties");
 
@@ -169,15 +169,15 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "<p>x</p>");
-                WhenShown(f => f is Properties, f =>
+                FormTestHelper.WhenShown(f => f is Properties, f =>
                 {
-                    Named<TextBox>(f, "txtTitle").Text = "Report";
-                    Named<ComboBox>(f, "cboBackColor").SelectedItem = "White";
-                    Named<Button>(f, "btnCancel").PerformClick();
+                    FormTestHelper.Named<TextBox>(f, "txtTitle").Text = "Report";
+                    FormTestHelper.Named<ComboBox>(f, "cboBackColor").SelectedItem = "White";
+                    FormTestHelper.Named<Button>(f, "btnCancel").PerformClick();
                 });
                 OrbItem(form, "Properties");
                 FormTestHelper.SelectTab(form, "Insert");
-                WhenShown(f => f is InsertTable, f => Named<Button>(f, "btnCancel").PerformClick());
+                FormTestHelper.WhenShown(f => f is InsertTable, f => FormTestHelper.Named<Button>(f, "btnCancel").PerformClick());
                 FormTestHelper.ClickItem(form, "Inset Table");
 
                 Assert.Equal("<p>x</p>", editor.GetHtmlSource());
@@ -225,15 +225,15 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "Hello world");
-                Select(editor, 0, 6);
+                FormTestHelper.Select(editor, 0, 6);
                 FormTestHelper.ClickItem(form, "Cut");
                 Assert.Equal("world", editor.InnerHtml);
-                Select(editor, 5, 0);
+                FormTestHelper.Select(editor, 5, 0);
                 FormTestHelper.ClickItem(form, "Paste");
                 Assert.Equal("worldHello ", editor.InnerHtml);
-                Select(editor, 0, 5);
+                FormTestHelper.Select(editor, 0, 5);
                 FormTestHelper.ClickItem(form, "Copy");
-                Select(editor, 11, 0);
+                FormTestHelper.Select(editor, 11, 0);
                 FormTestHelper.ClickItem(form, "Paste");
                 Assert.Equal("worldHello world", editor.InnerHtml);
 
@@ -243,7 +243,7 @@ namespace GarvaRex.Tests
                     dot.Save(image);
                 }
                 Clipboard.SetText(image);
-                Select(editor, 0, 0);
+                FormTestHelper.Select(editor, 0, 0);
                 FormTestHelper.ClickItem(form, "Paste Image");
                 Assert.Equal("<img src=\"" + image + "\">worldHello world", editor.InnerHtml);
             });
@@ -299,23 +299,23 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "cat dog Cat <b>cat</b>");
-                Select(editor, 0, 0);
+                FormTestHelper.Select(editor, 0, 0);
                 FormTestHelper.ClickItem(form, "Search");
                 SearchReplace dialog = Application.OpenForms.OfType<SearchReplace>().Single();
-                Assert.False(Named<TextBox>(dialog, "txtReplace").Visible);
-                Named<TextBox>(dialog, "txtFind").Text = "cat";
-                Named<Button>(dialog, "btnFindNext").PerformClick();
+                Assert.False(FormTestHelper.Named<TextBox>(dialog, "txtReplace").Visible);
+                FormTestHelper.Named<TextBox>(dialog, "txtFind").Text = "cat";
+                FormTestHelper.Named<Button>(dialog, "btnFindNext").PerformClick();
                 Assert.Equal("cat", editor.Selection.Text);
 
                 FormTestHelper.ClickItem(form, "Replace");
-                Named<TextBox>(dialog, "txtReplace").Text = "cow";
-                Named<Button>(dialog, "btnReplace").PerformClick();
+                FormTestHelper.Named<TextBox>(dialog, "txtReplace").Text = "cow";
+                FormTestHelper.Named<Button>(dialog, "btnReplace").PerformClick();
                 Assert.Equal("cow dog Cat <b>cat</b>", editor.InnerHtml);
                 Assert.Equal("Cat", editor.Selection.Text);
-                Named<Button>(dialog, "btnReplaceAll").PerformClick();
+                FormTestHelper.Named<Button>(dialog, "btnReplaceAll").PerformClick();
                 Assert.Equal("cow dog cow <b>cow</b>", editor.InnerHtml);
                 Assert.Equal("2 occurrence(s) replaced.", dialog.Status);
-                Named<Button>(dialog, "btnFindNext").PerformClick();
+                FormTestHelper.Named<Button>(dialog, "btnFindNext").PerformClick();
                 Assert.Equal("Cannot find \"cat\".", dialog.Status);
             });
         }
@@ -348,7 +348,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "x");
-                Select(editor, 0, 1);
+                FormTestHelper.Select(editor, 0, 1);
                 FormTestHelper.SelectTab(form, "Fromat");
                 foreach (string button in new[] { "cmdButtonbold", "cmdButtonitalic", "cmdButtonunderline", "cmdButtonstrike", "cmdButtonSub", "cmdButtonSup" })
                 {
@@ -366,14 +366,14 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "x");
-                Select(editor, 0, 1);
+                FormTestHelper.Select(editor, 0, 1);
                 FormTestHelper.SelectTab(form, "Fromat");
 
                 FormTestHelper.ClickItem(form, "Select Font");
                 FontPicker fonts = Application.OpenForms.OfType<FontPicker>().Single();
-                ListBox list = Named<ListBox>(fonts, "lstFonts");
+                ListBox list = FormTestHelper.Named<ListBox>(fonts, "lstFonts");
                 list.SelectedIndex = 0;
-                Named<Button>(fonts, "btnApply").PerformClick();
+                FormTestHelper.Named<Button>(fonts, "btnApply").PerformClick();
                 fonts.Close();
                 Assert.Equal("<font face=\"" + list.Items[0] + "\">x</font>", editor.InnerHtml);
 
@@ -398,7 +398,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "<p>one</p>");
-                Select(editor, 4, 0);
+                FormTestHelper.Select(editor, 4, 0);
                 FormTestHelper.SelectTab(form, "Fromat");
                 foreach (string align in new[] { "Left", "Right", "Center", "Full" })
                 {
@@ -425,7 +425,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "title");
-                Select(editor, 2, 0);
+                FormTestHelper.Select(editor, 2, 0);
                 FormTestHelper.SelectTab(form, "Insert");
                 for (int level = 1; level <= 6; level++)
                 {
@@ -437,10 +437,10 @@ namespace GarvaRex.Tests
                 FormTestHelper.ClickItem(form, "Remove Block Format");
                 Assert.Equal("title", editor.InnerHtml);
 
-                Select(editor, 0, 5);
+                FormTestHelper.Select(editor, 0, 5);
                 FormTestHelper.ClickItem(form, "CODE Element (Inline)");
                 Assert.Equal("<code>title</code>", editor.InnerHtml);
-                Select(editor, 8, 0);
+                FormTestHelper.Select(editor, 8, 0);
                 FormTestHelper.ClickItem(form, "Remove Inline Format");
                 Assert.Equal("title", editor.InnerHtml);
             });
@@ -453,24 +453,24 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.SelectTab(form, "Insert");
-                WhenShown(f => f is InsertTable, f =>
+                FormTestHelper.WhenShown(f => f is InsertTable, f =>
                 {
-                    Named<NumericUpDown>(f, "numRows").Value = 2;
-                    Named<NumericUpDown>(f, "numColumns").Value = 3;
-                    Named<NumericUpDown>(f, "numBorderWidth").Value = 2.7m;
-                    Named<NumericUpDown>(f, "numCellPadding").Value = 4;
-                    Named<NumericUpDown>(f, "numCellSpacing").Value = 5;
-                    Named<Button>(f, "btnOK").PerformClick();
+                    FormTestHelper.Named<NumericUpDown>(f, "numRows").Value = 2;
+                    FormTestHelper.Named<NumericUpDown>(f, "numColumns").Value = 3;
+                    FormTestHelper.Named<NumericUpDown>(f, "numBorderWidth").Value = 2.7m;
+                    FormTestHelper.Named<NumericUpDown>(f, "numCellPadding").Value = 4;
+                    FormTestHelper.Named<NumericUpDown>(f, "numCellSpacing").Value = 5;
+                    FormTestHelper.Named<Button>(f, "btnOK").PerformClick();
                 });
                 FormTestHelper.ClickItem(form, "Inset Table");
                 Assert.Equal("<table border=\"2\" cellpadding=\"4\" cellspacing=\"5\">\n<tr><td></td><td></td><td></td></tr>\n<tr><td></td><td></td><td></td></tr>\n</table>",
                     editor.InnerHtml);
 
                 decimal keptBorder = 0;
-                WhenShown(f => f is InsertTable, f =>
+                FormTestHelper.WhenShown(f => f is InsertTable, f =>
                 {
-                    keptBorder = Named<NumericUpDown>(f, "numBorderWidth").Value;
-                    Named<Button>(f, "btnOK").PerformClick();
+                    keptBorder = FormTestHelper.Named<NumericUpDown>(f, "numBorderWidth").Value;
+                    FormTestHelper.Named<Button>(f, "btnOK").PerformClick();
                 });
                 FormTestHelper.ClickItem(form, "Inset Table");
                 Assert.Equal(2.7m, keptBorder);
@@ -501,11 +501,11 @@ namespace GarvaRex.Tests
                 };
                 foreach (string[] test in cases)
                 {
-                    Select(editor, 0, editor.GetHtmlSource().Length);
+                    FormTestHelper.Select(editor, 0, editor.GetHtmlSource().Length);
                     FormTestHelper.Type(editor, "<table>\n<tr><td>a</td><td>b</td></tr>\n<tr><td>c</td><td>d</td></tr>\n</table>");
                     int at = editor.GetHtmlSource().IndexOf(test[1] + "<");
                     // Merge Cells works on the cells the selection touches: here from a into b.
-                    Select(editor, at, test[0] == "Merge Cells" ? 13 : 0);
+                    FormTestHelper.Select(editor, at, test[0] == "Merge Cells" ? 13 : 0);
                     FormTestHelper.ClickItem(form, test[0]);
                     Assert.Equal(test[0] + ": " + test[2], test[0] + ": " + Shape(editor));
                 }
@@ -530,31 +530,10 @@ namespace GarvaRex.Tests
             FormTestHelper.DoEvents();
         }
 
-        /// <summary>
-        /// Answers the next shown form that matches, from a timer on the UI thread (it runs while a
-        /// modal dialog waits), as a user would. Dispose the result to stop waiting.
-        /// </summary>
-        private static Timer WhenShown(Func<Form, bool> match, Action<Form> answer)
-        {
-            Timer timer = new Timer();
-            timer.Interval = 50;
-            timer.Tick += delegate
-            {
-                Form shown = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && match(f));
-                if (shown != null)
-                {
-                    timer.Stop();
-                    answer(shown);
-                }
-            };
-            timer.Start();
-            return timer;
-        }
-
         /// <summary>Fills the file name of the next open or save dialog, clicks its Open or Save button, then runs after.</summary>
         private static void ChooseFile(string path, Action after)
         {
-            WhenShown(f => f.GetType().Name == "DialogForm", f =>
+            FormTestHelper.WhenShown(f => f.GetType().Name == "DialogForm", f =>
             {
                 FormTestHelper.Controls(f).OfType<ComboBox>().Single(c => c.GetType() == typeof(ComboBox) && c.DropDownStyle == ComboBoxStyle.DropDown).Text = path;
                 FormTestHelper.Controls(f).OfType<Button>().Single(b => b.Visible && (b.Text == "Open" || b.Text == "Save")).PerformClick();
@@ -565,20 +544,9 @@ namespace GarvaRex.Tests
             });
         }
 
-        private static T Named<T>(Control root, string name) where T : Control
-        {
-            return FormTestHelper.Controls(root).OfType<T>().Single(c => c.Name == name);
-        }
-
         private static Button Swatch(Form dialog, Color color)
         {
             return FormTestHelper.Controls(dialog).OfType<Button>().Single(b => b.BackColor.ToArgb() == color.ToArgb());
-        }
-
-        private static void Select(HtmlEditor editor, int start, int length)
-        {
-            FormTestHelper.Controls(editor).OfType<TextBoxBase>().Single().Select(start, length);
-            FormTestHelper.DoEvents();
         }
 
         /// <summary>The table's cells row by row ("|" between rows): text ("_" if empty), "-n" colspan, "^n" rowspan.</summary>

@@ -30,7 +30,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.SelectTab(form, "Display");
-                ColorPickerUserControl gridColor = Named<ColorPickerUserControl>(form, "colorPickerUserControl1");
+                ColorPickerUserControl gridColor = FormTestHelper.Named<ColorPickerUserControl>(form, "colorPickerUserControl1");
                 Assert.False(gridColor.Enabled);
 
                 FormTestHelper.ClickItem(form, "Show Grid");
@@ -77,15 +77,15 @@ namespace GarvaRex.Tests
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 DocumentWindow window = (DocumentWindow)editor.Parent;
                 FormTestHelper.SelectTab(form, "HelpLine Options");
-                ColorPickerUserControl lineColor = Named<ColorPickerUserControl>(form, "cmdHelpLineColorA");
+                ColorPickerUserControl lineColor = FormTestHelper.Named<ColorPickerUserControl>(form, "cmdHelpLineColorA");
 
                 FormTestHelper.ClickItem(form, "Help Line A");
                 Assert.True(window.HelpLineA.LineVisible);
                 Assert.True(lineColor.Enabled);
                 lineColor.CurrentColor = Color.Orange;
                 Assert.Equal(Color.Orange, window.HelpLineA.LineColor);
-                FormTestHelper.Controls(Named<PixelEditor>(form, "pixelEditor1")).OfType<NumericUpDown>().Single().Value = 3;
-                FormTestHelper.Controls(Named<PixelEditor>(form, "pixelEditor2")).OfType<NumericUpDown>().Single().Value = 40;
+                FormTestHelper.Controls(FormTestHelper.Named<PixelEditor>(form, "pixelEditor1")).OfType<NumericUpDown>().Single().Value = 3;
+                FormTestHelper.Controls(FormTestHelper.Named<PixelEditor>(form, "pixelEditor2")).OfType<NumericUpDown>().Single().Value = 40;
                 Assert.Equal(3, window.HelpLineA.LineWidth);
                 Assert.Equal(40, window.HelpLineA.Y);
                 FormTestHelper.ClickItem(form, "Help Line A");
@@ -127,10 +127,10 @@ namespace GarvaRex.Tests
                 foreach (Tuple<string, string[]> tab in shown)
                 {
                     FormTestHelper.SelectTab(form, tab.Item1);
-                    Assert.Equal(tab.Item2, extras.Where(name => Named<Control>(form, name).Visible).ToArray());
+                    Assert.Equal(tab.Item2, extras.Where(name => FormTestHelper.Named<Control>(form, name).Visible).ToArray());
                     foreach (string name in tab.Item2)
                     {
-                        Rectangle extra = form.RectangleToScreen(Named<Control>(form, name).Bounds);
+                        Rectangle extra = form.RectangleToScreen(FormTestHelper.Named<Control>(form, name).Bounds);
                         Control covered = FormTestHelper.Controls(form).FirstOrDefault(c => c.Visible && c is Button && c.Tag is RibbonItem
                             && c.RectangleToScreen(c.ClientRectangle).IntersectsWith(extra));
                         Assert.True(covered == null, name + " covers " + (covered == null ? "" : covered.Text));
@@ -184,9 +184,9 @@ namespace GarvaRex.Tests
                 Assert.Contains("ContentChanged", Events(events));
 
                 FormTestHelper.ClickItem(form, "Attach Event");
-                Select(editor, editor.GetHtmlSource().IndexOf("link"), 0);
+                FormTestHelper.Select(editor, editor.GetHtmlSource().IndexOf("link"), 0);
                 Assert.Equal("focus <a>", Events(events).Last());
-                Select(editor, editor.GetHtmlSource().IndexOf("src"), 0);
+                FormTestHelper.Select(editor, editor.GetHtmlSource().IndexOf("src"), 0);
                 Assert.DoesNotContain("focus <img>", Events(events));
                 Assert.Equal("blur <a>", Events(events).Last());
 
@@ -197,8 +197,8 @@ namespace GarvaRex.Tests
                 events = Application.OpenForms.OfType<EventWindow>().Single();
                 Assert.True(Item(form, "Document Event Window").Checked);
                 FormTestHelper.ClickItem(form, "Attach Event");
-                Select(editor, 0, 0);
-                Select(editor, editor.GetHtmlSource().IndexOf("src"), 0);
+                FormTestHelper.Select(editor, 0, 0);
+                FormTestHelper.Select(editor, editor.GetHtmlSource().IndexOf("src"), 0);
                 Assert.Equal("focus <img>", Events(events).Last());
             });
         }
@@ -213,7 +213,7 @@ namespace GarvaRex.Tests
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "<p>First one. Second sentence here.</p><p>Next</p>");
                 FormTestHelper.SelectTab(form, "Text");
-                Select(editor, editor.GetHtmlSource().IndexOf("cond"), 0);
+                FormTestHelper.Select(editor, editor.GetHtmlSource().IndexOf("cond"), 0);
 
                 FormTestHelper.ClickItem(form, "Select Word");
                 Assert.Equal("Second", editor.Selection.Text);
@@ -223,7 +223,7 @@ namespace GarvaRex.Tests
                 Assert.Equal("First one. Second sentence here.", editor.Selection.Text);
 
                 string message = null;
-                WhenShown(f => f.Text == "Selection", f => { message = Message(f); f.Close(); });
+                FormTestHelper.WhenShown(f => f.Text == "Selection", f => { message = Message(f); f.Close(); });
                 FormTestHelper.ClickItem(form, "Show Selection");
                 Assert.Contains("First one. Second sentence here.", message);
 
@@ -240,7 +240,7 @@ namespace GarvaRex.Tests
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "make tHis word big");
                 FormTestHelper.SelectTab(form, "Text");
-                Select(editor, 6, 0);
+                FormTestHelper.Select(editor, 6, 0);
 
                 FormTestHelper.ClickItem(form, "Word Upper Case");
                 Assert.Equal("make THIS word big", editor.InnerHtml);
@@ -249,9 +249,9 @@ namespace GarvaRex.Tests
                 FormTestHelper.ClickItem(form, "Word Title Case");
                 Assert.Equal("make This word big", editor.InnerHtml);
 
-                Select(editor, 12, 0);
+                FormTestHelper.Select(editor, 12, 0);
                 FormTestHelper.ClickItem(form, "Word Upper Case");
-                Select(editor, 11, 0);
+                FormTestHelper.Select(editor, 11, 0);
                 FormTestHelper.ClickItem(form, "Word Lower Case");
                 FormTestHelper.ClickItem(form, "Word Title Case");
                 Assert.Equal("make This Word big", editor.InnerHtml);
@@ -266,11 +266,11 @@ namespace GarvaRex.Tests
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "cat dog <b>Cat</b> category cart");
                 FormTestHelper.SelectTab(form, "Text");
-                TextBox search = Named<TextBox>(form, "txtSearch");
+                TextBox search = FormTestHelper.Named<TextBox>(form, "txtSearch");
                 RichTextBox box = (RichTextBox)editor.Controls[0];
 
                 string error = null;
-                WhenShown(f => f.Text == "Error Using Function", f => { error = Message(f); f.Close(); });
+                FormTestHelper.WhenShown(f => f.Text == "Error Using Function", f => { error = Message(f); f.Close(); });
                 FormTestHelper.ClickItem(form, "Highlight Text");
                 Assert.Equal("You cannot invoke this method because there is no text to look for.", error);
 
@@ -280,13 +280,13 @@ namespace GarvaRex.Tests
 
                 FormTestHelper.ClickItem(form, "Line Pattern");
                 LineHighLightStyle style = Application.OpenForms.OfType<LineHighLightStyle>().Single();
-                Named<ColorPickerUserControl>(style, "pickerTextColor").CurrentColor = Color.White;
-                Named<ColorPickerUserControl>(style, "pickerLineBackColor").CurrentColor = Color.Navy;
-                Named<Button>(style, "btnApply").PerformClick();
+                FormTestHelper.Named<ColorPickerUserControl>(style, "pickerTextColor").CurrentColor = Color.White;
+                FormTestHelper.Named<ColorPickerUserControl>(style, "pickerLineBackColor").CurrentColor = Color.Navy;
+                FormTestHelper.Named<Button>(style, "btnApply").PerformClick();
                 FormTestHelper.DoEvents();
                 Assert.Equal(new[] { 0, 11, 19 }, Marked(box, Color.Navy));
                 Assert.Equal(Color.White.ToArgb(), TextColor(box, 11).ToArgb());
-                Named<Button>(style, "btnClose").PerformClick();
+                FormTestHelper.Named<Button>(style, "btnClose").PerformClick();
 
                 FormTestHelper.ClickItem(form, "Remove Highlight");
                 Assert.Empty(Marked(box, Color.Navy));
@@ -310,7 +310,7 @@ namespace GarvaRex.Tests
                 Assert.Equal(new[] { 5, 28 }, Underlined(box));
                 Assert.Equal(Color.Red.ToArgb(), TextColor(box, 5).ToArgb());
                 Assert.False(Item(form, "Start Word by Word").Enabled);
-                Named<ColorPickerUserControl>(form, "colorPickerforspellchecker").CurrentColor = Color.Blue;
+                FormTestHelper.Named<ColorPickerUserControl>(form, "colorPickerforspellchecker").CurrentColor = Color.Blue;
                 Assert.Equal(Color.Blue.ToArgb(), TextColor(box, 28).ToArgb());
                 FormTestHelper.ClickItem(form, "Double");
                 Assert.Equal(UnderlineStyle.Double, editor.SpellChecker.HighLightStyle.UnderlineStyle);
@@ -322,7 +322,7 @@ namespace GarvaRex.Tests
                 FormTestHelper.ClickItem(form, "Background Checking");
                 Assert.Empty(Underlined(box));
 
-                Select(editor, 0, 0);
+                FormTestHelper.Select(editor, 0, 0);
                 FormTestHelper.ClickItem(form, "Start Word by Word");
                 Assert.Equal("sentnce", editor.Selection.Text);
                 FormTestHelper.ClickItem(form, "Start Word by Word");
@@ -412,7 +412,7 @@ namespace GarvaRex.Tests
                 }
 
                 string product = null;
-                WhenShown(f => f is AboutBox, f => { product = Named<Label>(f, "lblProduct").Text; Named<Button>(f, "btnOK").PerformClick(); });
+                FormTestHelper.WhenShown(f => f is AboutBox, f => { product = FormTestHelper.Named<Label>(f, "lblProduct").Text; FormTestHelper.Named<Button>(f, "btnOK").PerformClick(); });
                 FormTestHelper.SelectTab(form, "About Us");
                 FormTestHelper.ClickItem(form, "About Us");
                 Assert.Equal("GarvaRex Editor Demo", product);
@@ -428,34 +428,6 @@ namespace GarvaRex.Tests
             return FormTestHelper.Controls(form).Where(c => c.Visible).Select(c => c.Tag as RibbonItem)
                 .Concat(FormTestHelper.Controls(form).Where(c => c.ContextMenuStrip != null).SelectMany(c => c.ContextMenuStrip.Items.Cast<ToolStripItem>()).Select(i => i.Tag as RibbonItem))
                 .First(i => i != null && i.Text == text);
-        }
-
-        private static T Named<T>(Control root, string name) where T : Control
-        {
-            return FormTestHelper.Controls(root).OfType<T>().Single(c => c.Name == name);
-        }
-
-        private static void Select(HtmlEditor editor, int start, int length)
-        {
-            ((TextBoxBase)editor.Controls[0]).Select(start, length);
-            FormTestHelper.DoEvents();
-        }
-
-        /// <summary>Answers the next shown form that matches, from a timer on the UI thread (it runs while a modal dialog waits).</summary>
-        private static void WhenShown(Func<Form, bool> match, Action<Form> answer)
-        {
-            Timer timer = new Timer();
-            timer.Interval = 50;
-            timer.Tick += delegate
-            {
-                Form shown = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && match(f));
-                if (shown != null)
-                {
-                    timer.Dispose();
-                    answer(shown);
-                }
-            };
-            timer.Start();
         }
 
         /// <summary>The text a message box shows (Mono's message box keeps it in a field).</summary>

@@ -143,5 +143,39 @@ namespace GarvaRex.Tests
             box.SelectedText = text;
             DoEvents();
         }
+
+        /// <summary>The control of the given type and name under root.</summary>
+        public static T Named<T>(Control root, string name) where T : Control
+        {
+            return Controls(root).OfType<T>().Single(c => c.Name == name);
+        }
+
+        /// <summary>Selects text in the editor's text box.</summary>
+        public static void Select(HtmlEditor editor, int start, int length)
+        {
+            Controls(editor).OfType<TextBoxBase>().Single().Select(start, length);
+            DoEvents();
+        }
+
+        /// <summary>
+        /// Answers the next shown form that matches, from a timer on the UI thread (it runs while a
+        /// modal dialog waits), as a user would. Dispose the result to stop waiting.
+        /// </summary>
+        public static System.Windows.Forms.Timer WhenShown(Func<Form, bool> match, Action<Form> answer)
+        {
+            System.Windows.Forms.Timer timer = new System.Windows.Forms.Timer();
+            timer.Interval = 50;
+            timer.Tick += delegate
+            {
+                Form shown = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && match(f));
+                if (shown != null)
+                {
+                    timer.Stop();
+                    answer(shown);
+                }
+            };
+            timer.Start();
+            return timer;
+        }
     }
 }

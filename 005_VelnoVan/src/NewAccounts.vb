@@ -16,7 +16,7 @@ Public Class NewAccounts
                 ' account becomes the active one at once.
                 clsFunction.proAppendNEWAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtEmail.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text)
                 'update the current account config
-                If clsWriteXml.fnWriteCurrentAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text, Me.txtEmail.Text) = True Then
+                If clsWriteXml.fnWriteCurrentAccount(Me.txtEmail.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text, Me.txtEmail.Text) = True Then
                     MsgBox("Newly Created Current Account is Activated")
                 End If
                 ' The form is hidden rather than closed, so the same instance is shown again;

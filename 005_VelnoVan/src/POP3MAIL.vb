@@ -51,7 +51,7 @@ Public Class clsRetriveMail
 
             ' Server and port come from the globals set through clsSetEmailAccount; CInt throws
             ' here if the port text is not numeric.
-            Dim obj_TcpClient As New System.Net.Sockets.TcpClient(G_SMPT_Server, CInt(G_SMPT_Port))
+            Dim obj_TcpClient As New System.Net.Sockets.TcpClient(G_POP3_Server, CInt(G_POP3_Port))
 
             '*******************************
             'Show the Outward Write Command
@@ -306,7 +306,7 @@ Public Class clsRetriveMail
     End Sub
 
     ''' <summary>
-    ''' Covers slots 0 to totalMail and adds only ids for which fncheckMessageID returns False. Each
+    ''' Covers slots 1 to totalMail and adds only ids for which fncheckMessageID returns False. Each
     ''' new message gets a fresh EMAIL and its own save, so the reload in proOpenMailXML keeps the
     ''' earlier ones.
     ''' </summary>
@@ -315,7 +315,7 @@ Public Class clsRetriveMail
 
         Try
 
-            For iCount = 0 To totalMail
+            For iCount = 1 To totalMail
                 If (clsFunction.fncheckMessageID(G_ArrMailID(iCount)) = False) Then
                     proOpenMailXML()
                     Dim mailId As XmlElement

@@ -332,8 +332,8 @@ Public Class clsFunction
                 G_IndexI = G_IndexI + 1
             End If
         Next
+        fnCountMail = G_IndexI
         G_IndexI = 0
-        Return totalMail
     End Function
     Private Shared Sub proSetArrayValue(ByVal tagValue As String, ByVal tagInnerText As String, ByVal ii As Integer)
         Try
@@ -607,6 +607,9 @@ Public Class clsFunction
         Finally
             Console.WriteLine("End routine")
             Console.ReadLine()
+            ' The reader keeps CurrentAccount.xml open until closed, and an open file cannot be
+            ' rewritten (New Account, Accounts).
+            If Not reader Is Nothing Then reader.Close()
 
         End Try
 
@@ -1015,7 +1018,6 @@ Public Class clsFunction
         Dim totalMail As String = xEmail_Accounts.ChildNodes.Count
 
         If totalMail <= 0 Then Exit Function
-        totalMail = totalMail - 1
         Dim mailCount As Integer
         For mailCount = 1 To totalMail
             Dim selectedmail As Xml.XmlNode = xEmail_Accounts.SelectSingleNode("EMAIL[@MailId='" & mailCount & "']")

@@ -1,0 +1,72 @@
+''' <summary>
+''' The compose window's events that its other files leave without a handler: the load and
+''' resize of the window, the tool bar's buttons, the priority items and two Edit menu items.
+''' </summary>
+Partial Public Class NewMessage
+    Inherits System.Windows.Forms.Form
+
+    '*****************************
+    'Keeps the designer's layout for proSetting, empties the window and fits it
+    '*****************************
+    Private Sub NewMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        V_GropuBoxTop = GroupBox1.Top
+        v_TabbcontrolTop = TabControl1.Top
+        v_TabbcontrolHeight = TabControl1.Height
+        HtmlEditor1Height1 = HtmlEditor1.Height
+        HtmlEditor1Height2 = HtmlEditor2.Height
+
+        proInitialization()
+        proSetResize()
+
+        HtmlEditor1.ContextMenu = contextMenu1
+        HtmlEditor2.ContextMenu = ContextMenu2
+    End Sub
+
+    Private Sub NewMessage_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+        proSetResize()
+    End Sub
+
+    Private Sub ToolStripBtnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripBtnSend.Click
+        CloseToolStripMenuItem1_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripbtnCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripbtnCut.Click
+        CutToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripBtnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripBtnCopy.Click
+        CopyToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripBtnPast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripBtnPast.Click
+        PastToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub BTNStrip_Attachment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNStrip_Attachment.Click
+        proAttachment()
+    End Sub
+
+    '*****************************
+    'The priority that fn_SendMail passes on to proSetPriority
+    '*****************************
+    Private Sub HighToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HighToolStripMenuItem.Click
+        MailPriority = "High"
+    End Sub
+
+    Private Sub NormalToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NormalToolStripMenuItem1.Click
+        MailPriority = "Normal"
+    End Sub
+
+    Private Sub LowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LowToolStripMenuItem.Click
+        MailPriority = "Low"
+    End Sub
+
+    Private Sub SelectAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAToolStripMenuItem.Click
+        HtmlEditor1.TextFormatting.SelectAll()
+    End Sub
+
+    Private Sub ClearToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripMenuItem.Click
+        HtmlEditor1.Delete()
+    End Sub
+
+End Class

@@ -1,0 +1,142 @@
+Imports System.IO
+Imports System.Xml
+Imports Xunit
+Imports VelnoVan
+
+<Collection("VelnoVan windows")>
+Public Class AccountTests
+
+    Private ReadOnly ui As UIThread
+    Private Shared ReadOnly MailReader As String = Path.Combine(Application.StartupPath, "MailReader.xml")
+
+    Public Sub New(ByVal ui As UIThread)
+        Me.ui = ui
+        If File.Exists(MailReader) Then File.Delete(MailReader)
+    End Sub
+
+    ' Fills every field of the account window as a user types them.
+    Private Shared Sub proFill(ByVal frm As NewAccounts, ByVal Email As String)
+        frm.txtAccountName.Text = "Work"
+        frm.txtUserName.Text = "tester"
+        frm.txtPassword.Text = "secret1"
+        frm.txtRETypePassword.Text = "secret1"
+        frm.txtEmail.Text = Email
+        frm.txtSmptServer.Text = "127.0.0.1"
+        frm.txtPOP3.Text = "127.0.0.1"
+        frm.txtSmtpPort.Text = "25"
+        frm.txtPop3Port.Text = "1110"
+    End Sub
+
+    Private Shared Function fnAccount(ByVal Email As String) As XmlNode
+        Dim doc As New XmlDocument
+        doc.Load(MailReader)
+        Return doc.SelectSingleNode("/Accounts/ACCOUNT_NAME[@Name='" & Email & "']")
+    End Function
+
+    ' Opens Tools > New Account in a main window and lets the steps answer it.
+    Private Sub proNewAccount(ByVal ParamArray steps() As Action(Of Form))
+        ui.Run(Sub()
+            Dim frm As New outLookExpress
+            frm.Show()
+            Dialogs.Answer(steps)
+            frm.NewAccountToolStripMenuItem.PerformClick()
+            frm.Hide()
+            Dialogs.Done()
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewAccountIsStoredUnderItsAddressAndMadeCurrent()
+        proNewAccount(Sub(dlg)
+            proFill(DirectCast(dlg, NewAccounts), "work@example.org")
+            Dialogs.Press("BTN_OK")(dlg)
+        End Sub)
+
+        Dim account As XmlNode = fnAccount("work@example.org")
+        Assert.Equal("tester", account("USER").InnerText)
+        Assert.Equal("1110", account("POP_PORT").InnerText)
+        Assert.NotNull(account("MailBox"))
+        ' The current account is written under the key the account is stored under.
+        Dim current As New XmlDocument
+        current.Load(Path.Combine(Application.StartupPath, "CurrentAccount.xml"))
+        Assert.Equal("work@example.org", current.DocumentElement.FirstChild.NamespaceURI)
+        Assert.Equal("work@example.org", clsFunction.fnSelectAccountDetail())
+    End Sub
+
+    <Fact>
+    Public Sub FieldChecksRefuseShortOrUnequalPasswordsBadAddressesAndBlankFields()
+        Dim email As String = Nothing, afterShort As String = Nothing, afterMismatch As String = Nothing
+        proNewAccount(Sub(dlg)
+            Dim frm As NewAccounts = DirectCast(dlg, NewAccounts)
+            proFill(frm, "nowhere")
+            frm.txtEmail.Focus()
+            frm.txtSmptServer.Focus()
+            email = frm.txtEmail.Text
+            frm.txtPassword.Text = "abc"
+            frm.txtRETypePassword.Focus()
+            frm.txtSmptServer.Focus()
+            ' The short password is kept and the caret sent back to it.
+            afterShort = frm.txtPassword.Text & " " & frm.ActiveControl.Name
+            frm.txtPassword.Text = "secret1"
+            frm.txtRETypePassword.Text = "secret2"
+            frm.txtRETypePassword.Focus()
+            frm.txtSmptServer.Focus()
+            afterMismatch = frm.txtPassword.Text & frm.txtRETypePassword.Text
+            ' The address was emptied, so OK stores nothing and closes the window.
+            Dialogs.Press("BTN_OK")(dlg)
+        End Sub, Dialogs.Press("OK"), Dialogs.Press("OK"), Dialogs.Press("OK"))
+
+        Assert.Equal("", email)
+        Assert.Equal("abc txtPassword", afterShort)
+        Assert.Equal("", afterMismatch)
+        Assert.False(File.Exists(MailReader))
+    End Sub
+
+    <Fact>
+    Public Sub DuplicateAddressIsRefused()
+        clsFunction.proAppendNEWAccount("Home", "tester", "secret1", "home@example.org", "127.0.0.1", "127.0.0.1", "25", "1110")
+        proNewAccount(Sub(dlg)
+            proFill(DirectCast(dlg, NewAccounts), "HOME@example.org")
+            Dialogs.Press("BTN_OK")(dlg)
+        End Sub, Dialogs.Press("OK"))
+
+        Dim doc As New XmlDocument
+        doc.Load(MailReader)
+        Assert.Equal(1, doc.DocumentElement.ChildNodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AccountsListsEditsAndSelectsTheCurrentAccount()
+        clsFunction.proAppendNEWAccount("Home", "tester", "secret1", "home@example.org", "127.0.0.1", "127.0.0.1", "25", "1110")
+        clsFunction.proAppendNEWAccount("Work", "worker", "secret2", "work@example.org", "127.0.0.1", "127.0.0.1", "25", "1110")
+        Dim listed As String = Nothing, label As String = Nothing
+
+        ui.Run(Sub()
+            Dim main As outLookExpress = VelnoVan.My.MyProject.Forms.outLookExpress
+            main.Show()
+            Dialogs.Answer(Sub(dlg)
+                Dialogs.Press("BTN_ADD")(dlg)
+                Dim lvw As ListView = Dialogs.Find(Of ListView)(dlg, "lvwAccountName")
+                listed = String.Join(" ", lvw.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                lvw.Items(1).Selected = True
+                lvw.Items(1).Focused = True
+                Dialogs.Press("BTN_EDIT")(dlg)
+                Dim edit As NewAccounts = Application.OpenForms.OfType(Of NewAccounts)().Last()
+                edit.txtSmptServer.Text = "localhost"
+                Dialogs.Press("BTN_OK")(edit)
+                Dialogs.Press("BTN_OK")(dlg)
+            End Sub, Dialogs.Press("OK"), Dialogs.Press("OK"))
+            main.OptionsToolStripMenuItem.PerformClick()
+            label = main.lblAccountOpen.Text
+            main.Hide()
+            Dialogs.Done()
+        End Sub)
+
+        Assert.Equal("home@example.org work@example.org", listed)
+        Assert.Equal("localhost", fnAccount("work@example.org")("SMTP_SERVER").InnerText)
+        Assert.Equal("work@example.org", label)
+        Assert.Equal("worker", G_UserName)
+        Assert.Equal("localhost", G_SMPT_Server)
+    End Sub
+
+End Class

@@ -11,9 +11,9 @@ namespace GarvaRex.EditorDemo.Dialogs
     public partial class ColorSelector : Form
     {
         /// <summary>
-        /// The colours offered as swatches (the font colour dialog offers the same ones).
+        /// The colours offered as swatches.
         /// </summary>
-        internal static readonly Color[] Palette =
+        private static readonly Color[] Palette =
         {
             Color.White, Color.Silver, Color.Gray, Color.Black, Color.Red, Color.Maroon,
             Color.Yellow, Color.Olive, Color.Lime, Color.Green, Color.Aqua, Color.Teal,

@@ -235,9 +235,9 @@ namespace GarvaRex.EditorDemo
                     }
                 case "title":
                     {
-                        // Only the first character is raised and the rest is left as it is, so
-                        // "hELLO" becomes "HELLO" and an empty word stays empty.
-                        text = text.Length > 0 ? text[0].ToString().ToUpper() + text.Substring(1) : text;
+                        // The first character is raised and the rest lowered, so "hELLO" becomes
+                        // "Hello" and an empty word stays empty.
+                        text = text.Length > 0 ? text[0].ToString().ToUpper() + text.Substring(1).ToLower() : text;
                         break;
                     }
             }
@@ -360,10 +360,6 @@ namespace GarvaRex.EditorDemo
 
         private void ApplyLineStyle()
         {
-            // Handlers are added every time the dialog is shown. The dialog object is kept between
-            // clicks, so a reused dialog gets its handlers added again on each click.
-            LineHighLightStyleDialog.SelecLineStyle += new EventHandler(LineHighLightStyleDialog_SelecLineStyle);
-            LineHighLightStyleDialog.FormClosing += new FormClosingEventHandler(LineHighLightStyleDialog_FormClosing);
             LineHighLightStyleDialog.Show(this);
         }
 
@@ -398,6 +394,9 @@ namespace GarvaRex.EditorDemo
             if (LineHighLightStyleDialog == null)
             {
                 LineHighLightStyleDialog = new GarvaRex.EditorDemo.Dialogs.LineHighLightStyle();
+                // Handlers are added once, where the dialog is made; a reused dialog keeps them.
+                LineHighLightStyleDialog.SelecLineStyle += new EventHandler(LineHighLightStyleDialog_SelecLineStyle);
+                LineHighLightStyleDialog.FormClosing += new FormClosingEventHandler(LineHighLightStyleDialog_FormClosing);
             }
             ApplyLineStyle();
 
@@ -562,9 +561,7 @@ namespace GarvaRex.EditorDemo
             // opened from menu, without a file set
             if (notsavedAs == false)
             {
-                // The filter text names .htm but the pattern matches *.txt, so the first filter
-                // lists only .txt files.
-                saveFileDialog1.Filter = "Text Files (.htm)|*.txt|All Files (*.*)|*.*";
+                saveFileDialog1.Filter = "Text Files (.htm)|*.htm|All Files (*.*)|*.*";
                 if (this.saveFileDialog1.ShowDialog(this) == DialogResult.OK)
                 {
                     path = saveFileDialog1.FileName;
@@ -579,7 +576,7 @@ namespace GarvaRex.EditorDemo
 
         private void cmdbuttonOpen_Click(object sender, EventArgs e)
         {
-            openFileDialog1.Filter = "Text Files (.htm)|*.txt|All Files (*.*)|*.*";
+            openFileDialog1.Filter = "Text Files (.htm)|*.htm|All Files (*.*)|*.*";
             if (this.openFileDialog1.ShowDialog(this) == DialogResult.OK)
             {
                 string filename = openFileDialog1.FileName;
@@ -740,16 +737,14 @@ namespace GarvaRex.EditorDemo
             if (ColorSelectorDialog == null)
             {
                 ColorSelectorDialog = new GarvaRex.EditorDemo.Dialogs.ColorSelector();
+                ColorSelectorDialog.SelectColor += new EventHandler(ColorSelectorDialog_SelectColor);
+                ColorSelectorDialog.FormClosed += new FormClosedEventHandler(ColorSelectorDialog_FormClosed);
             }
             ApplyColor();
         }
 
         private void ApplyColor()
         {
-            // The handler is added each time the dialog is shown, but the dialog is rebuilt after
-            // every close, so each one gets a single handler.
-            ColorSelectorDialog.SelectColor += new EventHandler(ColorSelectorDialog_SelectColor);
-            ColorSelectorDialog.FormClosed += new FormClosedEventHandler(ColorSelectorDialog_FormClosed);
             ColorSelectorDialog.Show(this);
         }
 
@@ -767,8 +762,6 @@ namespace GarvaRex.EditorDemo
 
         private void ApplyFont()
         {
-            FontPickerDialog.SelectFont += new EventHandler(FontPickerDialog_SelectFont);
-            FontPickerDialog.FormClosed += new FormClosedEventHandler(FontPickerDialog_FormClosed);
             FontPickerDialog.Show(this);
         }
 
@@ -787,6 +780,8 @@ namespace GarvaRex.EditorDemo
             if (FontPickerDialog == null)
             {
                 FontPickerDialog = new GarvaRex.EditorDemo.Dialogs.FontPicker();
+                FontPickerDialog.SelectFont += new EventHandler(FontPickerDialog_SelectFont);
+                FontPickerDialog.FormClosed += new FormClosedEventHandler(FontPickerDialog_FormClosed);
             }
             ApplyFont();
 
@@ -794,8 +789,6 @@ namespace GarvaRex.EditorDemo
 
         private void ApplyForeColor()
         {
-            ForeColorDialog.SelecFontColor += new EventHandler(ForeColorDialog_SelecFontColor);
-            ForeColorDialog.FormClosing += new FormClosingEventHandler(ForeColorDialog_FormClosing);
             ForeColorDialog.Show(this);
         }
 
@@ -814,6 +807,8 @@ namespace GarvaRex.EditorDemo
             if (ForeColorDialog == null)
             {
                 ForeColorDialog = new GarvaRex.EditorDemo.Dialogs.ColorPicker();
+                ForeColorDialog.SelecFontColor += new EventHandler(ForeColorDialog_SelecFontColor);
+                ForeColorDialog.FormClosing += new FormClosingEventHandler(ForeColorDialog_FormClosing);
             }
             ApplyForeColor();            
         }
@@ -827,9 +822,8 @@ namespace GarvaRex.EditorDemo
 
         private void cmdbuttonScrollbarDown_Click(object sender, EventArgs e)
         {
-            // The button for down passes a negative y and the one for up a positive y, so the
-            // vertical sign is the reverse of the horizontal.
-            EditorDocument.HtmlEditor.Window.ScrollBy(0, -1);
+            // A positive y moves down, as a positive x moves right.
+            EditorDocument.HtmlEditor.Window.ScrollBy(0, 1);
         }
 
         private void cmdbuttonScrollbarLeft_Click(object sender, EventArgs e)
@@ -839,7 +833,7 @@ namespace GarvaRex.EditorDemo
 
         private void cmdbuttonScrollbarUp_Click(object sender, EventArgs e)
         {
-            EditorDocument.HtmlEditor.Window.ScrollBy(0, 1);
+            EditorDocument.HtmlEditor.Window.ScrollBy(0, -1);
         }
 
         #endregion
@@ -884,9 +878,9 @@ namespace GarvaRex.EditorDemo
                 EditorDocument.HtmlEditor.InvokeCommand(EditorDocument.SpellChecker.Commands.RemoveHighLight);
                 EditorDocument.HtmlEditor.InvokeCommand(EditorDocument.SpellChecker.Commands.ClearBuffer);
                 EditorDocument.HtmlEditor.InvokeCommand(EditorDocument.SpellChecker.Commands.StartBackground);
-                // The ignore-digits option is set from the button named for ignoring HTML, and
-                // only when background mode is turned on.
-                this.EditorDocument.SpellChecker.GetSpeller(EditorDocument.HtmlEditor).IgnoreWordsWithDigits = this.cmdtoggleSpellerIgnoreHtml.Checked; 
+                // The ignore-digits option is set from its button, and only when background mode
+                // is turned on.
+                this.EditorDocument.SpellChecker.GetSpeller(EditorDocument.HtmlEditor).IgnoreWordsWithDigits = this.cmdtoggleSpellerIgnoreWordsWithDigits.Checked; 
             }
             else
             {

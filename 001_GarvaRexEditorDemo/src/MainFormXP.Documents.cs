@@ -24,8 +24,8 @@ namespace GarvaRex.EditorDemo
 
         /// <summary>
         /// The document window the commands work on. When there is none (at the start, after New
-        /// has closed it, or after the user closed it) a new one is made and docked, and its table
-        /// designer's events are joined.
+        /// has closed it, or after the user closed it) a new one is made and docked, its table
+        /// designer's events are joined, and the Design Mode button, outline and event windows follow it.
         /// </summary>
         private DocumentWindow EditorDocument
         {
@@ -45,6 +45,16 @@ namespace GarvaRex.EditorDemo
                     window.TableDesigner.TableBecomesInactive += new GarvaRex.Netrix.TableDesigner.TableEventHandler(tableDesigner1_TableBecomesInactive);
                     m_docWindow = window;
                     window.Show(dockPanel, DockState.Document);
+                    // The Design Mode button and the open outline and event windows follow the new editor.
+                    DesignMode.Checked = window.HtmlEditor.DesignModeEnabled;
+                    if (m_outlineWindow != null)
+                    {
+                        m_outlineWindow.SetEditor(window.HtmlEditor);
+                    }
+                    if (m_eventWindow != null)
+                    {
+                        m_eventWindow.SetEditor(window.HtmlEditor);
+                    }
                 }
                 return m_docWindow;
             }

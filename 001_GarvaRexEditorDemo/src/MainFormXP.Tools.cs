@@ -190,12 +190,11 @@ namespace GarvaRex.EditorDemo
         }
 
         /// <summary>
-        /// Turning background checking on sets IgnoreWordsWithDigits from the Ignore Html button after
-        /// the first check; the digits button then shows the speller's setting, and the marks follow it.
+        /// Turning background checking on sets IgnoreWordsWithDigits after the first check; checking
+        /// again makes the marks follow it.
         /// </summary>
         private void cmdbuttonSpellerCommandBackground_ShowOptions(object sender, EventArgs e)
         {
-            cmdtoggleSpellerIgnoreWordsWithDigits.Checked = CurrentSpeller.IgnoreWordsWithDigits;
             CheckSpellingAgain();
         }
 

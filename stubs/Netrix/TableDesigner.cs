@@ -55,66 +55,89 @@ namespace GarvaRex.Netrix.TableDesigner
         internal TableCommands() { }
         public readonly EditorCommand InsertTableRow = Command("InsertTableRow", (c, t) =>
         {
+            Grid grid = new Grid(t);
             HtmlNode row = c.ParentNode;
-            row.ParentNode.InsertAfter(HtmlNode.CreateNode("<tr>" + string.Concat(Enumerable.Repeat("<td></td>", Cells(row).Sum(x => Span(x, "colspan")))) + "</tr>"), row);
+            int r = grid.Row(c);
+            // Cells that reach on past the caret's row grow over the new row; it gets cells for the other columns.
+            List<HtmlNode> through = grid.Cells(r).Where(x => grid.Cell(r + 1, grid.Column(x)) == x).ToList();
+            foreach (HtmlNode x in through) SetSpan(x, "rowspan", Span(x, "rowspan") + 1);
+            row.ParentNode.InsertAfter(HtmlNode.CreateNode("<tr>" + string.Concat(Enumerable.Repeat("<td></td>", grid.Width - through.Sum(x => Span(x, "colspan")))) + "</tr>"), row);
             row.ParentNode.InsertAfter(row.OwnerDocument.CreateTextNode("\n"), row);
         });
         public readonly EditorCommand InsertTableColumn = Command("InsertTableColumn", (c, t) =>
         {
-            int column = Cells(c.ParentNode).IndexOf(c);
-            foreach (HtmlNode row in Rows(t))
-            {
-                List<HtmlNode> cells = Cells(row);
-                if (column < cells.Count) row.InsertAfter(NewCell(), cells[column]); else row.AppendChild(NewCell());
-            }
+            Grid grid = new Grid(t);
+            int last = grid.Column(c) + Span(c, "colspan") - 1;
+            // A cell that reaches across the new column's place grows over it; every other row gets a new cell there.
+            List<HtmlNode> across = grid.Rows.Select((r, i) => grid.Cell(i, last)).Where(x => x != null && x == grid.Cell(grid.Row(x), last + 1)).Distinct().ToList();
+            foreach (HtmlNode x in across) SetSpan(x, "colspan", Span(x, "colspan") + 1);
+            for (int i = 0; i < grid.Rows.Count; i++) if (!across.Contains(grid.Cell(i, last))) grid.Insert(NewCell(), i, last);
         });
         public readonly EditorCommand DeleteTableRow = Command("DeleteTableRow", (c, t) =>
         {
-            HtmlNode gap = c.ParentNode.PreviousSibling;
+            Grid grid = new Grid(t);
+            HtmlNode row = c.ParentNode;
+            int r = grid.Row(c);
+            // Cells from rows above lose the row; cells of this row that reach further move down to the next row.
+            foreach (HtmlNode x in grid.Cells(r).Where(x => grid.Row(x) < r || grid.Cell(r + 1, grid.Column(x)) == x).ToList())
+            {
+                SetSpan(x, "rowspan", Span(x, "rowspan") - 1);
+                if (x.ParentNode == row) { int column = grid.Column(x); x.Remove(); grid.Insert(x, r + 1, column - 1); }
+            }
+            HtmlNode gap = row.PreviousSibling;
             if (gap != null && gap.NodeType == HtmlNodeType.Text && gap.InnerHtml.Trim() == "") gap.Remove();
-            c.ParentNode.Remove();
+            row.Remove();
         });
         public readonly EditorCommand DeleteTableColumn = Command("DeleteTableColumn", (c, t) =>
         {
-            int column = Cells(c.ParentNode).IndexOf(c);
-            foreach (HtmlNode row in Rows(t)) { List<HtmlNode> cells = Cells(row); if (column < cells.Count) cells[column].Remove(); }
+            Grid grid = new Grid(t);
+            int first = grid.Column(c), count = Span(c, "colspan");
+            // Every cell over the caret cell's columns loses them; one that has no other column goes.
+            foreach (HtmlNode x in grid.Rows.SelectMany((r, i) => Enumerable.Range(first, count).Select(j => grid.Cell(i, j))).Where(x => x != null).Distinct().ToList())
+            {
+                int column = grid.Column(x), span = Span(x, "colspan");
+                int kept = span - (Math.Min(column + span, first + count) - Math.Max(column, first));
+                if (kept > 0) SetSpan(x, "colspan", kept); else x.Remove();
+            }
         });
-        public readonly EditorCommand MergeRight = Command("MergeRight", (c, t) => Merge(c, Neighbour(c, 1), "colspan"));
-        public readonly EditorCommand MergeLeft = Command("MergeLeft", (c, t) => Merge(Neighbour(c, -1), c, "colspan"));
-        public readonly EditorCommand MergeDown = Command("MergeDown", (c, t) => Merge(c, Below(t, c, Span(c, "rowspan")), "rowspan"));
-        public readonly EditorCommand MergeUp = Command("MergeUp", (c, t) => Merge(Below(t, c, -1), c, "rowspan"));
+        public readonly EditorCommand MergeRight = Command("MergeRight", (c, t) => { Grid g = new Grid(t); Merge(c, g.Cell(g.Row(c), g.Column(c) + Span(c, "colspan")), "colspan", g); });
+        public readonly EditorCommand MergeLeft = Command("MergeLeft", (c, t) => { Grid g = new Grid(t); Merge(g.Cell(g.Row(c), g.Column(c) - 1), c, "colspan", g); });
+        public readonly EditorCommand MergeDown = Command("MergeDown", (c, t) => { Grid g = new Grid(t); Merge(c, g.Cell(g.Row(c) + Span(c, "rowspan"), g.Column(c)), "rowspan", g); });
+        public readonly EditorCommand MergeUp = Command("MergeUp", (c, t) => { Grid g = new Grid(t); Merge(g.Cell(g.Row(c) - 1, g.Column(c)), c, "rowspan", g); });
         /// <summary>Merges the cells of the caret's row that the selection touches into the first of them.</summary>
         public readonly EditorCommand MergeCells = new EditorCommand("MergeCells", editor => Edit(editor, (c, t) =>
         {
             int end = editor.SelStart + editor.SelLength;
-            foreach (HtmlNode next in Cells(c.ParentNode).Where(x => x.OuterStartIndex > c.OuterStartIndex && x.OuterStartIndex < end).ToList()) Merge(c, next, "colspan");
+            foreach (HtmlNode next in Cells(c.ParentNode).Where(x => x.OuterStartIndex > c.OuterStartIndex && x.OuterStartIndex < end).ToList()) Merge(c, next, "colspan", new Grid(t));
         }));
         /// <summary>Splits the cell into a left and a right cell.</summary>
         public readonly EditorCommand SplitVertical = Command("SplitVertical", (c, t) =>
         {
-            int span = Span(c, "colspan"), column = Cells(c.ParentNode).IndexOf(c);
+            Grid grid = new Grid(t);
+            int span = Span(c, "colspan"), column = grid.Column(c);
             if (span == 1)
-                foreach (HtmlNode row in Rows(t).Where(r => r != c.ParentNode)) { List<HtmlNode> cells = Cells(row); if (column < cells.Count) SetSpan(cells[column], "colspan", Span(cells[column], "colspan") + 1); }
+                foreach (HtmlNode x in grid.Rows.Select((r, i) => grid.Cell(i, column)).Where(x => x != null && x != c).Distinct().ToList()) SetSpan(x, "colspan", Span(x, "colspan") + 1);
             else SetSpan(c, "colspan", span - 1);
-            c.ParentNode.InsertAfter(NewCell(), c);
+            HtmlNode cell = NewCell();
+            SetSpan(cell, "rowspan", Span(c, "rowspan"));
+            c.ParentNode.InsertAfter(cell, c);
         });
         /// <summary>Splits the cell into an upper and a lower cell.</summary>
         public readonly EditorCommand SplitHorizontal = Command("SplitHorizontal", (c, t) =>
         {
-            int span = Span(c, "rowspan"), column = Cells(c.ParentNode).IndexOf(c);
-            HtmlNode row = c.ParentNode;
+            Grid grid = new Grid(t);
+            int span = Span(c, "rowspan"), r = grid.Row(c), column = grid.Column(c);
+            HtmlNode row = c.ParentNode, cell = NewCell();
+            SetSpan(cell, "colspan", Span(c, "colspan"));
             if (span == 1)
             {
-                foreach (HtmlNode other in Cells(row).Where(x => x != c)) SetSpan(other, "rowspan", Span(other, "rowspan") + 1);
-                row.ParentNode.InsertAfter(HtmlNode.CreateNode("<tr><td></td></tr>"), row);
+                foreach (HtmlNode other in grid.Cells(r).Where(x => x != c)) SetSpan(other, "rowspan", Span(other, "rowspan") + 1);
+                row.ParentNode.InsertAfter(HtmlNode.CreateNode("<tr></tr>"), row).AppendChild(cell);
                 row.ParentNode.InsertAfter(row.OwnerDocument.CreateTextNode("\n"), row);
                 return;
             }
             SetSpan(c, "rowspan", span - 1);
-            List<HtmlNode> rows = Rows(t);
-            HtmlNode target = rows[Math.Min(rows.IndexOf(row) + span - 1, rows.Count - 1)];
-            List<HtmlNode> cells = Cells(target);
-            if (column < cells.Count) target.InsertBefore(NewCell(), cells[column]); else target.AppendChild(NewCell());
+            grid.Insert(cell, Math.Min(r + span - 1, grid.Rows.Count - 1), column - 1);
         });
 
         static EditorCommand Command(string name, Action<HtmlNode, HtmlNode> change)
@@ -146,30 +169,60 @@ namespace GarvaRex.Netrix.TableDesigner
             if (value > 1) cell.SetAttributeValue(name, value.ToString()); else cell.Attributes.Remove(name);
         }
 
-        static HtmlNode Neighbour(HtmlNode cell, int step)
+        /// <summary>
+        /// Joins the second cell into the first (spans added, contents joined) when the two together
+        /// make a rectangle: side by side with the same rows, or one above the other with the same columns.
+        /// </summary>
+        static void Merge(HtmlNode into, HtmlNode other, string span, Grid grid)
         {
-            List<HtmlNode> cells = Cells(cell.ParentNode);
-            int at = cells.IndexOf(cell) + step;
-            return at >= 0 && at < cells.Count ? cells[at] : null;
-        }
-
-        /// <summary>The cell in the same column, rows rows down (negative: up).</summary>
-        static HtmlNode Below(HtmlNode table, HtmlNode cell, int rows)
-        {
-            List<HtmlNode> all = Rows(table);
-            int at = all.IndexOf(cell.ParentNode) + rows, column = Cells(cell.ParentNode).IndexOf(cell);
-            if (at < 0 || at >= all.Count) return null;
-            List<HtmlNode> cells = Cells(all[at]);
-            return column < cells.Count ? cells[column] : null;
-        }
-
-        /// <summary>Joins the second cell into the first (spans added, contents joined).</summary>
-        static void Merge(HtmlNode into, HtmlNode other, string span)
-        {
-            if (into == null || other == null) return;
+            string across = span == "colspan" ? "rowspan" : "colspan";
+            if (into == null || other == null || into == other || Span(into, across) != Span(other, across)) return;
+            if (span == "colspan" ? grid.Row(into) != grid.Row(other) : grid.Column(into) != grid.Column(other)) return;
             SetSpan(into, span, Span(into, span) + Span(other, span));
             into.InnerHtml = into.InnerHtml + other.InnerHtml;
             other.Remove();
+        }
+    }
+
+    /// <summary>The table's grid: the cell that covers each row and column, as its colspan and rowspan place it.</summary>
+    class Grid
+    {
+        public readonly List<HtmlNode> Rows;
+        readonly List<List<HtmlNode>> at = new List<List<HtmlNode>>();
+
+        public Grid(HtmlNode table)
+        {
+            Rows = table.Descendants("tr").Where(r => r.Ancestors("table").First() == table).ToList();
+            foreach (HtmlNode row in Rows) at.Add(new List<HtmlNode>());
+            for (int r = 0; r < Rows.Count; r++)
+            {
+                int column = 0;
+                foreach (HtmlNode cell in Rows[r].ChildNodes.Where(n => n.Name == "td" || n.Name == "th"))
+                {
+                    while (Cell(r, column) != null) column++;
+                    for (int i = r; i < Math.Min(r + Math.Max(1, cell.GetAttributeValue("rowspan", 1)), Rows.Count); i++)
+                        for (int j = column; j < column + Math.Max(1, cell.GetAttributeValue("colspan", 1)); j++)
+                        {
+                            while (at[i].Count <= j) at[i].Add(null);
+                            at[i][j] = cell;
+                        }
+                }
+            }
+        }
+
+        public int Width { get { return at.Count == 0 ? 0 : at.Max(r => r.Count); } }
+        public HtmlNode Cell(int row, int column) { return row >= 0 && row < at.Count && column >= 0 && column < at[row].Count ? at[row][column] : null; }
+        /// <summary>The cells that cover the row, left to right.</summary>
+        public List<HtmlNode> Cells(int row) { return at[row].Where(x => x != null).Distinct().ToList(); }
+        public int Row(HtmlNode cell) { return Rows.IndexOf(cell.ParentNode); }
+        /// <summary>The first column the cell covers.</summary>
+        public int Column(HtmlNode cell) { return at[Row(cell)].IndexOf(cell); }
+
+        /// <summary>Puts a cell into the row's own cells, after those that begin at or left of the column.</summary>
+        public void Insert(HtmlNode cell, int row, int column)
+        {
+            HtmlNode next = Rows[row].ChildNodes.FirstOrDefault(n => (n.Name == "td" || n.Name == "th") && at[row].IndexOf(n) > column);
+            if (next != null) Rows[row].InsertBefore(cell, next); else Rows[row].AppendChild(cell);
         }
     }
 }

@@ -284,11 +284,11 @@ namespace GarvaRex.Tests
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 TextBoxBase box = FormTestHelper.Controls(editor).OfType<TextBoxBase>().Single();
                 FormTestHelper.ClickItem(form, "DesignMode");
-                Assert.True(editor.DesignModeEnabled);
-                Assert.False(box.ReadOnly);
-                FormTestHelper.ClickItem(form, "DesignMode");
                 Assert.False(editor.DesignModeEnabled);
                 Assert.True(box.ReadOnly);
+                FormTestHelper.ClickItem(form, "DesignMode");
+                Assert.True(editor.DesignModeEnabled);
+                Assert.False(box.ReadOnly);
             });
         }
 
@@ -508,6 +508,40 @@ namespace GarvaRex.Tests
                     FormTestHelper.Select(editor, at, test[0] == "Merge Cells" ? 13 : 0);
                     FormTestHelper.ClickItem(form, test[0]);
                     Assert.Equal(test[0] + ": " + test[2], test[0] + ": " + Shape(editor));
+                }
+            });
+        }
+
+        [Fact]
+        public void TableCommandsWorkOnGridPositionsInATableWithMergedCells()
+        {
+            FormTestHelper.WithMainForm(form =>
+            {
+                HtmlEditor editor = FormTestHelper.Editor(form);
+                FormTestHelper.SelectTab(form, "Insert");
+                // Each case: command:cell steps on a 3x3 table (rows a, b, c; columns 1, 2, 3), then the shape.
+                string[][] cases =
+                {
+                    new[] { "Merge Down:a1", "Merge Up:b2", "a1b1^2,a2b2^2,a3|b3|c1,c2,c3" },
+                    new[] { "Merge Right:a1", "Merge Up:b3", "a1a2-2,a3b3^2|b1,b2|c1,c2,c3" },
+                    new[] { "Merge Right:a1", "Delete Column:b3", "a1a2-2|b1,b2|c1,c2" },
+                    new[] { "Merge Down:a2", "Merge Left:b3", "a1,a2b2^2,a3|b1,b3|c1,c2,c3" },
+                    new[] { "Merge Down:a1", "Insert Row:b1", "a1b1^3,a2,a3|_,_|b2,b3|c1,c2,c3" },
+                    new[] { "Merge Down:a1", "Add Column:b3", "a1b1^2,a2,a3,_|b2,b3,_|c1,c2,c3,_" },
+                    new[] { "Merge Down:a1", "Delete Row:a2", "a1b1,b2,b3|c1,c2,c3" },
+                    new[] { "Merge Down:a1", "Split Cell Vertically:b2", "a1b1^2,a2-2,a3|b2,_,b3|c1,c2-2,c3" },
+                };
+                foreach (string[] test in cases)
+                {
+                    FormTestHelper.Select(editor, 0, editor.GetHtmlSource().Length);
+                    FormTestHelper.Type(editor, "<table>\n<tr><td>a1</td><td>a2</td><td>a3</td></tr>\n<tr><td>b1</td><td>b2</td><td>b3</td></tr>\n<tr><td>c1</td><td>c2</td><td>c3</td></tr>\n</table>");
+                    string steps = string.Join(", ", test.Take(test.Length - 1));
+                    foreach (string[] step in test.Take(test.Length - 1).Select(x => x.Split(':')))
+                    {
+                        FormTestHelper.Select(editor, editor.GetHtmlSource().IndexOf(step[1] + "<"), 0);
+                        FormTestHelper.ClickItem(form, step[0]);
+                    }
+                    Assert.Equal(steps + ": " + test[test.Length - 1], steps + ": " + Shape(editor));
                 }
             });
         }

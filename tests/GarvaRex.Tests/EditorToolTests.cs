@@ -65,7 +65,7 @@ namespace GarvaRex.Tests
                 {
                     FormTestHelper.ClickItem(form, arrow);
                 }
-                Assert.Equal(new Point(1, 1), editor.Window.ScrollOffset);
+                Assert.Equal(new Point(1, -1), editor.Window.ScrollOffset);
             });
         }
 
@@ -259,6 +259,20 @@ namespace GarvaRex.Tests
         }
 
         [Fact]
+        public void TitleCaseLowersTheRestOfTheWord()
+        {
+            FormTestHelper.WithMainForm(form =>
+            {
+                HtmlEditor editor = FormTestHelper.Editor(form);
+                FormTestHelper.Type(editor, "hello wORLD again");
+                FormTestHelper.SelectTab(form, "Text");
+                FormTestHelper.Select(editor, 7, 0);
+                FormTestHelper.ClickItem(form, "Word Title Case");
+                Assert.Equal("hello World again", editor.InnerHtml);
+            });
+        }
+
+        [Fact]
         public void HighlightMarksEveryOccurrenceInTheChosenStyleAndRemoveTakesAllMarksAway()
         {
             FormTestHelper.WithMainForm(form =>
@@ -383,10 +397,10 @@ namespace GarvaRex.Tests
                 FormTestHelper.SelectTab(form, "Spell Checker");
 
                 FormTestHelper.ClickItem(form, "Background Checking");
-                Assert.True(Item(form, "Ignore Words with Digits").Checked);
-                Assert.Equal(new[] { 5 }, Underlined(box));
-                FormTestHelper.ClickItem(form, "Ignore Words with Digits");
+                Assert.False(Item(form, "Ignore Words with Digits").Checked);
                 Assert.Equal(new[] { 5, 10, 16 }, Underlined(box));
+                FormTestHelper.ClickItem(form, "Ignore Words with Digits");
+                Assert.Equal(new[] { 5 }, Underlined(box));
             });
         }
 

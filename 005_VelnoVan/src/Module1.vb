@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The program's shared state: the current account (set and read through clsSetEmailAccount),
-''' the mail arrays that a folder list or a receive fills, the one outgoing MailMessage and the
+''' the mail arrays that a folder list or a receive fills, the outgoing MailMessage and the
 ''' one preview pane that the main window shows.
 ''' </summary>
 Module Module1
@@ -34,7 +34,7 @@ Module Module1
     Public G_ArrmsgBody() As String
     Public G_ArrUser() As String
 
-    ' The message that fn_SendMail fills and sends.
+    ' The message that fn_SendMail makes anew, fills and sends.
     Public mail As New System.Web.Mail.MailMessage
 
     ' The preview pane of the main window.

@@ -19,6 +19,7 @@ Public Class NewAccounts
                 If clsWriteXml.fnWriteCurrentAccount(Me.txtEmail.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text, Me.txtEmail.Text) = True Then
                     MsgBox("Newly Created Current Account is Activated")
                 End If
+                outLookExpress.lblAccountOpen.Text = clsFunction.fnSelectAccountDetail()
                 ' The form is hidden rather than closed, so the same instance is shown again;
                 ' clearing here makes the next add start from empty fields.
                 proClear()

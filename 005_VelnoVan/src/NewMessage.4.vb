@@ -12,11 +12,10 @@ Partial Public Class NewMessage
         OpenFileDialog1.DefaultExt = " *.txt"
         ' A cancelled dialog leaves the body unchanged.
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' ReadLine drops the line breaks, so lines "ab" and "cd" join as "abcd" with no
-            ' separator between them.
+            ' ReadLine drops the line breaks, so each line gets one back after it.
             Dim mystr As New StreamReader(OpenFileDialog1.FileName)
             Do While (Not mystr.EndOfStream)
-                strAll = strAll & mystr.ReadLine
+                strAll = strAll & mystr.ReadLine & vbCrLf
             Loop
             mystr.Close()
             ' The text replaces the whole body rather than being inserted at the caret, and any

@@ -163,12 +163,12 @@ Public Class clsRetriveMail
                     While (Mid(stIn, 1, 1) <> ".")
                         Console.WriteLine(stIn + "+In Write+")
                         ' From the first Content-Type line on, every remaining line is joined with
-                        ' no separator and stored as one value. stIn is already on the terminator,
-                        ' so the outer loop is left.
+                        ' a line feed after it and stored as one value. stIn is already on the
+                        ' terminator, so the outer loop is left.
                         If (Mid(Trim(stIn), 1, 13) = "Content-Type:") Then
                             msgData = ""
                             While (Mid(stIn, 1, 1) <> ".")
-                                msgData = msgData + stIn
+                                msgData = msgData + stIn + vbLf
                                 stIn = sr.ReadLine()
                             End While
                             Console.WriteLine(msgData)

@@ -28,10 +28,17 @@ Public Class ReceiveProgress
     ' closed it already).
     Private Sub proReceiveComplete()
         Try
-            Me.BeginInvoke(New MethodInvoker(AddressOf Close))
+            Me.BeginInvoke(New MethodInvoker(AddressOf proClose))
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
+    End Sub
+
+    ' A message box that is up leaves the window disabled, and a disabled window ignores Close:
+    ' it is enabled first, so it closes whatever else is open.
+    Private Sub proClose()
+        Me.Enabled = True
+        Close()
     End Sub
 
 End Class

@@ -20,6 +20,8 @@ Public Class clsFunction
             Else
                 If Trim(mail_To) <> "" Then
 
+                    ' Each mail starts from a fresh message, so no earlier attachments go with it.
+                    mail = New Web.Mail.MailMessage
                     With mail
 
                         .From = G_EmailAddress

@@ -45,7 +45,7 @@ Public Class outLookExpress
             lvwMailDetail.Items.Clear()
 
             If eNodeName = "ndInbox" Then
-                objDislpayLayOut.lblFrom1.Text = "To :"
+                objDislpayLayOut.lblFrom1.Text = "From :"
                 lvwMailDetail.Columns.Item(1).Text = "From"
                 objDislpayLayOut.lblReceiveDate.Text = "Received Date :"
 
@@ -80,7 +80,7 @@ Public Class outLookExpress
                 vCountMail = clsFunction.fnCountMail("Date", "Sent", 0)
 
             ElseIf eNodeName = "ndInboxDel" Then
-                objDislpayLayOut.lblFrom1.Text = "To :"
+                objDislpayLayOut.lblFrom1.Text = "From :"
                 lvwMailDetail.Columns.Item(1).Text = "From"
                 objDislpayLayOut.lblReceiveDate.Text = "Received Date :"
 

@@ -102,14 +102,20 @@ namespace GarvaRex.Netrix
         public bool Border3d { get { return border3d; } set { border3d = value; box.BorderStyle = value ? BorderStyle.Fixed3D : BorderStyle.FixedSingle; } }
 
         // ---- document ----
-        /// <summary>The body's inner HTML, or the whole text when there is no body tag.</summary>
+        /// <summary>
+        /// The body's inner HTML, or the whole text when there is no body tag. A whole document
+        /// (with an html or body tag) given to it replaces the whole text.
+        /// </summary>
         public string InnerHtml
         {
             get { HtmlNode body = Body(ParseDocument()); return body == null ? box.Text : Inner(body); }
             set
             {
                 HtmlNode body = Body(ParseDocument());
-                Place place = body == null ? new Place { InnerEnd = box.Text.Length } : PlaceOf(body);
+                HtmlDocument given = new HtmlDocument();
+                given.LoadHtml(value ?? "");
+                bool whole = given.DocumentNode.Descendants().Any(n => n.Name == "html" || n.Name == "body");
+                Place place = body == null || whole ? new Place { InnerEnd = box.Text.Length } : PlaceOf(body);
                 Replace(place.InnerStart, place.InnerEnd - place.InnerStart, value);
             }
         }

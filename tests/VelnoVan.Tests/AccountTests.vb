@@ -47,6 +47,9 @@ Public Class AccountTests
 
     <Fact>
     Public Sub NewAccountIsStoredUnderItsAddressAndMadeCurrent()
+        ' The main window's label and the current account hold something else before.
+        G_EmailAddress = Nothing
+        ui.Run(Sub() VelnoVan.My.MyProject.Forms.outLookExpress.lblAccountOpen.Text = "")
         proNewAccount(Sub(dlg)
             proFill(DirectCast(dlg, NewAccounts), "work@example.org")
             Dialogs.Press("BTN_OK")(dlg)
@@ -56,6 +59,9 @@ Public Class AccountTests
         Assert.Equal("tester", account("USER").InnerText)
         Assert.Equal("1110", account("POP_PORT").InnerText)
         Assert.NotNull(account("MailBox"))
+        ' The label and the current account follow at once.
+        Assert.Equal("work@example.org", ui.Run(Function() VelnoVan.My.MyProject.Forms.outLookExpress.lblAccountOpen.Text))
+        Assert.Equal("work@example.org", G_EmailAddress)
         ' The current account is written under the key the account is stored under.
         Dim current As New XmlDocument
         current.Load(Path.Combine(Application.StartupPath, "CurrentAccount.xml"))

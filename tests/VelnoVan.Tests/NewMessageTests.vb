@@ -205,7 +205,7 @@ Public Class NewMessageTests
 
         Assert.Equal("two", r.Item1)
         Assert.Equal("one <img src=" & picture & ">", r.Item2)
-        Assert.Equal("<b>line one</b> line two", r.Item3)
+        Assert.Equal("<b>line one</b>" & vbLf & " line two" & vbLf, r.Item3)
     End Sub
 
     <Fact>

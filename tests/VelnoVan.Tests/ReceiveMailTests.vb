@@ -59,6 +59,19 @@ Public Class ReceiveMailTests
     End Sub
 
     <Fact>
+    Public Sub ReceivedBodyKeepsItsLineBreaks()
+        Using servers As New MailServers(True)
+            proNewAccount(servers.Pop3Port)
+            servers.proDeliver("new/1.lines", "Message-Id: <lines@example.org>" & vbCrLf & "Subject: Lines" & vbCrLf & _
+                "Content-Type: text/html" & vbCrLf & vbCrLf & "<html><body>line one" & vbCrLf & "and line two</body></html>" & vbCrLf)
+            ReceiveProgress.proReceive()
+
+            Dim mail As XmlNode = Assert.Single(fnStoredMails().Cast(Of XmlNode)())
+            Assert.Equal("<html><body>line one" & vbLf & "and line two</body></html>", mail("msgBody").InnerText)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub HeaderLinesFillTheMessageSlotCaseSensitively()
         proRedimArray(1)
         Dim receiver As New clsRetriveMail

@@ -100,6 +100,34 @@ Public Class SendMailTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EachSendCarriesOnlyItsOwnAttachments()
+        Dim attachment As String = Path.Combine(Application.StartupPath, "send-test.txt")
+        File.WriteAllText(attachment, "attached words")
+        Using servers As New MailServers(False)
+            proNewAccount(1)
+            ui.Run(Sub()
+                       Dim frm As New outLookExpress
+                       frm.Show()
+                       For Each attached As String In {attachment & ",", ""}
+                           frm.StripDpDownButtonCreateMail.PerformClick()
+                           Dim msg As NewMessage = Application.OpenForms.OfType(Of NewMessage)().Last(Function(m) m.Visible)
+                           proCompose(msg, If(attached = "", "Second", "First"))
+                           msg.AttachFileName = attached
+                           Answer(Press("OK"))
+                           msg.CloseToolStripMenuItem1.PerformClick()
+                           Done()
+                       Next
+                       frm.Hide()
+                   End Sub)
+
+            Dim delivered As String() = servers.fnDelivered()
+            Assert.Equal(2, delivered.Length)
+            Assert.Contains("filename=""send-test.txt""", delivered.Single(Function(m) m.Contains("Subject: First")))
+            Assert.DoesNotContain("filename=", delivered.Single(Function(m) m.Contains("Subject: Second")))
+        End Using
+    End Sub
+
     Private Shared Sub proCompose(ByVal msg As NewMessage, ByVal Subject As String)
         msg.txtSendTo.Text = Address
         msg.txtSendSubject.Text = Subject

@@ -564,9 +564,15 @@ namespace GarvaRex.Tests
             FormTestHelper.DoEvents();
         }
 
-        /// <summary>Fills the file name of the next open or save dialog, clicks its Open or Save button, then runs after.</summary>
+        /// <summary>
+        /// Fills the file name of the next open or save dialog, clicks its Open or Save button, then runs after.
+        /// The dialog starts in the file's folder: Mono's dialogs start in the folder their config keeps,
+        /// and one that is gone (or the desktop, when there is none) first shows a message that waits for an answer.
+        /// </summary>
         private static void ChooseFile(string path, Action after)
         {
+            typeof(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue", BindingFlags.Static | BindingFlags.Public)
+                .Invoke(null, new object[] { "FileDialog", "LastFolder", Path.GetDirectoryName(path) });
             FormTestHelper.WhenShown(f => f.GetType().Name == "DialogForm", f =>
             {
                 FormTestHelper.Controls(f).OfType<ComboBox>().Single(c => c.GetType() == typeof(ComboBox) && c.DropDownStyle == ComboBoxStyle.DropDown).Text = path;

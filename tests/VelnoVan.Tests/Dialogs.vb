@@ -50,8 +50,12 @@ Public Module Dialogs
         Return Sub(dlg) Find(Of Button)(dlg, button).PerformClick()
     End Function
 
-    ' Types the path into a file dialog's name box and presses Open or Save.
+    ' Types the path into a file dialog's name box and presses Open or Save. The dialog starts in the
+    ' file's folder: Mono's dialogs start in the folder their config keeps, and one that is gone (or
+    ' the desktop, when there is none) first shows a message that waits for an answer.
     Public Function PickFile(ByVal path As String) As Action(Of Form)
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public) _
+            .Invoke(Nothing, New Object() {"FileDialog", "LastFolder", IO.Path.GetDirectoryName(path)})
         Return Sub(dlg)
             dlg.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
             dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()

@@ -1,4 +1,3 @@
-using System;
 using WeifenLuo.WinFormsUI.Docking;
 using GarvaRex.Netrix;
 using GarvaRex.Netrix.PlugIns.HelpLine;

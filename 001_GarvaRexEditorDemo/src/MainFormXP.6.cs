@@ -526,7 +526,6 @@ namespace GarvaRex.EditorDemo
             if (PropertiesDialog == null)
             {
                 PropertiesDialog = new GarvaRex.EditorDemo.Dialogs.Properties();
-                PropertiesDialog.SetEditor(EditorDocument.HtmlEditor);
             }
             // New replaces the document window, so the dialog is given the current editor each time.
             PropertiesDialog.SetEditor(EditorDocument.HtmlEditor);

@@ -60,11 +60,11 @@ namespace GarvaRex.EditorDemo
             source.WordWrap = false;
             source.ScrollBars = ScrollBars.Both;
             source.Font = new Font(FontFamily.GenericMonospace, 9F);
-            source.Text = editor.GetHtmlSource().Replace("\n", Environment.NewLine);
             EventHandler follow = delegate(object o, EventArgs ea)
             {
                 source.Text = editor.GetHtmlSource().Replace("\n", Environment.NewLine);
             };
+            follow(null, EventArgs.Empty);
             // The source view goes with its document (New closes the document window).
             EventHandler gone = delegate(object o, EventArgs ea)
             {

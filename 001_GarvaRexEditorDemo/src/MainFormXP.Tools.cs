@@ -17,19 +17,7 @@ namespace GarvaRex.EditorDemo
 
         private void cmdbuttonHelpText_Click(object sender, EventArgs e)
         {
-            // Reuse currently opened document content and replace with new text
-            EditorDocument.HtmlEditor.DesignModeEnabled = true;
-            WaitForReady(true);
-
-            StreamReader reader;
-            using (Stream stream = GetType().Assembly.GetManifestResourceStream("GarvaRex.EditorDemo.Resources.Html.Text.htm"))
-            {
-                reader = new StreamReader(stream);
-                string fileText = reader.ReadToEnd();
-                EditorDocument.HtmlEditor.LoadHtml(fileText);
-                reader.Dispose();
-            }
-            EditorDocument.HtmlEditor.DesignModeEnabled = true;
+            LoadHelpPage("Text.htm");
         }
 
         private void cmdIMG_Click(object sender, EventArgs e)
@@ -179,7 +167,7 @@ namespace GarvaRex.EditorDemo
 
         /// <summary>
         /// While background checking is on, the document is checked again at once, so the marks
-        /// follow a changed option, style or language.
+        /// follow a changed style or colour (the checker itself follows its options).
         /// </summary>
         private void CheckSpellingAgain()
         {
@@ -189,25 +177,14 @@ namespace GarvaRex.EditorDemo
             }
         }
 
-        /// <summary>
-        /// Turning background checking on sets IgnoreWordsWithDigits after the first check; checking
-        /// again makes the marks follow it.
-        /// </summary>
-        private void cmdbuttonSpellerCommandBackground_ShowOptions(object sender, EventArgs e)
-        {
-            CheckSpellingAgain();
-        }
-
         private void cmdtoggleSpellerIgnoreHtml_Click(object sender, EventArgs e)
         {
             CurrentSpeller.IgnoreHtml = cmdtoggleSpellerIgnoreHtml.Checked;
-            CheckSpellingAgain();
         }
 
         private void cmdtoggleSpellerIgnoreWordsWithDigits_Click(object sender, EventArgs e)
         {
             CurrentSpeller.IgnoreWordsWithDigits = cmdtoggleSpellerIgnoreWordsWithDigits.Checked;
-            CheckSpellingAgain();
         }
 
         private void cmdPhoneticNearMiss_Click(object sender, EventArgs e)
@@ -270,7 +247,6 @@ namespace GarvaRex.EditorDemo
         private void SetSpellerLanguage(string language)
         {
             CurrentSpeller.Language = language;
-            CheckSpellingAgain();
         }
 
         private void cmdbuttonLanguageAU_Click(object sender, EventArgs e)
@@ -314,17 +290,18 @@ namespace GarvaRex.EditorDemo
         /// </summary>
         private void ShowCommonHelp()
         {
+            LoadHelpPage("Common.htm");
+        }
+
+        /// <summary>Loads a help page of the program's resources into the document, in design mode.</summary>
+        private void LoadHelpPage(string page)
+        {
             // Reuse currently opened document content and replace with new text
             EditorDocument.HtmlEditor.DesignModeEnabled = true;
             WaitForReady(true);
-
-            StreamReader reader;
-            using (Stream stream = GetType().Assembly.GetManifestResourceStream("GarvaRex.EditorDemo.Resources.Html.Common.htm"))
+            using (StreamReader reader = new StreamReader(GetType().Assembly.GetManifestResourceStream("GarvaRex.EditorDemo.Resources.Html." + page)))
             {
-                reader = new StreamReader(stream);
-                string fileText = reader.ReadToEnd();
-                EditorDocument.HtmlEditor.LoadHtml(fileText);
-                reader.Dispose();
+                EditorDocument.HtmlEditor.LoadHtml(reader.ReadToEnd());
             }
             EditorDocument.HtmlEditor.DesignModeEnabled = true;
         }

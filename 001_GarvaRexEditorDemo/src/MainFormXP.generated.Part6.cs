@@ -393,7 +393,6 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonDocumentOutline.Click += new System.EventHandler(this.cmdbuttonDocumentOutline_Checked);
             // The speller ignores HTML from the start.
             this.cmdtoggleSpellerIgnoreHtml.Checked = true;
-            this.cmdbuttonSpellerCommandBackground.Click += new System.EventHandler(this.cmdbuttonSpellerCommandBackground_ShowOptions);
             // The Format tab's Info button.
             this.ribbonButton61.Click += new System.EventHandler(this.cmdhelpButton_Click);
             // After ShowHideControl has shown the chosen tab's extra controls they are put beside their items.

@@ -35,7 +35,7 @@ Module Module1
     Public G_ArrUser() As String
 
     ' The message that fn_SendMail makes anew, fills and sends.
-    Public mail As New System.Web.Mail.MailMessage
+    Public mail As System.Web.Mail.MailMessage
 
     ' The preview pane of the main window.
     Public objDislpayLayOut As New DisplayLayOut

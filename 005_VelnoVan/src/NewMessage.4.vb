@@ -72,7 +72,7 @@ Partial Public Class NewMessage
     Private Sub menuItemPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemPaste.Click
         HtmlEditor1.Paste()
     End Sub
-    Private Sub menuItemDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemDelete.Click
+    Private Sub menuItemDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemDelete.Click, ClearToolStripMenuItem.Click
         HtmlEditor1.Delete()
     End Sub
     Private Sub menuItemRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuItemRefresh.Click

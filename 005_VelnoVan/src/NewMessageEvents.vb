@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The compose window's events that its other files leave without a handler: the load and
-''' resize of the window, the tool bar's buttons, the priority items and two Edit menu items.
+''' resize of the window, the priority items and Select All.
 ''' </summary>
 Partial Public Class NewMessage
     Inherits System.Windows.Forms.Form
@@ -26,26 +26,6 @@ Partial Public Class NewMessage
         proSetResize()
     End Sub
 
-    Private Sub ToolStripBtnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripBtnSend.Click
-        CloseToolStripMenuItem1_Click(sender, e)
-    End Sub
-
-    Private Sub ToolStripbtnCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripbtnCut.Click
-        CutToolStripMenuItem_Click(sender, e)
-    End Sub
-
-    Private Sub ToolStripBtnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripBtnCopy.Click
-        CopyToolStripMenuItem_Click(sender, e)
-    End Sub
-
-    Private Sub ToolStripBtnPast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripBtnPast.Click
-        PastToolStripMenuItem_Click(sender, e)
-    End Sub
-
-    Private Sub BTNStrip_Attachment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNStrip_Attachment.Click
-        proAttachment()
-    End Sub
-
     '*****************************
     'The priority that fn_SendMail passes on to proSetPriority
     '*****************************
@@ -63,10 +43,6 @@ Partial Public Class NewMessage
 
     Private Sub SelectAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAToolStripMenuItem.Click
         HtmlEditor1.TextFormatting.SelectAll()
-    End Sub
-
-    Private Sub ClearToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripMenuItem.Click
-        HtmlEditor1.Delete()
     End Sub
 
 End Class

@@ -31,7 +31,6 @@ namespace AboutDll
             btnOK.Location = new Point(233, 100);
             btnOK.Size = new Size(75, 23);
             btnOK.Text = "OK";
-            btnOK.DialogResult = DialogResult.OK;
             btnOK.Click += (sender, e) => Close();
 
             AcceptButton = btnOK;

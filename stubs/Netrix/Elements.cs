@@ -105,11 +105,7 @@ namespace GarvaRex.Netrix.WebEditing.Elements
         public Color bgColor
         {
             get { string value = GetAttribute("bgcolor"); return string.IsNullOrEmpty(value) ? Color.Empty : ColorTranslator.FromHtml(value); }
-            set
-            {
-                if (Find(Editor.ParseDocument()) == null) Editor.Replace(0, Editor.Html.Length, "<body>" + Editor.Html + "</body>");
-                SetAttribute("bgcolor", TextFormatting.HtmlColor(value));
-            }
+            set { SetAttribute("bgcolor", TextFormatting.HtmlColor(value)); }
         }
     }
 }

@@ -1,6 +1,6 @@
 // Stand-in for the HTML editing engine: highlighting. A segment marks a range of the editor's text
-// box in a style's colours (the text box cannot colour an underline apart from its text, so the
-// line colour colours the marked text when no text colour is given).
+// box in a style's colours (an underlined mark's text takes the line colour when no text colour is
+// given).
 using System.Drawing;
 
 namespace GarvaRex.Netrix.WebEditing.HighLighting

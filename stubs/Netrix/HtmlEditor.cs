@@ -235,11 +235,7 @@ namespace GarvaRex.Netrix
         public void InsertElementAtCaret(string element)
         {
             element = element.Trim();
-            if (element.StartsWith("<")) { Replace(box.SelectionStart, SelLength, element); return; }
-            int start = box.SelectionStart;
-            string open = "<" + element + ">";
-            Replace(start, SelLength, HtmlNode.IsEmptyElement(element) ? open : open + "</" + element + ">");
-            if (!HtmlNode.IsEmptyElement(element)) Select(start + open.Length, 0);
+            Replace(box.SelectionStart, SelLength, element.StartsWith("<") ? element : "<" + element + ">");
         }
 
         /// <summary>Inserts text (encoded as HTML) at the caret.</summary>
@@ -467,8 +463,6 @@ namespace GarvaRex.Netrix
         }
 
         // ---- marks (highlights and misspellings) shown in the text box ----
-        internal IList<HighLightSegment> Segments { get { return segments; } }
-
         internal void AddSegment(HighLightSegment segment) { segments.Add(segment); PaintSegment(segment); }
 
         internal void RemoveSegments(Func<HighLightSegment, bool> which)

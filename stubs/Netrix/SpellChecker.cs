@@ -6,7 +6,6 @@ using System.Collections.Generic;
 using System.Drawing;
 using System.IO;
 using System.Linq;
-using System.Text;
 using System.Text.RegularExpressions;
 using System.Windows.Forms;
 using WeCantSpell.Hunspell;
@@ -45,7 +44,7 @@ namespace GarvaRex.Netrix.PlugIns.SpellChecker
         readonly HtmlEditor editor;
         readonly Dictionary<string, bool> buffer = new Dictionary<string, bool>();
         readonly Timer timer = new Timer { Interval = 400 };
-        bool background;
+        bool background, ignoreHtml, ignoreWordsWithDigits;
         string language = "en-US";
 
         internal Speller(HtmlEditor editor)
@@ -53,16 +52,16 @@ namespace GarvaRex.Netrix.PlugIns.SpellChecker
             this.editor = editor;
             HighLightStyle = new HighLightStyle { LineColor = new HighlightColor(Color.Red, ColorType.TrueColor), UnderlineStyle = UnderlineStyle.Wave };
             IgnoreHtml = true;
-            timer.Tick += (s, e) => { timer.Stop(); if (background) MarkWords(0, editor.Html.Length); };
+            timer.Tick += (s, e) => { timer.Stop(); Recheck(); };
             editor.ContentChanged += (s, e) => { if (background) { timer.Stop(); timer.Start(); } };
         }
 
         /// <summary>The style misspelt words are marked in (LineColor: the mark's colour).</summary>
         public HighLightStyle HighLightStyle { get; set; }
         /// <summary>Skip markup (tags and entities) when checking.</summary>
-        public bool IgnoreHtml { get; set; }
-        public bool IgnoreWordsWithDigits { get; set; }
-        /// <summary>Which of the dictionary's suggestions Suggest returns.</summary>
+        public bool IgnoreHtml { get { return ignoreHtml; } set { ignoreHtml = value; Recheck(); } }
+        public bool IgnoreWordsWithDigits { get { return ignoreWordsWithDigits; } set { ignoreWordsWithDigits = value; Recheck(); } }
+        /// <summary>The kind of suggestions wanted; kept as set.</summary>
         public SuggestionType SuggestionType { get; set; }
         /// <summary>True while word-by-word checking runs (the StartWordByWord/StopWordByWord commands).</summary>
         public bool WordByWord { get; internal set; }
@@ -71,14 +70,14 @@ namespace GarvaRex.Netrix.PlugIns.SpellChecker
         public string Language
         {
             get { return language; }
-            set { language = value; buffer.Clear(); }
+            set { language = value; buffer.Clear(); Recheck(); }
         }
 
         /// <summary>On: marks the document's misspelt words now and again after each change.</summary>
         public bool BackgroundService
         {
             get { return background; }
-            set { background = value; timer.Stop(); if (value) MarkWords(0, editor.Html.Length); }
+            set { background = value; timer.Stop(); Recheck(); }
         }
 
         public bool CheckWord(string word)
@@ -86,14 +85,6 @@ namespace GarvaRex.Netrix.PlugIns.SpellChecker
             bool correct;
             if (!buffer.TryGetValue(word, out correct)) buffer[word] = correct = Dictionary.Check(word);
             return correct;
-        }
-
-        public List<string> Suggest(string word)
-        {
-            IEnumerable<string> all = Dictionary.Suggest(word);
-            if (SuggestionType == SuggestionType.NearMiss) all = all.Where(s => Distance(s.ToLowerInvariant(), word.ToLowerInvariant()) <= 2);
-            if (SuggestionType == SuggestionType.Phonetic) all = all.Where(s => Sound(s) == Sound(word));
-            return all.ToList();
         }
 
         /// <summary>Marks the misspelt words in the selection (the whole document when nothing is selected); returns how many.</summary>
@@ -112,6 +103,8 @@ namespace GarvaRex.Netrix.PlugIns.SpellChecker
         }
 
         internal void ClearBuffer() { buffer.Clear(); }
+        // While background checking runs, the marks follow the document and the options at once.
+        void Recheck() { if (background) MarkWords(0, editor.Html.Length); }
         internal void RemoveHighLight() { editor.RemoveSegments(s => s.Owner == this); }
 
         int MarkWords(int start, int length)
@@ -140,38 +133,6 @@ namespace GarvaRex.Netrix.PlugIns.SpellChecker
                 if (folder == null) throw new FileNotFoundException("No hunspell dictionary " + name + ".dic found beside the program or in " + Folders[1]);
                 return dictionaries[language] = WordList.CreateFromFiles(Path.Combine(folder, name + ".dic"), Path.Combine(folder, name + ".aff"));
             }
-        }
-
-        static int Distance(string a, string b)
-        {
-            int[] row = Enumerable.Range(0, b.Length + 1).ToArray();
-            for (int i = 1; i <= a.Length; i++)
-            {
-                int diagonal = row[0];
-                row[0] = i;
-                for (int j = 1; j <= b.Length; j++)
-                {
-                    int above = row[j];
-                    row[j] = Math.Min(Math.Min(row[j] + 1, row[j - 1] + 1), diagonal + (a[i - 1] == b[j - 1] ? 0 : 1));
-                    diagonal = above;
-                }
-            }
-            return row[b.Length];
-        }
-
-        /// <summary>The Soundex key of a word.</summary>
-        static string Sound(string word)
-        {
-            const string codes = "01230120022455012623010202";
-            var key = new StringBuilder();
-            char last = ' ';
-            foreach (char c in word.ToLowerInvariant().Where(c => c >= 'a' && c <= 'z'))
-            {
-                char code = codes[c - 'a'];
-                if (key.Length == 0) key.Append(char.ToUpperInvariant(c)); else if (code != '0' && code != last) key.Append(code);
-                last = code;
-            }
-            return key.ToString().PadRight(4, '0').Substring(0, 4);
         }
     }
 }

@@ -53,9 +53,8 @@ namespace GarvaRex.Netrix.TableDesigner
     public class TableCommands
     {
         internal TableCommands() { }
-        public readonly EditorCommand InsertTableRow = Command("InsertTableRow", (c, t) =>
+        public readonly EditorCommand InsertTableRow = Command("InsertTableRow", (c, grid) =>
         {
-            Grid grid = new Grid(t);
             HtmlNode row = c.ParentNode;
             int r = grid.Row(c);
             // Cells that reach on past the caret's row grow over the new row; it gets cells for the other columns.
@@ -64,18 +63,16 @@ namespace GarvaRex.Netrix.TableDesigner
             row.ParentNode.InsertAfter(HtmlNode.CreateNode("<tr>" + string.Concat(Enumerable.Repeat("<td></td>", grid.Width - through.Sum(x => Span(x, "colspan")))) + "</tr>"), row);
             row.ParentNode.InsertAfter(row.OwnerDocument.CreateTextNode("\n"), row);
         });
-        public readonly EditorCommand InsertTableColumn = Command("InsertTableColumn", (c, t) =>
+        public readonly EditorCommand InsertTableColumn = Command("InsertTableColumn", (c, grid) =>
         {
-            Grid grid = new Grid(t);
             int last = grid.Column(c) + Span(c, "colspan") - 1;
             // A cell that reaches across the new column's place grows over it; every other row gets a new cell there.
             List<HtmlNode> across = grid.Rows.Select((r, i) => grid.Cell(i, last)).Where(x => x != null && x == grid.Cell(grid.Row(x), last + 1)).Distinct().ToList();
             foreach (HtmlNode x in across) SetSpan(x, "colspan", Span(x, "colspan") + 1);
             for (int i = 0; i < grid.Rows.Count; i++) if (!across.Contains(grid.Cell(i, last))) grid.Insert(NewCell(), i, last);
         });
-        public readonly EditorCommand DeleteTableRow = Command("DeleteTableRow", (c, t) =>
+        public readonly EditorCommand DeleteTableRow = Command("DeleteTableRow", (c, grid) =>
         {
-            Grid grid = new Grid(t);
             HtmlNode row = c.ParentNode;
             int r = grid.Row(c);
             // Cells from rows above lose the row; cells of this row that reach further move down to the next row.
@@ -88,9 +85,8 @@ namespace GarvaRex.Netrix.TableDesigner
             if (gap != null && gap.NodeType == HtmlNodeType.Text && gap.InnerHtml.Trim() == "") gap.Remove();
             row.Remove();
         });
-        public readonly EditorCommand DeleteTableColumn = Command("DeleteTableColumn", (c, t) =>
+        public readonly EditorCommand DeleteTableColumn = Command("DeleteTableColumn", (c, grid) =>
         {
-            Grid grid = new Grid(t);
             int first = grid.Column(c), count = Span(c, "colspan");
             // Every cell over the caret cell's columns loses them; one that has no other column goes.
             foreach (HtmlNode x in grid.Rows.SelectMany((r, i) => Enumerable.Range(first, count).Select(j => grid.Cell(i, j))).Where(x => x != null).Distinct().ToList())
@@ -100,20 +96,19 @@ namespace GarvaRex.Netrix.TableDesigner
                 if (kept > 0) SetSpan(x, "colspan", kept); else x.Remove();
             }
         });
-        public readonly EditorCommand MergeRight = Command("MergeRight", (c, t) => { Grid g = new Grid(t); Merge(c, g.Cell(g.Row(c), g.Column(c) + Span(c, "colspan")), "colspan", g); });
-        public readonly EditorCommand MergeLeft = Command("MergeLeft", (c, t) => { Grid g = new Grid(t); Merge(g.Cell(g.Row(c), g.Column(c) - 1), c, "colspan", g); });
-        public readonly EditorCommand MergeDown = Command("MergeDown", (c, t) => { Grid g = new Grid(t); Merge(c, g.Cell(g.Row(c) + Span(c, "rowspan"), g.Column(c)), "rowspan", g); });
-        public readonly EditorCommand MergeUp = Command("MergeUp", (c, t) => { Grid g = new Grid(t); Merge(g.Cell(g.Row(c) - 1, g.Column(c)), c, "rowspan", g); });
+        public readonly EditorCommand MergeRight = Command("MergeRight", (c, grid) => Merge(c, grid.Cell(grid.Row(c), grid.Column(c) + Span(c, "colspan")), "colspan", grid));
+        public readonly EditorCommand MergeLeft = Command("MergeLeft", (c, grid) => Merge(grid.Cell(grid.Row(c), grid.Column(c) - 1), c, "colspan", grid));
+        public readonly EditorCommand MergeDown = Command("MergeDown", (c, grid) => Merge(c, grid.Cell(grid.Row(c) + Span(c, "rowspan"), grid.Column(c)), "rowspan", grid));
+        public readonly EditorCommand MergeUp = Command("MergeUp", (c, grid) => Merge(grid.Cell(grid.Row(c) - 1, grid.Column(c)), c, "rowspan", grid));
         /// <summary>Merges the cells of the caret's row that the selection touches into the first of them.</summary>
-        public readonly EditorCommand MergeCells = new EditorCommand("MergeCells", editor => Edit(editor, (c, t) =>
+        public readonly EditorCommand MergeCells = new EditorCommand("MergeCells", editor => Edit(editor, (c, grid) =>
         {
             int end = editor.SelStart + editor.SelLength;
-            foreach (HtmlNode next in Cells(c.ParentNode).Where(x => x.OuterStartIndex > c.OuterStartIndex && x.OuterStartIndex < end).ToList()) Merge(c, next, "colspan", new Grid(t));
+            foreach (HtmlNode next in Cells(c.ParentNode).Where(x => x.OuterStartIndex > c.OuterStartIndex && x.OuterStartIndex < end).ToList()) Merge(c, next, "colspan", grid);
         }));
         /// <summary>Splits the cell into a left and a right cell.</summary>
-        public readonly EditorCommand SplitVertical = Command("SplitVertical", (c, t) =>
+        public readonly EditorCommand SplitVertical = Command("SplitVertical", (c, grid) =>
         {
-            Grid grid = new Grid(t);
             int span = Span(c, "colspan"), column = grid.Column(c);
             if (span == 1)
                 foreach (HtmlNode x in grid.Rows.Select((r, i) => grid.Cell(i, column)).Where(x => x != null && x != c).Distinct().ToList()) SetSpan(x, "colspan", Span(x, "colspan") + 1);
@@ -123,9 +118,8 @@ namespace GarvaRex.Netrix.TableDesigner
             c.ParentNode.InsertAfter(cell, c);
         });
         /// <summary>Splits the cell into an upper and a lower cell.</summary>
-        public readonly EditorCommand SplitHorizontal = Command("SplitHorizontal", (c, t) =>
+        public readonly EditorCommand SplitHorizontal = Command("SplitHorizontal", (c, grid) =>
         {
-            Grid grid = new Grid(t);
             int span = Span(c, "rowspan"), r = grid.Row(c), column = grid.Column(c);
             HtmlNode row = c.ParentNode, cell = NewCell();
             SetSpan(cell, "colspan", Span(c, "colspan"));
@@ -140,20 +134,20 @@ namespace GarvaRex.Netrix.TableDesigner
             grid.Insert(cell, Math.Min(r + span - 1, grid.Rows.Count - 1), column - 1);
         });
 
-        static EditorCommand Command(string name, Action<HtmlNode, HtmlNode> change)
+        static EditorCommand Command(string name, Action<HtmlNode, Grid> change)
         {
             return new EditorCommand(name, editor => Edit(editor, change));
         }
 
         /// <summary>Changes the parsed table around the caret's cell and writes it back over the old markup.</summary>
-        static void Edit(HtmlEditor editor, Action<HtmlNode, HtmlNode> change)
+        static void Edit(HtmlEditor editor, Action<HtmlNode, Grid> change)
         {
             HtmlNode cell = editor.NodeAt(editor.ParseDocument(), editor.SelStart, n => n.Name == "td" || n.Name == "th");
             HtmlNode table = cell == null ? null : cell.Ancestors("table").FirstOrDefault();
             if (table == null) return;
             Place place = editor.PlaceOf(table);
             int start = place.Start, caret = editor.SelStart;
-            change(cell, table);
+            change(cell, new Grid(table));
             string html = Rows(table).Count == 0 ? "" : table.OuterHtml;
             editor.Replace(start, place.End - start, html);
             editor.Select(Math.Min(caret, start + html.Length), 0);
@@ -182,47 +176,47 @@ namespace GarvaRex.Netrix.TableDesigner
             into.InnerHtml = into.InnerHtml + other.InnerHtml;
             other.Remove();
         }
-    }
 
-    /// <summary>The table's grid: the cell that covers each row and column, as its colspan and rowspan place it.</summary>
-    class Grid
-    {
-        public readonly List<HtmlNode> Rows;
-        readonly List<List<HtmlNode>> at = new List<List<HtmlNode>>();
-
-        public Grid(HtmlNode table)
+        /// <summary>The table's grid: the cell that covers each row and column, as its colspan and rowspan place it.</summary>
+        class Grid
         {
-            Rows = table.Descendants("tr").Where(r => r.Ancestors("table").First() == table).ToList();
-            foreach (HtmlNode row in Rows) at.Add(new List<HtmlNode>());
-            for (int r = 0; r < Rows.Count; r++)
+            public readonly List<HtmlNode> Rows;
+            readonly List<List<HtmlNode>> at = new List<List<HtmlNode>>();
+
+            public Grid(HtmlNode table)
             {
-                int column = 0;
-                foreach (HtmlNode cell in Rows[r].ChildNodes.Where(n => n.Name == "td" || n.Name == "th"))
+                Rows = TableCommands.Rows(table);
+                foreach (HtmlNode row in Rows) at.Add(new List<HtmlNode>());
+                for (int r = 0; r < Rows.Count; r++)
                 {
-                    while (Cell(r, column) != null) column++;
-                    for (int i = r; i < Math.Min(r + Math.Max(1, cell.GetAttributeValue("rowspan", 1)), Rows.Count); i++)
-                        for (int j = column; j < column + Math.Max(1, cell.GetAttributeValue("colspan", 1)); j++)
-                        {
-                            while (at[i].Count <= j) at[i].Add(null);
-                            at[i][j] = cell;
-                        }
+                    int column = 0;
+                    foreach (HtmlNode cell in TableCommands.Cells(Rows[r]))
+                    {
+                        while (Cell(r, column) != null) column++;
+                        for (int i = r; i < Math.Min(r + Span(cell, "rowspan"), Rows.Count); i++)
+                            for (int j = column; j < column + Span(cell, "colspan"); j++)
+                            {
+                                while (at[i].Count <= j) at[i].Add(null);
+                                at[i][j] = cell;
+                            }
+                    }
                 }
             }
-        }
 
-        public int Width { get { return at.Count == 0 ? 0 : at.Max(r => r.Count); } }
-        public HtmlNode Cell(int row, int column) { return row >= 0 && row < at.Count && column >= 0 && column < at[row].Count ? at[row][column] : null; }
-        /// <summary>The cells that cover the row, left to right.</summary>
-        public List<HtmlNode> Cells(int row) { return at[row].Where(x => x != null).Distinct().ToList(); }
-        public int Row(HtmlNode cell) { return Rows.IndexOf(cell.ParentNode); }
-        /// <summary>The first column the cell covers.</summary>
-        public int Column(HtmlNode cell) { return at[Row(cell)].IndexOf(cell); }
+            public int Width { get { return at.Count == 0 ? 0 : at.Max(r => r.Count); } }
+            public HtmlNode Cell(int row, int column) { return row >= 0 && row < at.Count && column >= 0 && column < at[row].Count ? at[row][column] : null; }
+            /// <summary>The cells that cover the row, left to right.</summary>
+            public List<HtmlNode> Cells(int row) { return at[row].Where(x => x != null).Distinct().ToList(); }
+            public int Row(HtmlNode cell) { return Rows.IndexOf(cell.ParentNode); }
+            /// <summary>The first column the cell covers.</summary>
+            public int Column(HtmlNode cell) { return at[Row(cell)].IndexOf(cell); }
 
-        /// <summary>Puts a cell into the row's own cells, after those that begin at or left of the column.</summary>
-        public void Insert(HtmlNode cell, int row, int column)
-        {
-            HtmlNode next = Rows[row].ChildNodes.FirstOrDefault(n => (n.Name == "td" || n.Name == "th") && at[row].IndexOf(n) > column);
-            if (next != null) Rows[row].InsertBefore(cell, next); else Rows[row].AppendChild(cell);
+            /// <summary>Puts a cell into the row's own cells, after those that begin at or left of the column.</summary>
+            public void Insert(HtmlNode cell, int row, int column)
+            {
+                HtmlNode next = TableCommands.Cells(Rows[row]).FirstOrDefault(n => at[row].IndexOf(n) > column);
+                if (next != null) Rows[row].InsertBefore(cell, next); else Rows[row].AppendChild(cell);
+            }
         }
     }
 }

@@ -49,17 +49,17 @@ namespace GarvaRex.Netrix.UserInterface.ColorPicker
     /// </summary>
     public class ColorPickerUserControl : UserControl
     {
-        readonly Label button = new Label { Dock = DockStyle.Fill, BorderStyle = BorderStyle.FixedSingle, TextAlign = ContentAlignment.MiddleCenter };
+        readonly Label swatch = new Label { Dock = DockStyle.Fill, BorderStyle = BorderStyle.FixedSingle, TextAlign = ContentAlignment.MiddleCenter };
         Color current;
 
         public ColorPickerUserControl()
         {
-            button.Click += (s, e) =>
+            swatch.Click += (s, e) =>
             {
                 using (var dialog = new ColorDialog { Color = current })
                     if (dialog.ShowDialog(this) == DialogResult.OK) CurrentColor = dialog.Color;
             };
-            Controls.Add(button);
+            Controls.Add(swatch);
             CurrentColor = Color.Empty;
         }
 
@@ -72,8 +72,8 @@ namespace GarvaRex.Netrix.UserInterface.ColorPicker
             {
                 bool changed = value != current;
                 current = value;
-                button.BackColor = value.IsEmpty ? SystemColors.Control : value;
-                button.Text = value.IsEmpty ? "Color..." : value.Name;
+                swatch.BackColor = value.IsEmpty ? SystemColors.Control : value;
+                swatch.Text = value.IsEmpty ? "Color..." : value.Name;
                 if (changed && ColorChanged != null) ColorChanged(this, new ColorChangedEventArgs(value));
             }
         }

@@ -36,7 +36,6 @@ namespace System.Windows.Forms
             QuickAcessToolbar = new RibbonItemGroup();
             ((IRibbonNode)OrbDropDown).Owner = this;
             ((IRibbonNode)QuickAcessToolbar).Owner = this;
-            TabSpacing = 6;
             Dock = DockStyle.Top;
             strip.Dock = DockStyle.Top;
             strip.Height = 28;
@@ -45,11 +44,6 @@ namespace System.Windows.Forms
             strip.ForeColor = body.ForeColor = SystemColors.ControlText;
             Controls.Add(body);
             Controls.Add(strip);
-        }
-
-        protected override Size DefaultSize
-        {
-            get { return new Size(400, 138); }
         }
 
         IRibbonNode IRibbonNode.Owner { get { return null; } set { } }
@@ -174,8 +168,7 @@ namespace System.Windows.Forms
                 tab.Selected = tab == chosen;
                 Changed(tab, false);
             }
-            if (IsHandleCreated)
-                RebuildBody();
+            RebuildBody();
             if (ActiveTabChanged != null)
                 ActiveTabChanged(this, EventArgs.Empty);
         }
@@ -344,27 +337,8 @@ namespace System.Windows.Forms
         {
             foreach (RibbonItem item in items)
             {
-                ToolStripItem entry;
-                if (item is RibbonSeparator)
-                {
-                    entry = new ToolStripSeparator();
-                }
-                else
-                {
-                    ToolStripMenuItem menuItem = new ToolStripMenuItem();
-                    RibbonButton button = item as RibbonButton;
-                    RibbonItemGroup group = item as RibbonItemGroup;
-                    if (button != null)
-                        Fill(menuItem.DropDownItems, button.DropDownItems);
-                    if (group != null)
-                        Fill(menuItem.DropDownItems, group.Items);
-                    menuItem.Click += delegate
-                    {
-                        if (menuItem.Enabled)
-                            item.DoClick();
-                    };
-                    entry = menuItem;
-                }
+                ToolStripMenuItem entry = new ToolStripMenuItem();
+                entry.Click += delegate { item.DoClick(); };
                 entry.Tag = item;
                 ((IRibbonNode)item).View = entry;
                 Apply(item, entry);

@@ -42,24 +42,6 @@ namespace System.Windows.Forms
             Adopt(item);
         }
 
-        protected override void SetItem(int index, T item)
-        {
-            base.SetItem(index, item);
-            Adopt(item);
-        }
-
-        protected override void RemoveItem(int index)
-        {
-            base.RemoveItem(index);
-            Ribbon.Touch(owner);
-        }
-
-        protected override void ClearItems()
-        {
-            base.ClearItems();
-            Ribbon.Touch(owner);
-        }
-
         private void Adopt(T item)
         {
             IRibbonNode node = item as IRibbonNode;

@@ -282,7 +282,7 @@ namespace GarvaRex.Tests
             FormTestHelper.WithMainForm(form =>
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
-                TextBoxBase box = FormTestHelper.Controls(editor).OfType<TextBoxBase>().Single();
+                RichTextBox box = FormTestHelper.Box(editor);
                 FormTestHelper.ClickItem(form, "DesignMode");
                 Assert.False(editor.DesignModeEnabled);
                 Assert.True(box.ReadOnly);

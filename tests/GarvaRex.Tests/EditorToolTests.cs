@@ -281,7 +281,7 @@ namespace GarvaRex.Tests
                 FormTestHelper.Type(editor, "cat dog <b>Cat</b> category cart");
                 FormTestHelper.SelectTab(form, "Text");
                 TextBox search = FormTestHelper.Named<TextBox>(form, "txtSearch");
-                RichTextBox box = (RichTextBox)editor.Controls[0];
+                RichTextBox box = FormTestHelper.Box(editor);
 
                 string error = null;
                 FormTestHelper.WhenShown(f => f.Text == "Error Using Function", f => { error = Message(f); f.Close(); });
@@ -317,7 +317,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "This sentnce has <b>one</b> speling error");
-                RichTextBox box = (RichTextBox)editor.Controls[0];
+                RichTextBox box = FormTestHelper.Box(editor);
                 FormTestHelper.SelectTab(form, "Spell Checker");
 
                 FormTestHelper.ClickItem(form, "Background Checking");
@@ -354,7 +354,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "<blockquote>colour bonjour</blockquote>");
-                RichTextBox box = (RichTextBox)editor.Controls[0];
+                RichTextBox box = FormTestHelper.Box(editor);
                 FormTestHelper.SelectTab(form, "Spell Checker");
                 FormTestHelper.ClickItem(form, "Background Checking");
                 Assert.Equal(new[] { 12, 19 }, Underlined(box));
@@ -393,7 +393,7 @@ namespace GarvaRex.Tests
             {
                 HtmlEditor editor = FormTestHelper.Editor(form);
                 FormTestHelper.Type(editor, "good wrod wrod2 room4");
-                RichTextBox box = (RichTextBox)editor.Controls[0];
+                RichTextBox box = FormTestHelper.Box(editor);
                 FormTestHelper.SelectTab(form, "Spell Checker");
 
                 FormTestHelper.ClickItem(form, "Background Checking");

@@ -135,10 +135,16 @@ namespace GarvaRex.Tests
             return Controls(form).OfType<HtmlEditor>().Single(e => e.Visible);
         }
 
+        /// <summary>The editor's text box.</summary>
+        public static RichTextBox Box(HtmlEditor editor)
+        {
+            return Controls(editor).OfType<RichTextBox>().Single();
+        }
+
         /// <summary>Types text at the caret of the editor's text box.</summary>
         public static void Type(HtmlEditor editor, string text)
         {
-            TextBoxBase box = Controls(editor).OfType<TextBoxBase>().First();
+            RichTextBox box = Box(editor);
             box.Focus();
             box.SelectedText = text;
             DoEvents();
@@ -153,7 +159,7 @@ namespace GarvaRex.Tests
         /// <summary>Selects text in the editor's text box.</summary>
         public static void Select(HtmlEditor editor, int start, int length)
         {
-            Controls(editor).OfType<TextBoxBase>().Single().Select(start, length);
+            Box(editor).Select(start, length);
             DoEvents();
         }
 

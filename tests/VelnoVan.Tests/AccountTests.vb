@@ -34,7 +34,7 @@ Public Class AccountTests
     End Function
 
     ' Opens Tools > New Account in a main window and lets the steps answer it.
-    Private Sub proNewAccount(ByVal ParamArray steps() As Action(Of Form))
+    Private Sub proAnswerNewAccount(ByVal ParamArray steps() As Action(Of Form))
         ui.Run(Sub()
             Dim frm As New outLookExpress
             frm.Show()
@@ -50,7 +50,7 @@ Public Class AccountTests
         ' The main window's label and the current account hold something else before.
         G_EmailAddress = Nothing
         ui.Run(Sub() VelnoVan.My.MyProject.Forms.outLookExpress.lblAccountOpen.Text = "")
-        proNewAccount(Sub(dlg)
+        proAnswerNewAccount(Sub(dlg)
             proFill(DirectCast(dlg, NewAccounts), "work@example.org")
             Dialogs.Press("BTN_OK")(dlg)
         End Sub)
@@ -72,7 +72,7 @@ Public Class AccountTests
     <Fact>
     Public Sub FieldChecksRefuseShortOrUnequalPasswordsBadAddressesAndBlankFields()
         Dim email As String = Nothing, afterShort As String = Nothing, afterMismatch As String = Nothing
-        proNewAccount(Sub(dlg)
+        proAnswerNewAccount(Sub(dlg)
             Dim frm As NewAccounts = DirectCast(dlg, NewAccounts)
             proFill(frm, "nowhere")
             frm.txtEmail.Focus()
@@ -101,7 +101,7 @@ Public Class AccountTests
     <Fact>
     Public Sub DuplicateAddressIsRefused()
         clsFunction.proAppendNEWAccount("Home", "tester", "secret1", "home@example.org", "127.0.0.1", "127.0.0.1", "25", "1110")
-        proNewAccount(Sub(dlg)
+        proAnswerNewAccount(Sub(dlg)
             proFill(DirectCast(dlg, NewAccounts), "HOME@example.org")
             Dialogs.Press("BTN_OK")(dlg)
         End Sub, Dialogs.Press("OK"))

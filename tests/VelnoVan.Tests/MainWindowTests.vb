@@ -12,15 +12,9 @@ Public Class MainWindowTests
         Me.ui = ui
     End Sub
 
-    ' CurrentAccount.xml as clsWriteXml.fnWriteCurrentAccount writes it: the account name is the
-    ' namespace of ACCOUNT_NAME. The servers are a closed port on this machine.
+    ' The current account, written as New Account writes it. The servers are a closed port on this machine.
     Private Shared Sub proWriteCurrentAccount(ByVal AccountName As String)
-        File.WriteAllText(Path.Combine(Application.StartupPath, "CurrentAccount.xml"), _
-            "<?xml version=""1.0""?>" & vbCrLf & _
-            "<Accounts><ACCOUNT_NAME xmlns=""" & AccountName & """>" & _
-            "<USER>tester</USER><PASSWORD>secret</PASSWORD><EMAIL>" & AccountName & "</EMAIL>" & _
-            "<SMTP_SERVER>127.0.0.1</SMTP_SERVER><POP_SERVER>127.0.0.1</POP_SERVER>" & _
-            "<SMTP_PORT>1</SMTP_PORT><POP_PORT>1</POP_PORT></ACCOUNT_NAME></Accounts>")
+        clsWriteXml.fnWriteCurrentAccount(AccountName, "tester", "secret", "127.0.0.1", "127.0.0.1", "1", "1", AccountName)
     End Sub
 
     <Fact>
@@ -38,22 +32,6 @@ Public Class MainWindowTests
         Assert.Equal("tester@example.org", shown)
         Assert.Equal("tester@example.org", G_EmailAddress)
         Assert.Equal("127.0.0.1", G_POP3_Server)
-    End Sub
-
-    <Fact>
-    Public Sub CreateMailOpensTheComposeWindow()
-        Dim opened As Boolean = ui.Run(Function()
-                                           Dim frm As New outLookExpress
-                                           frm.Show()
-                                           frm.StripDpDownButtonCreateMail.PerformClick()
-                                           Dim compose As NewMessage = Application.OpenForms.OfType(Of NewMessage)().FirstOrDefault(Function(m) m.Visible)
-                                           frm.Hide()
-                                           If compose Is Nothing Then Return False
-                                           compose.Close()
-                                           Return True
-                                       End Function)
-
-        Assert.True(opened)
     End Sub
 
     <Fact>

@@ -246,7 +246,7 @@ Public Class NewMessageTests
 
         ui.Run(Sub()
             Using frm As New NewMessage
-                ' An entry counts only when a comma ends it: a lone path, as Insert > Text form File leaves it, is not copied.
+                ' An entry counts only when a comma ends it: a lone path is not copied.
                 frm.proSaveAttachFile(Path.Combine(folder, "y.txt"), target)
                 Assert.False(File.Exists(Path.Combine(target, "y.txt")))
                 frm.proSaveAttachFile(Path.Combine(folder, "x.txt") & "," & Path.Combine(folder, "y.txt") & ",", target)

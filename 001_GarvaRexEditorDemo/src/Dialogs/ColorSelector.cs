@@ -39,7 +39,7 @@ namespace GarvaRex.EditorDemo.Dialogs
 
         public event EventHandler SelectColor;
 
-        public Color SelectedColor { get; set; }
+        public Color SelectedColor { get; private set; }
 
         private void swatch_Click(object sender, EventArgs e)
         {

@@ -25,7 +25,7 @@ namespace GarvaRex.EditorDemo.Dialogs
 
         public event EventHandler SelectFont;
 
-        public string FontName { get; set; }
+        public string FontName { get; private set; }
 
         private void lstFonts_SelectedIndexChanged(object sender, EventArgs e)
         {

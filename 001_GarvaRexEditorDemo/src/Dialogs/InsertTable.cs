@@ -1,4 +1,3 @@
-using System;
 using System.Windows.Forms;
 
 namespace GarvaRex.EditorDemo.Dialogs
@@ -17,13 +16,11 @@ namespace GarvaRex.EditorDemo.Dialogs
         public int Rows
         {
             get { return (int)numRows.Value; }
-            set { numRows.Value = value; }
         }
 
         public int Columns
         {
             get { return (int)numColumns.Value; }
-            set { numColumns.Value = value; }
         }
 
         /// <summary>
@@ -37,13 +34,11 @@ namespace GarvaRex.EditorDemo.Dialogs
         public int CellPadding
         {
             get { return (int)numCellPadding.Value; }
-            set { numCellPadding.Value = value; }
         }
 
         public int CellSpacing
         {
             get { return (int)numCellSpacing.Value; }
-            set { numCellSpacing.Value = value; }
         }
     }
 }

@@ -21,13 +21,11 @@ namespace GarvaRex.EditorDemo.Dialogs
         public Color LineColor
         {
             get { return pickerLineColor.CurrentColor; }
-            set { pickerLineColor.CurrentColor = value; }
         }
 
         public Color LineBackColor
         {
             get { return pickerLineBackColor.CurrentColor; }
-            set { pickerLineBackColor.CurrentColor = value; }
         }
 
         private void pickerTextColor_ColorChanged(object sender, ColorChangedEventArgs e)

@@ -26,13 +26,11 @@ namespace GarvaRex.EditorDemo.Dialogs
         public string FindText
         {
             get { return txtFind.Text; }
-            set { txtFind.Text = value; }
         }
 
         public string ReplaceText
         {
             get { return txtReplace.Text; }
-            set { txtReplace.Text = value; }
         }
 
         public bool MatchCase

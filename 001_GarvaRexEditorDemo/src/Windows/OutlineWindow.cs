@@ -23,10 +23,7 @@ namespace NetrixHtmlEditorDemo.Windows
 
         public void SetEditor(HtmlEditor editor)
         {
-            if (this.editor != null)
-            {
-                this.editor.ContentChanged -= new EventHandler(editor_ContentChanged);
-            }
+            Detach();
             this.editor = editor;
             editor.ContentChanged += new EventHandler(editor_ContentChanged);
             FillTree();
@@ -34,11 +31,16 @@ namespace NetrixHtmlEditorDemo.Windows
 
         protected override void OnFormClosed(FormClosedEventArgs e)
         {
+            Detach();
+            base.OnFormClosed(e);
+        }
+
+        private void Detach()
+        {
             if (editor != null)
             {
                 editor.ContentChanged -= new EventHandler(editor_ContentChanged);
             }
-            base.OnFormClosed(e);
         }
 
         void editor_ContentChanged(object sender, EventArgs e)

@@ -373,7 +373,7 @@ namespace GarvaRex.Netrix
         // Mono's SelectionLength miscounts line ends; the selected text does not.
         internal int SelLength { get { return box.SelectedText.Length; } }
         internal string SelectedText { get { return box.SelectedText; } }
-        internal void SelectAllText() { box.SelectAll(); }
+        internal void SelectAllText() { box.Select(0, box.TextLength); }
         internal void ScrollToCaret() { box.ScrollToCaret(); }
 
         internal void Select(int start, int length)

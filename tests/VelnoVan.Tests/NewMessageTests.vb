@@ -199,13 +199,16 @@ Public Class NewMessageTests
             frm.ToolStripMenuItem5.PerformClick()
             Dialogs.Done()
             Dim opened As String = frm.HtmlEditor1.InnerHtml
+            frm.SelectAToolStripMenuItem.PerformClick()
+            Dim all As String = fnSelection(frm.HtmlEditor1)
             frm.Close()
-            Return Tuple.Create(found, withPicture, opened)
+            Return Tuple.Create(found, withPicture, opened, all)
         End Function)
 
         Assert.Equal("two", r.Item1)
         Assert.Equal("one <img src=" & picture & ">", r.Item2)
         Assert.Equal("<b>line one</b>" & vbLf & " line two" & vbLf, r.Item3)
+        Assert.Equal(r.Item3, r.Item4)
     End Sub
 
     <Fact>

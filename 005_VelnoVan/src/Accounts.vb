@@ -10,11 +10,11 @@ Public Class Accounts
     Private Sub BTN_EDIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_EDIT.Click
         Try
             ' FocusedItem is Nothing when no row has focus; that exception is caught below like
-            ' any other.
+            ' any other, and its message shown.
             If clsFunction.fnEditAccountDetail(lvwAccountName.FocusedItem.Text) Then
             End If
         Catch ex As Exception
-            Console.WriteLine(ex.InnerException)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

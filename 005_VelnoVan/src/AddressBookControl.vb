@@ -11,10 +11,11 @@ Public Class AddressBookControl
             Try
                 xmlDoc.Load(Application.StartupPath & "\AddressBook.xml")
             Catch ex As Exception
-                ' On this path xmlDoc stays empty, so the lookup below throws into the outer Catch
-                ' and only the root node shows.
+                ' A missing or unreadable book is written anew, empty, and loaded, so only the root
+                ' node shows.
                 If clsWriteXml.fnWriteXmlFile("AddressBook", "comment : outlook(example software) xml", "OutLook", "ADDRESSES") Then
                     Console.WriteLine("AddressBook.xml write")
+                    xmlDoc.Load(Application.StartupPath & "\AddressBook.xml")
                 End If
             End Try
 
@@ -39,7 +40,7 @@ Public Class AddressBookControl
 
             Next
         Catch ex As Exception
-            Console.WriteLine(ex.InnerException)
+            MsgBox(ex.Message)
         End Try
 
     End Sub

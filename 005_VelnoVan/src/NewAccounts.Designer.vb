@@ -43,7 +43,7 @@ Partial Class NewAccounts
         '
         'BTN_OK
         '
-        Me.BTN_OK.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.BTN_OK.DialogResult = System.Windows.Forms.DialogResult.None
         Me.BTN_OK.ImageAlign = System.Drawing.ContentAlignment.TopRight
         Me.BTN_OK.Location = New System.Drawing.Point(111, 254)
         Me.BTN_OK.Name = "BTN_OK"

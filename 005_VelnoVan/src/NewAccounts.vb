@@ -23,6 +23,7 @@ Public Class NewAccounts
                 ' The form is hidden rather than closed, so the same instance is shown again;
                 ' clearing here makes the next add start from empty fields.
                 proClear()
+            Else : Exit Sub
             End If
 
         ElseIf G_flagUpdate = "True" Then 'to update an account
@@ -30,10 +31,13 @@ Public Class NewAccounts
                 clsFunction.proUpdateSelectedAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtEmail.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text)
                 G_flagUpdate = False
                 Me.Hide()
+            Else : Exit Sub
             End If
 
         End If
-        ' Every path except a duplicate address ends by hiding the dialog.
+        ' Every path except a duplicate address or a refused field ends by hiding the dialog. OK
+        ' closes it only here, so that a refused field leaves it open.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Hide()
     End Sub
     Private Sub proClear()
@@ -49,11 +53,18 @@ Public Class NewAccounts
 
     End Sub
     ''' <summary>
-    ''' Returns False if any required field is empty or only spaces; the retyped password is not
-    ''' checked here.
+    ''' Returns False, after saying why, if any required field is empty or only spaces, the password
+    ''' is shorter than five characters or, for a new account, the retyped password differs.
     ''' </summary>
     Private Function fn_Validation() As Boolean
         If Trim(Me.txtAccountName.Text) = "" Or Trim(Me.txtEmail.Text) = "" Or Trim(Me.txtPassword.Text) = "" Or Trim(Me.txtPOP3.Text) = "" Or Trim(Me.txtPop3Port.Text) = "" Or Trim(Me.txtSmptServer.Text) = "" Or Trim(Me.txtSmtpPort.Text) = "" Or Trim(Me.txtUserName.Text) = "" Then
+            MsgBox("Please fill in every field")
+            Return False
+        ElseIf Len(Me.txtPassword.Text) < 5 Then
+            MsgBox("Password should not be less than 5 character")
+            Return False
+        ElseIf G_flagUpdate = "False" And Trim(Me.txtRETypePassword.Text) <> Trim(Me.txtPassword.Text) Then
+            MsgBox("Please write same password in both text box")
             Return False
         Else : Return True
         End If

@@ -9,7 +9,7 @@ Partial Public Class NewMessage
         ' An empty file skips the loop, so strAll stays Nothing and that is what the body
         ' receives.
         Dim strAll As String
-        OpenFileDialog1.DefaultExt = " *.txt"
+        OpenFileDialog1.DefaultExt = "txt"
         ' A cancelled dialog leaves the body unchanged.
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' ReadLine drops the line breaks, so each line gets one back after it.

@@ -38,7 +38,7 @@ Public Class clsRetriveMail
     Dim postReceive As XmlElement
     ''' <summary>
     ''' Runs one whole session in order: greeting, USER, PASS, STAT, one RETR per message, then
-    ''' QUIT. Any exception ends it, and only the InnerException is written to the console.
+    ''' QUIT. Any exception ends it, and its message is shown to the user.
     ''' </summary>
     Public Shared Sub proReceiveMail()
         Try
@@ -93,15 +93,16 @@ Public Class clsRetriveMail
             stIn = sr.ReadLine()
             Console.WriteLine(stIn)
 
-            ' Parses the three characters after the first comma, e.g. "+OK Mailbox open, 3
-            ' messages" gives " 3 " and so 3. With no comma, Mid starts at 1, Parse throws, and
-            ' the session ends in the Catch.
-            Console.WriteLine(Integer.Parse(Mid(stIn, InStr(stIn, ",") + 1, 3)))
+            ' Reads the three characters after the first comma, e.g. "+OK Mailbox open, 3
+            ' messages" gives " 3 " and so 3. With no comma, Mid starts at 1 and Val gives 0, so a
+            ' reply such as "+OK Logged in" goes on to STAT, which gives the count.
+            Console.WriteLine(Val(Mid(stIn, InStr(stIn, ",") + 1, 3)))
             Console.WriteLine(Mid(stIn, InStr(stIn, ",") + 1, 3))
 
             ' And does not short-circuit, so the count is parsed even when the reply does not
             ' start with "+OK Mailbox".
-            If ((Mid(stIn, 1, 11) = "+OK Mailbox") And (Integer.Parse(Mid(stIn, InStr(stIn, ",") + 1, 3)) <= 0)) Then
+            If ((Mid(stIn, 1, 11) = "+OK Mailbox") And (Val(Mid(stIn, InStr(stIn, ",") + 1, 3)) <= 0)) Then
+                obj_TcpClient.Close()
                 Exit Sub
             End If
 
@@ -125,6 +126,7 @@ Public Class clsRetriveMail
                 pas = InStr(stCount, " ")
                 stCount = Mid(stCount, 1, CInt(pas) - 1)
                 If (Trim(stCount) = "") Then
+                    obj_TcpClient.Close()
                     Exit Sub
                 End If
                 Dim totalMail As Integer
@@ -158,16 +160,22 @@ Public Class clsRetriveMail
                     stIn = sr.ReadLine()
                     msgData = msgData + stIn + " "
 
-                    ' A message ends at the first line starting with "."; the +OK status line goes
-                    ' through the header matcher and is ignored there.
-                    While (Mid(stIn, 1, 1) <> ".")
+                    ' A message ends at the line "." (or where the connection closes); the +OK
+                    ' status line goes through the header matcher and is ignored there.
+                    While (stIn IsNot Nothing AndAlso stIn <> ".")
                         Console.WriteLine(stIn + "+In Write+")
                         ' From the first Content-Type line on, every remaining line is joined with
-                        ' a line feed after it and stored as one value. stIn is already on the
+                        ' a line feed after it and stored as one value; the header lines among them
+                        ' (up to the first empty line) also go through the header matcher. A line
+                        ' that the server dot-stuffed loses its first dot. stIn is already on the
                         ' terminator, so the outer loop is left.
                         If (Mid(Trim(stIn), 1, 13) = "Content-Type:") Then
                             msgData = ""
-                            While (Mid(stIn, 1, 1) <> ".")
+                            Dim inHeader As Boolean = True
+                            While (stIn IsNot Nothing AndAlso stIn <> ".")
+                                If (stIn = "") Then inHeader = False
+                                If (inHeader) Then clsRetriveMail.proAppendReceiveMailTag(stIn, i)
+                                If (Mid(stIn, 1, 1) = ".") Then stIn = Mid(stIn, 2)
                                 msgData = msgData + stIn + vbLf
                                 stIn = sr.ReadLine()
                             End While
@@ -180,6 +188,7 @@ Public Class clsRetriveMail
                         stIn = sr.ReadLine()
 
                     End While
+                    If (stIn Is Nothing) Then Throw New Pop3Exception("The server closed the connection")
 
                     msgData = " "
                 Next
@@ -197,19 +206,22 @@ Public Class clsRetriveMail
                 sendBytes = System.Text.Encoding.ASCII.GetBytes(stOutWrite.ToCharArray())
                 st.Write(sendBytes, 0, sendBytes.Length)
                 Console.WriteLine(stIn + " +In Write+")
+                obj_TcpClient.Close()
                 proRedimArray(1)
+            Else
+                Throw New Pop3Exception(stIn)
             End If
 
 
         Catch myErr As Exception
-            Console.WriteLine(myErr.InnerException)
+            MsgBox(myErr.Message)
 
         End Try
     End Sub
     ''' <summary>
     ''' Reloads MailReader.xml, which drops unsaved changes in xDocReceive, and adds a new empty
-    ''' EMAIL under the current account's MailBox. If that node is missing, AppendChild throws and
-    ''' postReceive is left detached.
+    ''' EMAIL under the current account's MailBox. If the file or that node is missing, the error
+    ''' goes on to the caller, so that nothing is appended to a detached EMAIL.
     ''' </summary>
     Sub proOpenMailXML()
         Try
@@ -234,6 +246,7 @@ Public Class clsRetriveMail
 
         Catch ExeptErr As Exception
             Console.WriteLine(ExeptErr.Message)
+            Throw
         End Try
     End Sub
 
@@ -288,10 +301,10 @@ Public Class clsRetriveMail
                     Else
 
                         ' For "Content-Type: text/html<html><b>x</b></html>", "<html" is at 24 and
-                        ' "</html>" at 38, so 13 characters give "<html><b>x</b". Appending
-                        ' "></html>" restores the last character when it was ">".
-                        stValue = Mid(Trim(stValue), InStr(stValue, "<html"), InStr(stValue, "</html>") - (InStr(stValue, "<html") + 1))
-                        stValue = stValue + "></html>"
+                        ' "</html>" at 38, so 14 characters give "<html><b>x</b>", and "</html>" is
+                        ' put back after them.
+                        stValue = Mid(stValue, InStr(stValue, "<html"), InStr(stValue, "</html>") - InStr(stValue, "<html"))
+                        stValue = stValue + "</html>"
                     End If
 
 
@@ -313,9 +326,9 @@ Public Class clsRetriveMail
     Sub proAppenedEmailIPPortXML(ByVal totalMail As Integer)
         Dim iCount As Integer
 
+        For iCount = 1 To totalMail
         Try
 
-            For iCount = 1 To totalMail
                 If (clsFunction.fncheckMessageID(G_ArrMailID(iCount)) = False) Then
                     proOpenMailXML()
                     Dim mailId As XmlElement
@@ -363,12 +376,10 @@ Public Class clsRetriveMail
 
                 End If
 
-            Next
-
         Catch errX As Exception
             Console.WriteLine(errX.Message)
-            ' The first exception ends the loop. The elements built here are never appended, so
-            ' the file is saved with only the EMAIL element that proOpenMailXML added.
+            ' The message is stored once more from a fresh load, then the loop goes on with the
+            ' next one. An error here goes on to the caller.
             proOpenMailXML()
             Dim mailId As XmlElement
             mailId = xDocReceive.CreateElement("Message-Id")
@@ -397,9 +408,19 @@ Public Class clsRetriveMail
             Dim msgBody As XmlElement
             msgBody = xDocReceive.CreateElement("msgBody")
             msgBody.InnerText = G_ArrmsgBody(iCount)
+            postReceive.AppendChild(mailId)
+            postReceive.AppendChild([from])
+            postReceive.AppendChild(sendTO)
+            postReceive.AppendChild(sendBC)
+            postReceive.AppendChild(sendCC)
+            postReceive.AppendChild(subject)
+            postReceive.AppendChild(flag)
+            postReceive.AppendChild(Dates)
+            postReceive.AppendChild(msgBody)
             xDocReceive.Save(Application.StartupPath + "\MailReader.xml")
             xDocReceive.Save(Application.StartupPath + "\MailReader.xml")
         End Try
+        Next
     End Sub
 
 End Class

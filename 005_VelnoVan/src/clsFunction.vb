@@ -97,9 +97,13 @@ Public Class clsFunction
 
                 mail.Attachments.Add(New Web.Mail.MailAttachment(FilePath))
                 proAttachment(mail_Attachment)
+            ElseIf Trim(mail_Attachment) <> "" Then
+                ' The last path, when no comma ends it.
+                proAttachment(mail_Attachment & ",")
             End If
         Catch ex As Exception
-            Console.WriteLine(ex.InnerException)
+            ' A file that cannot be attached fails the send, so the mail does not go without it.
+            Throw
         End Try
 
     End Sub
@@ -190,6 +194,7 @@ Public Class clsFunction
         Finally
             Console.WriteLine("End routine")
             Console.ReadLine()
+            If Not reader Is Nothing Then reader.Close()
 
         End Try
 
@@ -416,6 +421,7 @@ Public Class clsFunction
         Finally
             Console.WriteLine("End routine")
             Console.ReadLine()
+            If Not reader Is Nothing Then reader.Close()
 
         End Try
 
@@ -693,7 +699,7 @@ Public Class clsFunction
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

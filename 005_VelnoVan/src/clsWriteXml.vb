@@ -12,8 +12,8 @@ Public Class clsWriteXml
     End Sub
 
     ''' <summary>
-    ''' Overwrites CurrentAccount.xml on each call and writes the password as plain element text. No
-    ''' return value is set, so callers always get False.
+    ''' Overwrites CurrentAccount.xml on each call and writes the password as plain element text.
+    ''' Returns True once the file is written.
     ''' </summary>
     Shared Function fnWriteCurrentAccount(ByVal ACCOUNT_NAME As String, ByVal USER As String, ByVal PASSWORD As String, ByVal SMTP_SERVER As String, ByVal POP_SERVER As String, ByVal SMTP_PORT As String, ByVal POP_PORT As String, ByVal EMAIL As String) As Boolean
 
@@ -57,7 +57,7 @@ Public Class clsWriteXml
         xslX.WriteEndDocument()
 
         xslX.Close()
-
+        Return True
 
 
     End Function

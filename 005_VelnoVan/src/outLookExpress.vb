@@ -247,6 +247,7 @@ Public Class outLookExpress
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -495,7 +496,7 @@ Public Class outLookExpress
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        OpenFileDialog1.DefaultExt = " *.txt"
+        OpenFileDialog1.DefaultExt = "txt"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             Dim strmPath As String = OpenFileDialog1.FileName
@@ -507,7 +508,7 @@ Public Class outLookExpress
         End If
     End Sub
     Private Sub OpenToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        OpenFileDialog1.DefaultExt = " *.txt"
+        OpenFileDialog1.DefaultExt = "txt"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             Dim strmPath As String = OpenFileDialog1.FileName
@@ -515,7 +516,7 @@ Public Class outLookExpress
             Dim tr As New System.IO.StreamReader(strmPath)
             Dim bodyHTML As String
             Do While Not tr.EndOfStream
-                bodyHTML = bodyHTML & tr.ReadLine
+                bodyHTML = bodyHTML & tr.ReadLine & vbCrLf
             Loop
 
             tr.Close()
@@ -525,7 +526,7 @@ Public Class outLookExpress
         End If
     End Sub
     Private Sub OpenToolStripMenuItem_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
-        OpenFileDialog1.DefaultExt = " *.txt"
+        OpenFileDialog1.DefaultExt = "txt"
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
@@ -534,7 +535,7 @@ Public Class outLookExpress
             Dim tr As New System.IO.StreamReader(strmPath)
             Dim bodyHTML As String
             Do While Not tr.EndOfStream
-                bodyHTML = bodyHTML & tr.ReadLine
+                bodyHTML = bodyHTML & tr.ReadLine & vbCrLf
             Loop
 
             tr.Close()

@@ -33,27 +33,33 @@ Public Class AccountTests
         Return doc.SelectSingleNode("/Accounts/ACCOUNT_NAME[@Name='" & Email & "']")
     End Function
 
-    ' Opens Tools > New Account in a main window and lets the steps answer it.
-    Private Sub proAnswerNewAccount(ByVal ParamArray steps() As Action(Of Form))
-        ui.Run(Sub()
+    ' Opens Tools > New Account in a main window and lets the steps answer it; True when the main
+    ' window takes input again afterwards.
+    Private Function fnAnswerNewAccount(ByVal ParamArray steps() As Action(Of Form)) As Boolean
+        Return ui.Run(Function()
             Dim frm As New outLookExpress
             frm.Show()
             Dialogs.Answer(steps)
             frm.NewAccountToolStripMenuItem.PerformClick()
+            Dim enabled As Boolean = frm.Enabled
             frm.Hide()
             Dialogs.Done()
-        End Sub)
-    End Sub
+            Return enabled
+        End Function)
+    End Function
 
     <Fact>
     Public Sub NewAccountIsStoredUnderItsAddressAndMadeCurrent()
         ' The main window's label and the current account hold something else before.
         G_EmailAddress = Nothing
         ui.Run(Sub() VelnoVan.My.MyProject.Forms.outLookExpress.lblAccountOpen.Text = "")
-        proAnswerNewAccount(Sub(dlg)
+        Dim shown As New List(Of String)
+        Assert.True(fnAnswerNewAccount(Sub(dlg)
             proFill(DirectCast(dlg, NewAccounts), "work@example.org")
             Dialogs.Press("BTN_OK")(dlg)
-        End Sub)
+        End Sub, Dialogs.Note(shown)))
+
+        Assert.Equal({"Newly Created Current Account is Activated"}, shown)
 
         Dim account As XmlNode = fnAccount("work@example.org")
         Assert.Equal("tester", account("USER").InnerText)
@@ -72,7 +78,8 @@ Public Class AccountTests
     <Fact>
     Public Sub FieldChecksRefuseShortOrUnequalPasswordsBadAddressesAndBlankFields()
         Dim email As String = Nothing, afterShort As String = Nothing, afterMismatch As String = Nothing
-        proAnswerNewAccount(Sub(dlg)
+        Dim shown As New List(Of String), openAfterOk As Boolean
+        fnAnswerNewAccount(Sub(dlg)
             Dim frm As NewAccounts = DirectCast(dlg, NewAccounts)
             proFill(frm, "nowhere")
             frm.txtEmail.Focus()
@@ -88,10 +95,19 @@ Public Class AccountTests
             frm.txtRETypePassword.Focus()
             frm.txtSmptServer.Focus()
             afterMismatch = frm.txtPassword.Text & frm.txtRETypePassword.Text
-            ' The address was emptied, so OK stores nothing and closes the window.
+            ' The address was emptied, so OK says so, stores nothing and keeps the window open.
+            frm.txtPassword.Text = "secret1"
+            frm.txtRETypePassword.Text = "secret1"
             Dialogs.Press("BTN_OK")(dlg)
-        End Sub, Dialogs.Press("OK"), Dialogs.Press("OK"), Dialogs.Press("OK"))
+            ' Looked at once the click is over, as the user sees it.
+            frm.BeginInvoke(New MethodInvoker(Sub()
+                                                  openAfterOk = frm.Visible
+                                                  Dialogs.Press("BTN_CANCEL")(dlg)
+                                              End Sub))
+        End Sub, Dialogs.Press("OK"), Dialogs.Press("OK"), Dialogs.Press("OK"), Dialogs.Note(shown))
 
+        Assert.Equal({"Please fill in every field"}, shown)
+        Assert.True(openAfterOk)
         Assert.Equal("", email)
         Assert.Equal("abc txtPassword", afterShort)
         Assert.Equal("", afterMismatch)
@@ -101,9 +117,11 @@ Public Class AccountTests
     <Fact>
     Public Sub DuplicateAddressIsRefused()
         clsFunction.proAppendNEWAccount("Home", "tester", "secret1", "home@example.org", "127.0.0.1", "127.0.0.1", "25", "1110")
-        proAnswerNewAccount(Sub(dlg)
+        fnAnswerNewAccount(Sub(dlg)
             proFill(DirectCast(dlg, NewAccounts), "HOME@example.org")
             Dialogs.Press("BTN_OK")(dlg)
+            ' The window stays open for another address; the user gives up.
+            Dialogs.Press("BTN_CANCEL")(dlg)
         End Sub, Dialogs.Press("OK"))
 
         Dim doc As New XmlDocument

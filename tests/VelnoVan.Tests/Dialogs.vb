@@ -62,6 +62,15 @@ Public Module Dialogs
         End Sub
     End Function
 
+    ' Adds the text that a message box shows (Mono keeps it in a field) to the list, then presses OK.
+    Public Function Note(ByVal shown As List(Of String)) As Action(Of Form)
+        Return Sub(dlg)
+            shown.Add(dlg.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+                .Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(dlg))).First(Function(t) t IsNot Nothing AndAlso t <> dlg.Text))
+            Find(Of Button)(dlg, "OK").PerformClick()
+        End Sub
+    End Function
+
     ' Types the text into an input box and presses OK.
     Public Function TypeIn(ByVal text As String) As Action(Of Form)
         Return Sub(dlg)

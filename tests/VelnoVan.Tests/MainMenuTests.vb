@@ -42,8 +42,9 @@ Public Class MainMenuTests
             Return Tuple.Create(shown, first)
         End Function)
 
-        Assert.Equal("<p>one</p><p>two</p>", r.Item1)
-        Assert.Equal("<p>one</p><p>two</p>", r.Item2)
+        ' The opened file keeps its line breaks.
+        Assert.Equal("<p>one</p>" & vbLf & "<p>two</p>" & vbLf, r.Item1)
+        Assert.Equal("<p>one</p>" & vbLf & "<p>two</p>" & vbLf, r.Item2)
         Assert.Equal("<p>three</p>" & Environment.NewLine, File.ReadAllText(saved))
     End Sub
 

@@ -37,10 +37,12 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SendRecvShowsTheReceiveWindowUntilTheReceiveEnds()
         proWriteCurrentAccount("tester@example.org")
+        Dim messages As New List(Of String)
 
         Dim shown As Boolean = ui.Run(Function()
                                           Dim frm As New outLookExpress
                                           frm.Show()
+                                          Dialogs.Answer(Dialogs.Note(messages))
                                           frm.ToolStripButton1.PerformClick()
                                           frm.Hide()
                                           Return Application.OpenForms.OfType(Of ReceiveProgress)().Any(Function(r) r.Visible)
@@ -48,6 +50,9 @@ Public Class MainWindowTests
 
         Assert.True(shown)
         Assert.True(ui.WaitFor(Function() Not Application.OpenForms.OfType(Of ReceiveProgress)().Any(), 30))
+        ui.Run(Sub() Dialogs.Done())
+        ' No server answers on the POP3 port: the user is told why nothing came.
+        Assert.Contains("refused", Assert.Single(messages))
     End Sub
 
     <Fact>

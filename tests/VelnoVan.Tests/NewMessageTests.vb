@@ -182,7 +182,7 @@ Public Class NewMessageTests
 
     <Fact>
     Public Sub PictureFindAndOpenUseTheChosenFiles()
-        Dim picture As String = Path.Combine(folder, "pic.jpg")
+        Dim picture As String = Path.Combine(folder, "my pic.jpg")
         Dim text As String = Path.Combine(folder, "body.txt")
         File.WriteAllBytes(picture, New Byte() {0})
         File.WriteAllText(text, "<b>line one</b>" & vbLf & " line two")
@@ -191,11 +191,15 @@ Public Class NewMessageTests
             Dim frm As NewMessage = fnCompose("one two")
             ' The caret at the start, where the user clicks: Find searches on from the caret.
             DirectCast(frm.HtmlEditor1.Controls(0), RichTextBox).Select(0, 0)
-            Dialogs.Answer(Dialogs.TypeIn("two"), Dialogs.PickFile(picture), Dialogs.PickFile(text))
+            Dialogs.Answer(Dialogs.TypeIn("two"), Dialogs.PickFile(picture), Dialogs.PickFile(picture), Dialogs.PickFile(text))
             frm.FindToolStripMenuItem.PerformClick()
             Dim found As String = fnSelection(frm.HtmlEditor1)
             frm.PictureToolStripMenuItem.PerformClick()
             Dim withPicture As String = frm.HtmlEditor1.InnerHtml
+            ' The tool bar's picture button inserts it the same way.
+            frm.HtmlEditor1.InnerHtml = ""
+            frm.BTN_InsertPicture.PerformClick()
+            withPicture &= " | " & frm.HtmlEditor1.InnerHtml
             frm.ToolStripMenuItem5.PerformClick()
             Dialogs.Done()
             Dim opened As String = frm.HtmlEditor1.InnerHtml
@@ -206,7 +210,8 @@ Public Class NewMessageTests
         End Function)
 
         Assert.Equal("two", r.Item1)
-        Assert.Equal("one <img src=" & picture & ">", r.Item2)
+        ' The src is quoted, so a path with a space stays whole.
+        Assert.Equal("one <img src=""" & picture & """> | <img src=""" & picture & """>", r.Item2)
         Assert.Equal("<b>line one</b>" & vbLf & " line two" & vbLf, r.Item3)
         Assert.Equal(r.Item3, r.Item4)
     End Sub
@@ -249,9 +254,9 @@ Public Class NewMessageTests
 
         ui.Run(Sub()
             Using frm As New NewMessage
-                ' An entry counts only when a comma ends it: a lone path is not copied.
+                ' A lone path, with no comma after it, is copied too.
                 frm.proSaveAttachFile(Path.Combine(folder, "y.txt"), target)
-                Assert.False(File.Exists(Path.Combine(target, "y.txt")))
+                Assert.True(File.Exists(Path.Combine(target, "y.txt")))
                 frm.proSaveAttachFile(Path.Combine(folder, "x.txt") & "," & Path.Combine(folder, "y.txt") & ",", target)
             End Using
         End Sub)

@@ -64,10 +64,19 @@ Public Class ReceiveMailTests
             proNewAccount(servers.Pop3Port)
             servers.proDeliver("new/1.lines", "Message-Id: <lines@example.org>" & vbCrLf & "Subject: Lines" & vbCrLf & _
                 "Content-Type: text/html" & vbCrLf & vbCrLf & "<html><body>line one" & vbCrLf & "and line two</body></html>" & vbCrLf)
+            ' Headers after Content-Type, and a body line starting with a dot (the server doubles it).
+            servers.proDeliver("new/2.dots", "Content-Type: text/html" & vbCrLf & "Message-Id: <dots@example.org>" & vbCrLf & _
+                "Subject: Dots" & vbCrLf & vbCrLf & "<html><body>up" & vbCrLf & ".5 percent</body></html>" & vbCrLf)
+            servers.proDeliver("new/3.after", fnMessage("after", "After"))
             ReceiveProgress.proReceive()
 
-            Dim mail As XmlNode = Assert.Single(fnStoredMails().Cast(Of XmlNode)())
-            Assert.Equal("<html><body>line one" & vbLf & "and line two</body></html>", mail("msgBody").InnerText)
+            Dim mails As XmlNode() = fnStoredMails().Cast(Of XmlNode)().ToArray()
+            Assert.Equal(3, mails.Length)
+            Assert.Equal("<html><body>line one" & vbLf & "and line two</body></html>", mails(0)("msgBody").InnerText)
+            Assert.Equal(" Dots", mails(1)("Subject").InnerText)
+            Assert.Equal(" <dots@example.org>", mails(1)("Message-Id").InnerText)
+            Assert.Equal("<html><body>up" & vbLf & ".5 percent</body></html>", mails(1)("msgBody").InnerText)
+            Assert.Equal(" After", mails(2)("Subject").InnerText)
         End Using
     End Sub
 
@@ -100,14 +109,12 @@ Public Class ReceiveMailTests
         Assert.Equal("", G_ArrmsgBody(2))
     End Sub
 
-    ' A server whose PASS reply carries no count: the session ends there, nothing is stored.
-    <Fact>
-    Public Sub PassReplyWithoutACountEndsTheSession()
+    ' A POP3 server on a free port of 127.0.0.1, made the current account's, for one session: it
+    ' greets, answers each command it reads with the next reply, and closes after the last one.
+    Private Shared Function fnOneSession(ByVal commands As List(Of String), ByVal ParamArray replies() As String) As Thread
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         proNewAccount(CType(listener.LocalEndpoint, IPEndPoint).Port)
-        Dim commands As New List(Of String)
-        ' The replies to USER, PASS and (were it sent) STAT; a read waits 2 s at most.
         Dim server As New Thread(Sub()
                                      Try
                                          Using client As TcpClient = listener.AcceptTcpClient()
@@ -116,23 +123,72 @@ Public Class ReceiveMailTests
                                              Dim reader As New StreamReader(stream)
                                              Dim writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
                                              writer.WriteLine("+OK ready")
-                                             For Each reply As String In {"+OK", "+OK logged in", "+OK 1 10"}
+                                             For Each reply As String In replies
                                                  commands.Add(reader.ReadLine())
                                                  writer.WriteLine(reply)
                                              Next
                                          End Using
                                      Catch ex As Exception
-                                         ' No client came, or it sent nothing more.
+                                         ' The client went away.
+                                     Finally
+                                         listener.Stop()
                                      End Try
                                  End Sub) With {.IsBackground = True}
         server.Start()
+        Return server
+    End Function
 
-        clsRetriveMail.proReceiveMail()
+    ' Receives on a thread of its own, as Send/Recv does, answering its message boxes; False when
+    ' the receive has not ended within 20 s.
+    Private Function fnReceive(ByVal shown As List(Of String)) As Boolean
+        ui.Run(Sub() Dialogs.Answer(Dialogs.Note(shown)))
+        Dim receive As New Thread(AddressOf ReceiveProgress.proReceive) With {.IsBackground = True}
+        receive.Start()
+        Dim ended As Boolean = receive.Join(20000)
+        ui.Run(Sub() Dialogs.Done())
+        Return ended
+    End Function
+
+    ' A server whose PASS reply carries no count: STAT gives it, and the mail is fetched.
+    <Fact>
+    Public Sub PassReplyWithoutACountGoesOnToStat()
+        Dim commands As New List(Of String), shown As New List(Of String)
+        Dim server As Thread = fnOneSession(commands, "+OK", "+OK logged in", "+OK 1 10", _
+            "+OK 10 octets" & vbCrLf & fnMessage("plain", "Plain") & ".", "+OK bye")
+
+        Assert.True(fnReceive(shown))
         server.Join(10000)
-        listener.Stop()
 
-        Assert.Equal({"USER " & Address, "PASS " & Secret}, commands)
+        Assert.Equal({"USER " & Address, "PASS " & Secret, "STAT", "RETR 1", "QUIT"}, commands)
+        Assert.Empty(shown)
+        Assert.Equal(" Plain", Assert.Single(fnStoredMails().Cast(Of XmlNode)())("Subject").InnerText)
+    End Sub
+
+    ' A receive that fails is reported to the user and stores nothing.
+    <Fact>
+    Public Sub FailuresDuringAReceiveAreShownAndStoreNothing()
+        ' The connection closes in the middle of a message.
+        Dim shown As New List(Of String)
+        Dim server As Thread = fnOneSession(New List(Of String), "+OK", "+OK Mailbox open, 1 messages", "+OK 1 10", _
+            "+OK 10 octets" & vbCrLf & "Subject: Cut" & vbCrLf & "Content-Type: text/html" & vbCrLf & vbCrLf & "<html>")
+        Assert.True(fnReceive(shown))
+        server.Join(10000)
+        Assert.Contains("closed", Assert.Single(shown))
         Assert.Empty(fnStoredMails())
+
+        ' The current account has no mail box in MailReader.xml.
+        shown.Clear()
+        server = fnOneSession(New List(Of String), "+OK", "+OK Mailbox open, 1 messages", "+OK 1 10", _
+            "+OK 10 octets" & vbCrLf & fnMessage("lost", "Lost") & ".", "+OK bye")
+        Dim doc As New XmlDocument
+        doc.Load(Path.Combine(Application.StartupPath, "MailReader.xml"))
+        Dim box As XmlNode = doc.SelectSingleNode("//MailBox")
+        box.ParentNode.RemoveChild(box)
+        doc.Save(Path.Combine(Application.StartupPath, "MailReader.xml"))
+        Assert.True(fnReceive(shown))
+        server.Join(10000)
+        Assert.Single(shown)
+        Assert.DoesNotContain("Lost", File.ReadAllText(Path.Combine(Application.StartupPath, "MailReader.xml")))
     End Sub
 
     <Fact>

@@ -82,6 +82,8 @@ Public Class SendMailTests
                                                  Dim drafts As String() = fnListedSubjects(frm, "ndDraft")
                                                  Dim outBox As String() = fnListedSubjects(frm, "ndOutBox")
                                                  proChooseMail(frm, 0)
+                                                 ' No POP3 server here: the receive's error is answered.
+                                                 Answer(Press("OK"))
                                                  frm.ToolStripButton1.PerformClick()
                                                  Dim outBoxAfter As String() = frm.lvwMailDetail.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text).ToArray()
                                                  Dim sentItems As String() = fnListedSubjects(frm, "ndSentItem")
@@ -97,6 +99,7 @@ Public Class SendMailTests
             Assert.Contains("Subject: Later", delivered)
             Assert.Contains("<i>Later</i>", delivered)
             Assert.True(ui.WaitFor(Function() Not Application.OpenForms.OfType(Of ReceiveProgress)().Any(), 30))
+            ui.Run(Sub() Done())
         End Using
     End Sub
 
@@ -109,10 +112,10 @@ Public Class SendMailTests
             ui.Run(Sub()
                        Dim frm As New outLookExpress
                        frm.Show()
-                       For Each attached As String In {attachment & ",", ""}
+                       For Each attached As String In {attachment & ",", "", attachment}
                            frm.StripDpDownButtonCreateMail.PerformClick()
                            Dim msg As NewMessage = Application.OpenForms.OfType(Of NewMessage)().Last(Function(m) m.Visible)
-                           proCompose(msg, If(attached = "", "Second", "First"))
+                           proCompose(msg, If(attached = "", "Second", If(attached = attachment, "Third", "First")))
                            msg.AttachFileName = attached
                            Answer(Press("OK"))
                            msg.CloseToolStripMenuItem1.PerformClick()
@@ -122,9 +125,11 @@ Public Class SendMailTests
                    End Sub)
 
             Dim delivered As String() = servers.fnDelivered()
-            Assert.Equal(2, delivered.Length)
+            Assert.Equal(3, delivered.Length)
             Assert.Contains("filename=""send-test.txt""", delivered.Single(Function(m) m.Contains("Subject: First")))
             Assert.DoesNotContain("filename=", delivered.Single(Function(m) m.Contains("Subject: Second")))
+            ' A list whose only path has no comma after it still attaches that file.
+            Assert.Contains("filename=""send-test.txt""", delivered.Single(Function(m) m.Contains("Subject: Third")))
         End Using
     End Sub
 

@@ -41,6 +41,7 @@ Public Class clsRetriveMail
     ''' QUIT. Any exception ends it, and its message is shown to the user.
     ''' </summary>
     Public Shared Sub proReceiveMail()
+        Dim obj_TcpClient As System.Net.Sockets.TcpClient = Nothing
         Try
 
             Dim clsRetriveMail As New clsRetriveMail()
@@ -51,7 +52,7 @@ Public Class clsRetriveMail
 
             ' Server and port come from the globals set through clsSetEmailAccount; CInt throws
             ' here if the port text is not numeric.
-            Dim obj_TcpClient As New System.Net.Sockets.TcpClient(G_POP3_Server, CInt(G_POP3_Port))
+            obj_TcpClient = New System.Net.Sockets.TcpClient(G_POP3_Server, CInt(G_POP3_Port))
 
             '*******************************
             'Show the Outward Write Command
@@ -214,6 +215,7 @@ Public Class clsRetriveMail
 
 
         Catch myErr As Exception
+            If obj_TcpClient IsNot Nothing Then obj_TcpClient.Close()
             MsgBox(myErr.Message)
 
         End Try

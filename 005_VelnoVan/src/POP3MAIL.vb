@@ -103,7 +103,6 @@ Public Class clsRetriveMail
             ' And does not short-circuit, so the count is parsed even when the reply does not
             ' start with "+OK Mailbox".
             If ((Mid(stIn, 1, 11) = "+OK Mailbox") And (Val(Mid(stIn, InStr(stIn, ",") + 1, 3)) <= 0)) Then
-                obj_TcpClient.Close()
                 Exit Sub
             End If
 
@@ -127,7 +126,6 @@ Public Class clsRetriveMail
                 pas = InStr(stCount, " ")
                 stCount = Mid(stCount, 1, CInt(pas) - 1)
                 If (Trim(stCount) = "") Then
-                    obj_TcpClient.Close()
                     Exit Sub
                 End If
                 Dim totalMail As Integer
@@ -207,7 +205,6 @@ Public Class clsRetriveMail
                 sendBytes = System.Text.Encoding.ASCII.GetBytes(stOutWrite.ToCharArray())
                 st.Write(sendBytes, 0, sendBytes.Length)
                 Console.WriteLine(stIn + " +In Write+")
-                obj_TcpClient.Close()
                 proRedimArray(1)
             Else
                 Throw New Pop3Exception(stIn)
@@ -215,9 +212,10 @@ Public Class clsRetriveMail
 
 
         Catch myErr As Exception
-            If obj_TcpClient IsNot Nothing Then obj_TcpClient.Close()
             MsgBox(myErr.Message)
 
+        Finally
+            If obj_TcpClient IsNot Nothing Then obj_TcpClient.Close()
         End Try
     End Sub
     ''' <summary>

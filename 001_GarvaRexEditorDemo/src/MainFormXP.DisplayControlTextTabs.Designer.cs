@@ -15,7 +15,7 @@ using GarvaRex.Netrix.WebEditing.Events;
 using GarvaRex.Netrix.WebEditing.Elements;
 namespace GarvaRex.EditorDemo {
     partial class MainFormXP {
-        private void InitializeComponentPart5() {
+        private void InitializeDisplayControlAndTextTabs() {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
             this.ribbonButton163.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
             this.ribbonButton163.DropDownArrowSize = new System.Drawing.Size(5, 3);

@@ -29,7 +29,7 @@ namespace GarvaRex.EditorDemo
         /// every field used here must already be constructed; image keys must match MainFormXP
         /// resource names.
         /// </summary>
-        private void InitializeComponentPart2()
+        private void InitializeEditFormatAndInsertTabs()
         {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
             this.cmdcmdGlyphVariantNone.ToolTip = null;

@@ -10,7 +10,7 @@ namespace GarvaRex.EditorDemo
 		/// <summary>
 		/// Images load by field-name keys, so renaming a button needs matching resource entries.
 		/// </summary>
-		private void InitializeComponentPart4()
+		private void InitializeGridSizeItems()
         {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
             this.ribbonButton73.DropDownArrowSize = new System.Drawing.Size(5, 3);

@@ -7,7 +7,7 @@ namespace GarvaRex.EditorDemo {
         /// <summary>
         /// Controls must already exist; table, colour and size controls start disabled.
         /// </summary>
-        private void InitializeComponentPart3() {
+        private void InitializeInsertAndDisplayTabs() {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
             this.cmdbuttonHeading1.Click += new System.EventHandler(this.cmdbuttonHeading1_Click);
             this.cmdbuttonHeading2.AltKey = null;

@@ -13,7 +13,7 @@ namespace GarvaRex.EditorDemo
         /// <summary>
         /// Resource keys follow field names, so renaming a button loses its image.
         /// </summary>
-        private void InitializeComponentPart8()
+        private void InitializeSpareItemsAndForm()
         {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
             ((System.Windows.Forms.RibbonItem)(this.ribbonButton248)).Text = "More Commands";

@@ -29,7 +29,7 @@ namespace GarvaRex.EditorDemo
         /// constructed; the dock skin is built from local gradients and assigned to dockPanel at
         /// the end.
         /// </summary>
-        private void InitializeComponentPart7()
+        private void InitializeSpellCheckerAboutTabAndControls()
         {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
             WeifenLuo.WinFormsUI.Docking.DockPanelSkin dockPanelSkin8 = new WeifenLuo.WinFormsUI.Docking.DockPanelSkin();

@@ -5,10 +5,10 @@ namespace GarvaRex.EditorDemo
         /// <summary>
         /// Configures the controls that the other parts create but leave unset: the rest of the
         /// Text tab, the Styles, HelpLine Options and Spell Checker tabs, and the first half of
-        /// cmdbuttonLanguageAU, which Part7 finishes. Tab captions must stay as ShowHideControl
-        /// matches them.
+        /// cmdbuttonLanguageAU, which InitializeSpellCheckerAboutTabAndControls finishes. Tab
+        /// captions must stay as ShowHideControl matches them.
         /// </summary>
-        private void InitializeComponentPart6()
+        private void InitializeStylesHelpLineAndSpellCheckerTabs()
         {
             // 
             // cmdbuttonTextManipulationUppercase

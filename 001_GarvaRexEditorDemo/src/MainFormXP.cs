@@ -785,13 +785,13 @@ namespace GarvaRex.EditorDemo
             this.cmdcmdGlyphVariantNone.Style = System.Windows.Forms.RibbonButtonStyle.Normal;
             this.cmdcmdGlyphVariantNone.Tag = null;
             this.cmdcmdGlyphVariantNone.Text = "No Glyphs";
-            this.InitializeComponentPart2();
-            this.InitializeComponentPart3();
-            this.InitializeComponentPart4();
-            this.InitializeComponentPart5();
-            this.InitializeComponentPart6();
-            this.InitializeComponentPart7();
-            this.InitializeComponentPart8();
+            this.InitializeEditFormatAndInsertTabs();
+            this.InitializeInsertAndDisplayTabs();
+            this.InitializeGridSizeItems();
+            this.InitializeDisplayControlAndTextTabs();
+            this.InitializeStylesHelpLineAndSpellCheckerTabs();
+            this.InitializeSpellCheckerAboutTabAndControls();
+            this.InitializeSpareItemsAndForm();
         }
 
     }

@@ -391,7 +391,7 @@ namespace GarvaRex.EditorDemo
             this.ribbon.OrbDropDown.RecentItems.Add(this.ribbonOrbRecentItem1);
             this.ribbon.OrbDropDown.Size = new System.Drawing.Size(527, 336);
             this.ribbon.OrbDropDown.TabIndex = 0;
-            this.ribbon.OrbImage = ((System.Drawing.Image)(null));
+            this.ribbon.OrbImage = null;
             this.ribbon.QuickAcessToolbar.AltKey = null;
             this.ribbon.QuickAcessToolbar.Image = null;
             this.ribbon.QuickAcessToolbar.Items.Add(this.cmdNew);

@@ -236,7 +236,7 @@ namespace GarvaRex.EditorDemo
         private System.Windows.Forms.RibbonButton cmdbuttonGroupTextSelectWord;
         private System.Windows.Forms.RibbonButton cmdbuttonGroupTextSelectSentence;
         private System.Windows.Forms.RibbonButton cmdbuttonGroupTextSelectParagraph;
-        private System.Windows.Forms.RibbonButton cmdButtonbuttonTextSelectAll;
+        private System.Windows.Forms.RibbonButton cmdButtonTextSelectAll;
         private System.Windows.Forms.RibbonTab ribbonTab6;
         private System.Windows.Forms.RibbonPanel ribbonPanel19;
         private System.Windows.Forms.RibbonButton cmdbuttonHelpStyles;

@@ -134,7 +134,7 @@ namespace GarvaRex.EditorDemo
         //			==================================================================================================
         //			TEXT FORMATTING OPERATIONS
         //			==================================================================================================
-        private void cmdButtonbuttonTextSelectAll_Click(object sender, EventArgs e)
+        private void cmdButtonTextSelectAll_Click(object sender, EventArgs e)
         {
             EditorDocument.HtmlEditor.TextFormatting.SelectAll();
         }
@@ -367,7 +367,7 @@ namespace GarvaRex.EditorDemo
         /// All three colours are taken as true colours from the dialog, then the search is run
         /// again so the new style shows at once on the current search text.
         /// </summary>
-        void LineHighLightStyleDialog_SelecLineStyle(object sender, EventArgs e)
+        void LineHighLightStyleDialog_SelectLineStyle(object sender, EventArgs e)
         {
             currentStyle.TextColor = new HighlightColor(LineHighLightStyleDialog.ForeColor,
                                                         ColorType.TrueColor);
@@ -395,7 +395,7 @@ namespace GarvaRex.EditorDemo
             {
                 LineHighLightStyleDialog = new GarvaRex.EditorDemo.Dialogs.LineHighLightStyle();
                 // Handlers are added once, where the dialog is made; a reused dialog keeps them.
-                LineHighLightStyleDialog.SelecLineStyle += new EventHandler(LineHighLightStyleDialog_SelecLineStyle);
+                LineHighLightStyleDialog.SelectLineStyle += new EventHandler(LineHighLightStyleDialog_SelectLineStyle);
                 LineHighLightStyleDialog.FormClosing += new FormClosingEventHandler(LineHighLightStyleDialog_FormClosing);
             }
             ApplyLineStyle();
@@ -796,7 +796,7 @@ namespace GarvaRex.EditorDemo
             ForeColorDialog = null;
         }
 
-        void ForeColorDialog_SelecFontColor(object sender, EventArgs e)
+        void ForeColorDialog_SelectFontColor(object sender, EventArgs e)
         {
             EditorDocument.HtmlEditor.TextFormatting.ForeColor = ForeColorDialog.SelectedColor;
         }
@@ -806,7 +806,7 @@ namespace GarvaRex.EditorDemo
             if (ForeColorDialog == null)
             {
                 ForeColorDialog = new GarvaRex.EditorDemo.Dialogs.ColorPicker();
-                ForeColorDialog.SelecFontColor += new EventHandler(ForeColorDialog_SelecFontColor);
+                ForeColorDialog.SelectFontColor += new EventHandler(ForeColorDialog_SelectFontColor);
                 ForeColorDialog.FormClosing += new FormClosingEventHandler(ForeColorDialog_FormClosing);
             }
             ApplyForeColor();            

@@ -22,20 +22,20 @@ namespace GarvaRex.EditorDemo
             // 
             // ribbonPanel25
             // 
-            this.ribbonPanel25.Items.Add(this.cmdButtonbuttonTextSelectAll);
+            this.ribbonPanel25.Items.Add(this.cmdButtonTextSelectAll);
             this.ribbonPanel25.Items.Add(this.cmdbuttonGroupTextSelectParagraph);
             this.ribbonPanel25.Items.Add(this.cmdbuttonGroupTextSelectSentence);
             this.ribbonPanel25.Items.Add(this.cmdbuttonGroupTextSelectWord);
             this.ribbonPanel25.Items.Add(this.cmdbuttonGroupTextShowSelection);
             this.ribbonPanel25.Text = "Select Text";
             // 
-            // cmdButtonbuttonTextSelectAll
+            // cmdButtonTextSelectAll
             // 
-            this.cmdButtonbuttonTextSelectAll.Image = global::GarvaRex.EditorDemo.Properties.Resources.text_marked;
-            this.cmdButtonbuttonTextSelectAll.MaxSizeMode = System.Windows.Forms.RibbonElementSizeMode.Medium;
-            this.cmdButtonbuttonTextSelectAll.SmallImage = global::GarvaRex.EditorDemo.Properties.Resources.text_marked1;
-            this.cmdButtonbuttonTextSelectAll.Text = "Select All";
-            this.cmdButtonbuttonTextSelectAll.Click += new System.EventHandler(this.cmdButtonbuttonTextSelectAll_Click);
+            this.cmdButtonTextSelectAll.Image = global::GarvaRex.EditorDemo.Properties.Resources.text_marked;
+            this.cmdButtonTextSelectAll.MaxSizeMode = System.Windows.Forms.RibbonElementSizeMode.Medium;
+            this.cmdButtonTextSelectAll.SmallImage = global::GarvaRex.EditorDemo.Properties.Resources.text_marked1;
+            this.cmdButtonTextSelectAll.Text = "Select All";
+            this.cmdButtonTextSelectAll.Click += new System.EventHandler(this.cmdButtonTextSelectAll_Click);
             // 
             // cmdbuttonGroupTextSelectParagraph
             // 

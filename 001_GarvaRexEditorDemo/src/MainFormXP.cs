@@ -249,7 +249,7 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonGroupTextSelectWord = new System.Windows.Forms.RibbonButton();
             this.cmdbuttonGroupTextSelectSentence = new System.Windows.Forms.RibbonButton();
             this.cmdbuttonGroupTextSelectParagraph = new System.Windows.Forms.RibbonButton();
-            this.cmdButtonbuttonTextSelectAll = new System.Windows.Forms.RibbonButton();
+            this.cmdButtonTextSelectAll = new System.Windows.Forms.RibbonButton();
             this.ribbonTab6 = new System.Windows.Forms.RibbonTab();
             this.ribbonPanel19 = new System.Windows.Forms.RibbonPanel();
             this.cmdbuttonHelpStyles = new System.Windows.Forms.RibbonButton();

@@ -4,7 +4,7 @@ namespace GarvaRex.EditorDemo.Dialogs
 {
     /// <summary>
     /// Chooses the colour of the selected text: the background colour dialog's swatches, raising
-    /// SelecFontColor when one is clicked; the dialog stays open until it is closed.
+    /// SelectFontColor when one is clicked; the dialog stays open until it is closed.
     /// </summary>
     public class ColorPicker : ColorSelector
     {
@@ -14,13 +14,13 @@ namespace GarvaRex.EditorDemo.Dialogs
             Text = "Font Colour";
             SelectColor += delegate
             {
-                if (SelecFontColor != null)
+                if (SelectFontColor != null)
                 {
-                    SelecFontColor(this, EventArgs.Empty);
+                    SelectFontColor(this, EventArgs.Empty);
                 }
             };
         }
 
-        public event EventHandler SelecFontColor;
+        public event EventHandler SelectFontColor;
     }
 }

@@ -7,7 +7,7 @@ namespace GarvaRex.EditorDemo.Dialogs
 {
     /// <summary>
     /// Chooses the colours of the text highlight: text colour (ForeColor), line colour and
-    /// background colour. Apply raises SelecLineStyle; the dialog stays open until it is closed.
+    /// background colour. Apply raises SelectLineStyle; the dialog stays open until it is closed.
     /// </summary>
     public partial class LineHighLightStyle : Form
     {
@@ -16,7 +16,7 @@ namespace GarvaRex.EditorDemo.Dialogs
             InitializeComponent();
         }
 
-        public event EventHandler SelecLineStyle;
+        public event EventHandler SelectLineStyle;
 
         public Color LineColor
         {
@@ -35,9 +35,9 @@ namespace GarvaRex.EditorDemo.Dialogs
 
         private void btnApply_Click(object sender, EventArgs e)
         {
-            if (SelecLineStyle != null)
+            if (SelectLineStyle != null)
             {
-                SelecLineStyle(this, EventArgs.Empty);
+                SelectLineStyle(this, EventArgs.Empty);
             }
         }
 

@@ -255,7 +255,7 @@ namespace GarvaRex.EditorDemo
             {
                 foreach (IHighLightSegment segment in textHighlightSegments)
                 {
-                    ((HighLightSegment)segment).RemoveSegment();
+                    segment.RemoveSegment();
                 }
             }
         }
@@ -298,13 +298,11 @@ namespace GarvaRex.EditorDemo
         private void ribbon_ActiveTabChanged(object sender, EventArgs e)
         {
                      
-            IList<RibbonTab> tabCol = ribbon.Tabs;
-            foreach (RibbonTab tab in tabCol)
+            foreach (RibbonTab tab in ribbon.Tabs)
             {
-                string name = tab.Text;
                 if (tab.Selected)
                 {
-                    ShowHideControl(name);
+                    ShowHideControl(tab.Text);
                 }
             }
 
@@ -646,14 +644,10 @@ namespace GarvaRex.EditorDemo
             cmdPositionMultipleSelection.Enabled = this.cmdbuttonAbsolutePosition.Checked;
         }
 
-        /// <summary>
-        /// The cast to the concrete editor type is needed because the ruler properties are used
-        /// only through that class here.
-        /// </summary>
         private void cmdtoggleRuler_Click(object sender, EventArgs e)
         {
-           ((GarvaRex.Netrix.HtmlEditor)EditorDocument.HtmlEditor).ShowHorizontalRuler = this.cmdtoggleRuler.Checked;
-           ((GarvaRex.Netrix.HtmlEditor)EditorDocument.HtmlEditor).ShowVerticalRuler = this.cmdtoggleRuler.Checked;       
+           EditorDocument.HtmlEditor.ShowHorizontalRuler = this.cmdtoggleRuler.Checked;
+           EditorDocument.HtmlEditor.ShowVerticalRuler = this.cmdtoggleRuler.Checked;       
         }
 
         private void cmdGrid_Click(object sender, EventArgs e)

@@ -1,4 +1,0 @@
-Partial Public Class NewMessage
-    Inherits System.Windows.Forms.Form
-
-End Class

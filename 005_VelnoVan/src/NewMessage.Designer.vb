@@ -17,7 +17,7 @@ Partial Class NewMessage
         Me.SaveToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem
         Me.PageSetUpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintPrivewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintPreviewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PrintToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.VersionsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.PrintLayOutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -36,7 +36,7 @@ Partial Class NewMessage
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.ToolStripbtnCut = New System.Windows.Forms.ToolStripButton
         Me.ToolStripBtnCopy = New System.Windows.Forms.ToolStripButton
-        Me.ToolStripBtnPast = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripBtnPaste = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripButtonUndo = New System.Windows.Forms.ToolStripButton
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton
@@ -44,7 +44,7 @@ Partial Class NewMessage
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CopyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PastToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PasteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.AttachmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -52,9 +52,9 @@ Partial Class NewMessage
         Me.PictureToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HorizontalLineToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.SytleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StyleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.NormalToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.FormatedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FormattedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AddressToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Heading1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Heading2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -74,7 +74,7 @@ Partial Class NewMessage
         Me.BackgroundToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSplitButton3 = New System.Windows.Forms.ToolStripSplitButton
         Me.SubMnuBlackBackGround = New System.Windows.Forms.ToolStripMenuItem
-        Me.submnuMarronBackGround = New System.Windows.Forms.ToolStripMenuItem
+        Me.submnuMaroonBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuGreenBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuNavyBAckGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuPurpleBackGround = New System.Windows.Forms.ToolStripMenuItem
@@ -82,7 +82,7 @@ Partial Class NewMessage
         Me.submnuGrayBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuSilverBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuRedBackGround = New System.Windows.Forms.ToolStripMenuItem
-        Me.submnuYellobackGround = New System.Windows.Forms.ToolStripMenuItem
+        Me.submnuYellowBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuBlueBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuWhiteBackGround = New System.Windows.Forms.ToolStripMenuItem
         Me.FindToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -102,7 +102,7 @@ Partial Class NewMessage
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripMenuItem4Style = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuStripNormal = New System.Windows.Forms.ToolStripMenuItem
-        Me.submnuStripFormated = New System.Windows.Forms.ToolStripMenuItem
+        Me.submnuStripFormatted = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuStripAddress = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuStripHeading1 = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuStripHeading2 = New System.Windows.Forms.ToolStripMenuItem
@@ -124,28 +124,28 @@ Partial Class NewMessage
         Me.submnuMaroon = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuGreen = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuNavy = New System.Windows.Forms.ToolStripMenuItem
-        Me.submnuPruple = New System.Windows.Forms.ToolStripMenuItem
+        Me.submnuPurple = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuTeal = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuGray = New System.Windows.Forms.ToolStripMenuItem
-        Me.submnuSliver = New System.Windows.Forms.ToolStripMenuItem
+        Me.submnuSilver = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuRed = New System.Windows.Forms.ToolStripMenuItem
-        Me.submnuYello = New System.Windows.Forms.ToolStripMenuItem
+        Me.submnuYellow = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuBlue = New System.Windows.Forms.ToolStripMenuItem
         Me.submnuWhite = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
         Me.btnNumberBullet = New System.Windows.Forms.ToolStripButton
-        Me.btnDotBullot = New System.Windows.Forms.ToolStripButton
+        Me.btnDotBullet = New System.Windows.Forms.ToolStripButton
         Me.btnRightMove = New System.Windows.Forms.ToolStripButton
         Me.btnLeftMove = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
         Me.btnLeftAlign = New System.Windows.Forms.ToolStripButton
         Me.btnCenterAlign = New System.Windows.Forms.ToolStripButton
         Me.btnRightAlign = New System.Windows.Forms.ToolStripButton
-        Me.bthJustified = New System.Windows.Forms.ToolStripButton
+        Me.btnJustified = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator
         Me.BTN_InsertLine = New System.Windows.Forms.ToolStripLabel
         Me.BTN_InsertPicture = New System.Windows.Forms.ToolStripButton
-        Me.BTH_Bc = New System.Windows.Forms.Button
+        Me.BTN_Bc = New System.Windows.Forms.Button
         Me.BTN_CC = New System.Windows.Forms.Button
         Me.txtSendCC = New System.Windows.Forms.TextBox
         Me.txtSendTo = New System.Windows.Forms.TextBox
@@ -202,7 +202,7 @@ Partial Class NewMessage
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem1, Me.CloseToolStripMenuItem1, Me.SaveToolStripMenuItem1, Me.ToolStripMenuItem5, Me.SaveAsToolStripMenuItem1, Me.SaveAsWebPageToolStripMenuItem1, Me.FileSearchToolStripMenuItem1, Me.PageSetUpToolStripMenuItem1, Me.PrintPrivewToolStripMenuItem, Me.PrintToolStripMenuItem1, Me.VersionsToolStripMenuItem1})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem1, Me.CloseToolStripMenuItem1, Me.SaveToolStripMenuItem1, Me.ToolStripMenuItem5, Me.SaveAsToolStripMenuItem1, Me.SaveAsWebPageToolStripMenuItem1, Me.FileSearchToolStripMenuItem1, Me.PageSetUpToolStripMenuItem1, Me.PrintPreviewToolStripMenuItem, Me.PrintToolStripMenuItem1, Me.VersionsToolStripMenuItem1})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
         Me.FileToolStripMenuItem.Text = "&File"
@@ -237,11 +237,11 @@ Partial Class NewMessage
         Me.PageSetUpToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
         Me.PageSetUpToolStripMenuItem1.Text = "Page SetUp"
         '
-        'PrintPrivewToolStripMenuItem
+        'PrintPreviewToolStripMenuItem
         '
-        Me.PrintPrivewToolStripMenuItem.Name = "PrintPrivewToolStripMenuItem"
-        Me.PrintPrivewToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
-        Me.PrintPrivewToolStripMenuItem.Text = "Print Privew"
+        Me.PrintPreviewToolStripMenuItem.Name = "PrintPreviewToolStripMenuItem"
+        Me.PrintPreviewToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.PrintPreviewToolStripMenuItem.Text = "Print Privew"
         '
         'PrintToolStripMenuItem1
         '
@@ -392,7 +392,7 @@ Partial Class NewMessage
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripBtnSend, Me.ToolStripSeparator1, Me.ToolStripbtnCut, Me.ToolStripBtnCopy, Me.ToolStripBtnPast, Me.ToolStripSeparator9, Me.ToolStripButtonUndo, Me.ToolStripButton1, Me.ToolStripSeparator2, Me.BTNStrip_Attachment, Me.ToolStripSplitButton1})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripBtnSend, Me.ToolStripSeparator1, Me.ToolStripbtnCut, Me.ToolStripBtnCopy, Me.ToolStripBtnPaste, Me.ToolStripSeparator9, Me.ToolStripButtonUndo, Me.ToolStripButton1, Me.ToolStripSeparator2, Me.BTNStrip_Attachment, Me.ToolStripSplitButton1})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(752, 36)
@@ -419,15 +419,15 @@ Partial Class NewMessage
         Me.ToolStripBtnCopy.Text = "Copy"
         Me.ToolStripBtnCopy.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
-        'ToolStripBtnPast
+        'ToolStripBtnPaste
         '
-        Me.ToolStripBtnPast.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.ToolStripBtnPast.Image = CType(resources.GetObject("ToolStripBtnPast.Image"), System.Drawing.Image)
-        Me.ToolStripBtnPast.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripBtnPast.Name = "ToolStripBtnPast"
-        Me.ToolStripBtnPast.Size = New System.Drawing.Size(32, 33)
-        Me.ToolStripBtnPast.Text = "Past"
-        Me.ToolStripBtnPast.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.ToolStripBtnPaste.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.ToolStripBtnPaste.Image = CType(resources.GetObject("ToolStripBtnPaste.Image"), System.Drawing.Image)
+        Me.ToolStripBtnPaste.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripBtnPaste.Name = "ToolStripBtnPaste"
+        Me.ToolStripBtnPaste.Size = New System.Drawing.Size(32, 33)
+        Me.ToolStripBtnPaste.Text = "Past"
+        Me.ToolStripBtnPaste.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'ToolStripSeparator9
         '
@@ -466,7 +466,7 @@ Partial Class NewMessage
         '
         'EditToolStripMenuItem
         '
-        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CutToolStripMenuItem, Me.CopyToolStripMenuItem, Me.PastToolStripMenuItem, Me.ClearToolStripMenuItem, Me.SelectAToolStripMenuItem})
+        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CutToolStripMenuItem, Me.CopyToolStripMenuItem, Me.PasteToolStripMenuItem, Me.ClearToolStripMenuItem, Me.SelectAToolStripMenuItem})
         Me.EditToolStripMenuItem.Name = "EditToolStripMenuItem"
         Me.EditToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.EditToolStripMenuItem.Text = "&Edit"
@@ -483,11 +483,11 @@ Partial Class NewMessage
         Me.CopyToolStripMenuItem.Size = New System.Drawing.Size(128, 22)
         Me.CopyToolStripMenuItem.Text = "Copy"
         '
-        'PastToolStripMenuItem
+        'PasteToolStripMenuItem
         '
-        Me.PastToolStripMenuItem.Name = "PastToolStripMenuItem"
-        Me.PastToolStripMenuItem.Size = New System.Drawing.Size(128, 22)
-        Me.PastToolStripMenuItem.Text = "Past"
+        Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
+        Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(128, 22)
+        Me.PasteToolStripMenuItem.Text = "Past"
         '
         'ClearToolStripMenuItem
         '
@@ -528,17 +528,17 @@ Partial Class NewMessage
         '
         'ToolStripMenuItem1
         '
-        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SytleToolStripMenuItem, Me.FontToolStripMenuItem, Me.ParagraphToolStripMenuItem, Me.IncreaseIndentToolStripMenuItem, Me.ToolStripMenuItem3, Me.BackgroundToolStripMenuItem, Me.FindToolStripMenuItem})
+        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StyleToolStripMenuItem, Me.FontToolStripMenuItem, Me.ParagraphToolStripMenuItem, Me.IncreaseIndentToolStripMenuItem, Me.ToolStripMenuItem3, Me.BackgroundToolStripMenuItem, Me.FindToolStripMenuItem})
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(53, 20)
         Me.ToolStripMenuItem1.Text = "Format"
         '
-        'SytleToolStripMenuItem
+        'StyleToolStripMenuItem
         '
-        Me.SytleToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NormalToolStripMenuItem2, Me.FormatedToolStripMenuItem, Me.AddressToolStripMenuItem, Me.Heading1ToolStripMenuItem, Me.Heading2ToolStripMenuItem, Me.Heading3ToolStripMenuItem, Me.Heading4ToolStripMenuItem, Me.Heading5ToolStripMenuItem, Me.Heading6ToolStripMenuItem, Me.NumberedListToolStripMenuItem, Me.BulletedListToolStripMenuItem, Me.MenuListToolStripMenuItem, Me.ParagraphToolStripMenuItem1, Me.UnorderedListToolStripMenuItem})
-        Me.SytleToolStripMenuItem.Name = "SytleToolStripMenuItem"
-        Me.SytleToolStripMenuItem.Size = New System.Drawing.Size(165, 22)
-        Me.SytleToolStripMenuItem.Text = "Style"
+        Me.StyleToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NormalToolStripMenuItem2, Me.FormattedToolStripMenuItem, Me.AddressToolStripMenuItem, Me.Heading1ToolStripMenuItem, Me.Heading2ToolStripMenuItem, Me.Heading3ToolStripMenuItem, Me.Heading4ToolStripMenuItem, Me.Heading5ToolStripMenuItem, Me.Heading6ToolStripMenuItem, Me.NumberedListToolStripMenuItem, Me.BulletedListToolStripMenuItem, Me.MenuListToolStripMenuItem, Me.ParagraphToolStripMenuItem1, Me.UnorderedListToolStripMenuItem})
+        Me.StyleToolStripMenuItem.Name = "StyleToolStripMenuItem"
+        Me.StyleToolStripMenuItem.Size = New System.Drawing.Size(165, 22)
+        Me.StyleToolStripMenuItem.Text = "Style"
         '
         'NormalToolStripMenuItem2
         '
@@ -546,11 +546,11 @@ Partial Class NewMessage
         Me.NormalToolStripMenuItem2.Size = New System.Drawing.Size(155, 22)
         Me.NormalToolStripMenuItem2.Text = "Normal"
         '
-        'FormatedToolStripMenuItem
+        'FormattedToolStripMenuItem
         '
-        Me.FormatedToolStripMenuItem.Name = "FormatedToolStripMenuItem"
-        Me.FormatedToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.FormatedToolStripMenuItem.Text = "Formated"
+        Me.FormattedToolStripMenuItem.Name = "FormattedToolStripMenuItem"
+        Me.FormattedToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.FormattedToolStripMenuItem.Text = "Formated"
         '
         'AddressToolStripMenuItem
         '
@@ -650,7 +650,7 @@ Partial Class NewMessage
         '
         'BackgroundToolStripMenuItem
         '
-        Me.BackgroundToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSplitButton3, Me.SubMnuBlackBackGround, Me.submnuMarronBackGround, Me.submnuGreenBackGround, Me.submnuNavyBAckGround, Me.submnuPurpleBackGround, Me.submnuTealBackGround, Me.submnuGrayBackGround, Me.submnuSilverBackGround, Me.submnuRedBackGround, Me.submnuYellobackGround, Me.submnuBlueBackGround, Me.submnuWhiteBackGround})
+        Me.BackgroundToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSplitButton3, Me.SubMnuBlackBackGround, Me.submnuMaroonBackGround, Me.submnuGreenBackGround, Me.submnuNavyBAckGround, Me.submnuPurpleBackGround, Me.submnuTealBackGround, Me.submnuGrayBackGround, Me.submnuSilverBackGround, Me.submnuRedBackGround, Me.submnuYellowBackGround, Me.submnuBlueBackGround, Me.submnuWhiteBackGround})
         Me.BackgroundToolStripMenuItem.Name = "BackgroundToolStripMenuItem"
         Me.BackgroundToolStripMenuItem.Size = New System.Drawing.Size(165, 22)
         Me.BackgroundToolStripMenuItem.Text = "Background"
@@ -675,12 +675,12 @@ Partial Class NewMessage
         Me.SubMnuBlackBackGround.Size = New System.Drawing.Size(121, 22)
         Me.SubMnuBlackBackGround.Text = "Black"
         '
-        'submnuMarronBackGround
+        'submnuMaroonBackGround
         '
-        Me.submnuMarronBackGround.Image = CType(resources.GetObject("submnuMarronBackGround.Image"), System.Drawing.Image)
-        Me.submnuMarronBackGround.Name = "submnuMarronBackGround"
-        Me.submnuMarronBackGround.Size = New System.Drawing.Size(121, 22)
-        Me.submnuMarronBackGround.Text = "Maroon"
+        Me.submnuMaroonBackGround.Image = CType(resources.GetObject("submnuMaroonBackGround.Image"), System.Drawing.Image)
+        Me.submnuMaroonBackGround.Name = "submnuMaroonBackGround"
+        Me.submnuMaroonBackGround.Size = New System.Drawing.Size(121, 22)
+        Me.submnuMaroonBackGround.Text = "Maroon"
         '
         'submnuGreenBackGround
         '
@@ -731,12 +731,12 @@ Partial Class NewMessage
         Me.submnuRedBackGround.Size = New System.Drawing.Size(121, 22)
         Me.submnuRedBackGround.Text = "Red"
         '
-        'submnuYellobackGround
+        'submnuYellowBackGround
         '
-        Me.submnuYellobackGround.Image = CType(resources.GetObject("submnuYellobackGround.Image"), System.Drawing.Image)
-        Me.submnuYellobackGround.Name = "submnuYellobackGround"
-        Me.submnuYellobackGround.Size = New System.Drawing.Size(121, 22)
-        Me.submnuYellobackGround.Text = "Yellow"
+        Me.submnuYellowBackGround.Image = CType(resources.GetObject("submnuYellowBackGround.Image"), System.Drawing.Image)
+        Me.submnuYellowBackGround.Name = "submnuYellowBackGround"
+        Me.submnuYellowBackGround.Size = New System.Drawing.Size(121, 22)
+        Me.submnuYellowBackGround.Text = "Yellow"
         '
         'submnuBlueBackGround
         '
@@ -815,7 +815,7 @@ Partial Class NewMessage
         Me.GroupBox1.Controls.Add(Me.BTN_To)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.GroupBox2)
-        Me.GroupBox1.Controls.Add(Me.BTH_Bc)
+        Me.GroupBox1.Controls.Add(Me.BTN_Bc)
         Me.GroupBox1.Controls.Add(Me.BTN_CC)
         Me.GroupBox1.Controls.Add(Me.txtSendCC)
         Me.GroupBox1.Controls.Add(Me.txtSendTo)
@@ -869,7 +869,7 @@ Partial Class NewMessage
         '
         'ToolStrip2
         '
-        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cboFontStyle, Me.cboFontSize, Me.ToolStripSeparator3, Me.ToolStripMenuItem4Style, Me.ToolStripSeparator8, Me.btnBold, Me.btnItalic, Me.btnUnderLine, Me.ToolStripSplitButton2, Me.ToolStripSeparator4, Me.btnNumberBullet, Me.btnDotBullot, Me.btnRightMove, Me.btnLeftMove, Me.ToolStripSeparator5, Me.btnLeftAlign, Me.btnCenterAlign, Me.btnRightAlign, Me.bthJustified, Me.ToolStripSeparator6, Me.BTN_InsertLine, Me.BTN_InsertPicture})
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cboFontStyle, Me.cboFontSize, Me.ToolStripSeparator3, Me.ToolStripMenuItem4Style, Me.ToolStripSeparator8, Me.btnBold, Me.btnItalic, Me.btnUnderLine, Me.ToolStripSplitButton2, Me.ToolStripSeparator4, Me.btnNumberBullet, Me.btnDotBullet, Me.btnRightMove, Me.btnLeftMove, Me.ToolStripSeparator5, Me.btnLeftAlign, Me.btnCenterAlign, Me.btnRightAlign, Me.btnJustified, Me.ToolStripSeparator6, Me.BTN_InsertLine, Me.BTN_InsertPicture})
         Me.ToolStrip2.Location = New System.Drawing.Point(3, 16)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(722, 25)
@@ -901,7 +901,7 @@ Partial Class NewMessage
         '
         'ToolStripMenuItem4Style
         '
-        Me.ToolStripMenuItem4Style.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.submnuStripNormal, Me.submnuStripFormated, Me.submnuStripAddress, Me.submnuStripHeading1, Me.submnuStripHeading2, Me.submnuStripHeading3, Me.submnuStripHeading4, Me.submnuStripHeading5, Me.submnuStripHeading6, Me.submnuStripNumberedList, Me.submnuStripBulletedList, Me.ToolStripMenuItem16, Me.ToolStripMenuItem17, Me.ToolStripMenuItem18})
+        Me.ToolStripMenuItem4Style.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.submnuStripNormal, Me.submnuStripFormatted, Me.submnuStripAddress, Me.submnuStripHeading1, Me.submnuStripHeading2, Me.submnuStripHeading3, Me.submnuStripHeading4, Me.submnuStripHeading5, Me.submnuStripHeading6, Me.submnuStripNumberedList, Me.submnuStripBulletedList, Me.ToolStripMenuItem16, Me.ToolStripMenuItem17, Me.ToolStripMenuItem18})
         Me.ToolStripMenuItem4Style.Image = CType(resources.GetObject("ToolStripMenuItem4Style.Image"), System.Drawing.Image)
         Me.ToolStripMenuItem4Style.Name = "ToolStripMenuItem4Style"
         Me.ToolStripMenuItem4Style.Size = New System.Drawing.Size(28, 25)
@@ -913,11 +913,11 @@ Partial Class NewMessage
         Me.submnuStripNormal.Size = New System.Drawing.Size(155, 22)
         Me.submnuStripNormal.Text = "Normal"
         '
-        'submnuStripFormated
+        'submnuStripFormatted
         '
-        Me.submnuStripFormated.Name = "submnuStripFormated"
-        Me.submnuStripFormated.Size = New System.Drawing.Size(155, 22)
-        Me.submnuStripFormated.Text = "Formated"
+        Me.submnuStripFormatted.Name = "submnuStripFormatted"
+        Me.submnuStripFormatted.Size = New System.Drawing.Size(155, 22)
+        Me.submnuStripFormatted.Text = "Formated"
         '
         'submnuStripAddress
         '
@@ -1028,7 +1028,7 @@ Partial Class NewMessage
         'ToolStripSplitButton2
         '
         Me.ToolStripSplitButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripSplitButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.submnuBlack, Me.submnuMaroon, Me.submnuGreen, Me.submnuNavy, Me.submnuPruple, Me.submnuTeal, Me.submnuGray, Me.submnuSliver, Me.submnuRed, Me.submnuYello, Me.submnuBlue, Me.submnuWhite})
+        Me.ToolStripSplitButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.submnuBlack, Me.submnuMaroon, Me.submnuGreen, Me.submnuNavy, Me.submnuPurple, Me.submnuTeal, Me.submnuGray, Me.submnuSilver, Me.submnuRed, Me.submnuYellow, Me.submnuBlue, Me.submnuWhite})
         Me.ToolStripSplitButton2.Image = CType(resources.GetObject("ToolStripSplitButton2.Image"), System.Drawing.Image)
         Me.ToolStripSplitButton2.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripSplitButton2.Name = "ToolStripSplitButton2"
@@ -1066,12 +1066,12 @@ Partial Class NewMessage
         Me.submnuNavy.Size = New System.Drawing.Size(121, 22)
         Me.submnuNavy.Text = "Navy"
         '
-        'submnuPruple
+        'submnuPurple
         '
-        Me.submnuPruple.Image = CType(resources.GetObject("submnuPruple.Image"), System.Drawing.Image)
-        Me.submnuPruple.Name = "submnuPruple"
-        Me.submnuPruple.Size = New System.Drawing.Size(121, 22)
-        Me.submnuPruple.Text = "Purple"
+        Me.submnuPurple.Image = CType(resources.GetObject("submnuPurple.Image"), System.Drawing.Image)
+        Me.submnuPurple.Name = "submnuPurple"
+        Me.submnuPurple.Size = New System.Drawing.Size(121, 22)
+        Me.submnuPurple.Text = "Purple"
         '
         'submnuTeal
         '
@@ -1087,12 +1087,12 @@ Partial Class NewMessage
         Me.submnuGray.Size = New System.Drawing.Size(121, 22)
         Me.submnuGray.Text = "Gray"
         '
-        'submnuSliver
+        'submnuSilver
         '
-        Me.submnuSliver.Image = CType(resources.GetObject("submnuSliver.Image"), System.Drawing.Image)
-        Me.submnuSliver.Name = "submnuSliver"
-        Me.submnuSliver.Size = New System.Drawing.Size(121, 22)
-        Me.submnuSliver.Text = "Sliver"
+        Me.submnuSilver.Image = CType(resources.GetObject("submnuSilver.Image"), System.Drawing.Image)
+        Me.submnuSilver.Name = "submnuSilver"
+        Me.submnuSilver.Size = New System.Drawing.Size(121, 22)
+        Me.submnuSilver.Text = "Sliver"
         '
         'submnuRed
         '
@@ -1101,12 +1101,12 @@ Partial Class NewMessage
         Me.submnuRed.Size = New System.Drawing.Size(121, 22)
         Me.submnuRed.Text = "Red"
         '
-        'submnuYello
+        'submnuYellow
         '
-        Me.submnuYello.Image = CType(resources.GetObject("submnuYello.Image"), System.Drawing.Image)
-        Me.submnuYello.Name = "submnuYello"
-        Me.submnuYello.Size = New System.Drawing.Size(121, 22)
-        Me.submnuYello.Text = "Yellow"
+        Me.submnuYellow.Image = CType(resources.GetObject("submnuYellow.Image"), System.Drawing.Image)
+        Me.submnuYellow.Name = "submnuYellow"
+        Me.submnuYellow.Size = New System.Drawing.Size(121, 22)
+        Me.submnuYellow.Text = "Yellow"
         '
         'submnuBlue
         '
@@ -1137,15 +1137,15 @@ Partial Class NewMessage
         Me.btnNumberBullet.Text = "ToolStripButton3"
         Me.btnNumberBullet.ToolTipText = "Number Bullet"
         '
-        'btnDotBullot
+        'btnDotBullet
         '
-        Me.btnDotBullot.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.btnDotBullot.Image = CType(resources.GetObject("btnDotBullot.Image"), System.Drawing.Image)
-        Me.btnDotBullot.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btnDotBullot.Name = "btnDotBullot"
-        Me.btnDotBullot.Size = New System.Drawing.Size(23, 22)
-        Me.btnDotBullot.Text = "ToolStripButton4"
-        Me.btnDotBullot.ToolTipText = "Dot Bullet"
+        Me.btnDotBullet.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnDotBullet.Image = CType(resources.GetObject("btnDotBullet.Image"), System.Drawing.Image)
+        Me.btnDotBullet.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnDotBullet.Name = "btnDotBullet"
+        Me.btnDotBullet.Size = New System.Drawing.Size(23, 22)
+        Me.btnDotBullet.Text = "ToolStripButton4"
+        Me.btnDotBullet.ToolTipText = "Dot Bullet"
         '
         'btnRightMove
         '
@@ -1202,15 +1202,15 @@ Partial Class NewMessage
         Me.btnRightAlign.Text = "ToolStripButton7"
         Me.btnRightAlign.ToolTipText = "Align Right"
         '
-        'bthJustified
+        'btnJustified
         '
-        Me.bthJustified.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.bthJustified.Image = CType(resources.GetObject("bthJustified.Image"), System.Drawing.Image)
-        Me.bthJustified.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.bthJustified.Name = "bthJustified"
-        Me.bthJustified.Size = New System.Drawing.Size(23, 22)
-        Me.bthJustified.Text = "ToolStripButton8"
-        Me.bthJustified.ToolTipText = "Justify"
+        Me.btnJustified.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnJustified.Image = CType(resources.GetObject("btnJustified.Image"), System.Drawing.Image)
+        Me.btnJustified.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnJustified.Name = "btnJustified"
+        Me.btnJustified.Size = New System.Drawing.Size(23, 22)
+        Me.btnJustified.Text = "ToolStripButton8"
+        Me.btnJustified.ToolTipText = "Justify"
         '
         'ToolStripSeparator6
         '
@@ -1237,16 +1237,16 @@ Partial Class NewMessage
         Me.BTN_InsertPicture.Text = "ToolStripButton2"
         Me.BTN_InsertPicture.ToolTipText = "Picture"
         '
-        'BTH_Bc
+        'BTN_Bc
         '
-        Me.BTH_Bc.FlatAppearance.BorderSize = 0
-        Me.BTH_Bc.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Gray
-        Me.BTH_Bc.Location = New System.Drawing.Point(13, 62)
-        Me.BTH_Bc.Name = "BTH_Bc"
-        Me.BTH_Bc.Size = New System.Drawing.Size(41, 22)
-        Me.BTH_Bc.TabIndex = 58
-        Me.BTH_Bc.Text = "Bc...."
-        Me.BTH_Bc.UseVisualStyleBackColor = True
+        Me.BTN_Bc.FlatAppearance.BorderSize = 0
+        Me.BTN_Bc.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Gray
+        Me.BTN_Bc.Location = New System.Drawing.Point(13, 62)
+        Me.BTN_Bc.Name = "BTN_Bc"
+        Me.BTN_Bc.Size = New System.Drawing.Size(41, 22)
+        Me.BTN_Bc.TabIndex = 58
+        Me.BTN_Bc.Text = "Bc...."
+        Me.BTN_Bc.UseVisualStyleBackColor = True
         '
         'BTN_CC
         '

@@ -13,27 +13,27 @@ Partial Class NewMessage
     Friend WithEvents submnuMaroon As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuGreen As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuNavy As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents submnuPruple As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuPurple As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuTeal As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuGray As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents submnuSliver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuSilver As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuRed As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents submnuYello As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuYellow As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuBlue As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuWhite As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnNumberBullet As System.Windows.Forms.ToolStripButton
-    Friend WithEvents btnDotBullot As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDotBullet As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnLeftMove As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnLeftAlign As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnCenterAlign As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnRightAlign As System.Windows.Forms.ToolStripButton
-    Friend WithEvents bthJustified As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnJustified As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents BTN_InsertLine As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BTN_InsertPicture As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BTH_Bc As System.Windows.Forms.Button
+    Friend WithEvents BTN_Bc As System.Windows.Forms.Button
     Friend WithEvents BTN_CC As System.Windows.Forms.Button
     Friend WithEvents txtSendCC As System.Windows.Forms.TextBox
     Friend WithEvents txtSendTo As System.Windows.Forms.TextBox
@@ -42,7 +42,7 @@ Partial Class NewMessage
     Friend WithEvents txtSendBc As System.Windows.Forms.TextBox
     Friend WithEvents ToolStripMenuItem4Style As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuStripNormal As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents submnuStripFormated As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuStripFormatted As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuStripAddress As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuStripHeading1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuStripHeading2 As System.Windows.Forms.ToolStripMenuItem

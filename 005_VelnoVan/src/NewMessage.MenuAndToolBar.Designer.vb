@@ -13,7 +13,7 @@ Partial Class NewMessage
     Friend WithEvents VersionsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WebPagePreviewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PageSetUpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintPrivewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SentToToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PropertiesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
@@ -38,17 +38,17 @@ Partial Class NewMessage
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripbtnCut As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripBtnCopy As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripBtnPast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripBtnPaste As System.Windows.Forms.ToolStripButton
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PastToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
     Friend WithEvents imgList As System.Windows.Forms.ImageList
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SytleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -36,7 +36,7 @@ Partial Public Class NewMessage
     Friend WithEvents PictureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HorizontalLineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NormalToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FormatedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FormattedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddressToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Heading1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Heading2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -51,12 +51,12 @@ Partial Public Class NewMessage
     Friend WithEvents UnorderedListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSplitButton3 As System.Windows.Forms.ToolStripSplitButton
     Friend WithEvents submnuRedBackGround As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents submnuYellobackGround As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuYellowBackGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuGreenBackGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuBlueBackGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuTealBackGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SubMnuBlackBackGround As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents submnuMarronBackGround As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents submnuMaroonBackGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuPurpleBackGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuNavyBAckGround As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents submnuSilverBackGround As System.Windows.Forms.ToolStripMenuItem

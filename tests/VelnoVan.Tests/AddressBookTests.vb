@@ -80,7 +80,7 @@ Public Class AddressBookTests
             frm.BTN_To.PerformClick()
             frm.BTN_To.PerformClick()
             frm.BTN_CC.PerformClick()
-            frm.BTH_Bc.PerformClick()
+            frm.BTN_Bc.PerformClick()
             Dialogs.Done()
             Dim result = Tuple.Create(frm.txtSendTo.Text, frm.txtSendCC.Text, frm.txtSendBc.Text)
             frm.Close()

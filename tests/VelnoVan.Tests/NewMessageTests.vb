@@ -56,10 +56,10 @@ Public Class NewMessageTests
         Dim cases As New Dictionary(Of String, String) From {
             {"btnBold", "one <b>two</b>"}, {"btnItalic", "one <i>two</i>"}, {"btnUnderLine", "one <u>two</u>"},
             {"submnuRed", "one <font color=""#FF0000"">two</font>"},
-            {"submnuYellobackGround", "one <span style=""background-color:#FFFF00"">two</span>"},
+            {"submnuYellowBackGround", "one <span style=""background-color:#FFFF00"">two</span>"},
             {"btnCenterAlign", "<div align=""center"">one two</div>"}, {"Heading1ToolStripMenuItem", "<h1>one two</h1>"},
             {"submnuStripHeading6", "<h6>one two</h6>"}, {"ToolStripMenuItem16", "<p>one two</p>"},
-            {"ToolStripMenuItem18", "<address>one two</address>"}, {"FormatedToolStripMenuItem", "<pre>one two</pre>"},
+            {"ToolStripMenuItem18", "<address>one two</address>"}, {"FormattedToolStripMenuItem", "<pre>one two</pre>"},
             {"btnNumberBullet", "<ol><li>one two</li></ol>"}, {"submnuStripBulletedList", "<ul><li>one two</li></ul>"},
             {"IncreaseIndentToolStripMenuItem", "<blockquote>one two</blockquote>"}, {"HorizontalLineToolStripMenuItem", "one <hr>"}}
 
@@ -112,7 +112,7 @@ Public Class NewMessageTests
             frm.ToolStripbtnCut.PerformClick() : say()
             frm.ToolStripButtonUndo.PerformClick() : say()
             frm.ToolStripButton1.PerformClick() : say()
-            frm.ToolStripBtnPast.PerformClick() : say()
+            frm.ToolStripBtnPaste.PerformClick() : say()
             frm.SelectAToolStripMenuItem.PerformClick()
             frm.ToolStripBtnCopy.PerformClick()
             frm.ClearToolStripMenuItem.PerformClick() : say()
@@ -304,7 +304,7 @@ Public Class NewMessageTests
                 dlg.Close()
             End Sub
             Dialogs.Answer(closeIt, closeIt)
-            frm.PrintPrivewToolStripMenuItem.PerformClick()
+            frm.PrintPreviewToolStripMenuItem.PerformClick()
             frm.PageSetUpToolStripMenuItem1.PerformClick()
             Dialogs.Done()
             frm.Close()

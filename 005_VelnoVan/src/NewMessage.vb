@@ -127,17 +127,17 @@ Partial Public Class NewMessage
     Private fileCounts As Integer
 
     ''' <summary>
-    ''' In VB.NET one As clause applies to every name in the list, so both v_TabbcontrolTop and
-    ''' V_GropuBoxTop are Integer and start at 0.
+    ''' In VB.NET one As clause applies to every name in the list, so both v_TabControlTop and
+    ''' V_GroupBoxTop are Integer and start at 0.
     ''' </summary>
-    Private v_TabbcontrolTop, V_GropuBoxTop As Integer
-    Private v_TabbcontrolHeight As Integer
+    Private v_TabControlTop, V_GroupBoxTop As Integer
+    Private v_TabControlHeight As Integer
     ''' <summary>
     ''' Both fields are Short, covering -32768 to 32767, while control heights are Integer. Storing
     ''' a height such as 480 needs a narrowing conversion, which Option Strict On rejects at compile
     ''' time; any value above 32767 throws OverflowException when converted.
     ''' </summary>
-    Private HtmlEditor1Height1, HtmlEditor1Height2 As Short
+    Private HtmlEditor1Height, HtmlEditor2Height As Short
     ''' <summary>
     ''' Both flags start as False until set.
     ''' </summary>

@@ -9,11 +9,11 @@ Partial Public Class NewMessage
     'Keeps the designer's layout for proSetting, empties the window and fits it
     '*****************************
     Private Sub NewMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        V_GropuBoxTop = GroupBox1.Top
-        v_TabbcontrolTop = TabControl1.Top
-        v_TabbcontrolHeight = TabControl1.Height
-        HtmlEditor1Height1 = HtmlEditor1.Height
-        HtmlEditor1Height2 = HtmlEditor2.Height
+        V_GroupBoxTop = GroupBox1.Top
+        v_TabControlTop = TabControl1.Top
+        v_TabControlHeight = TabControl1.Height
+        HtmlEditor1Height = HtmlEditor1.Height
+        HtmlEditor2Height = HtmlEditor2.Height
 
         proInitialization()
         proSetResize()

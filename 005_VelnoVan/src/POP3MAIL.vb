@@ -28,7 +28,7 @@ End Class
 Public Class POP3MAIL
 End Class
 
-Public Class clsRetriveMail
+Public Class clsRetrieveMail
     Inherits System.Net.Sockets.TcpClient
 
     Public attDir As String = "./messages/attachments/"
@@ -44,7 +44,7 @@ Public Class clsRetriveMail
         Dim obj_TcpClient As System.Net.Sockets.TcpClient = Nothing
         Try
 
-            Dim clsRetriveMail As New clsRetriveMail()
+            Dim clsRetrieveMail As New clsRetrieveMail()
             Dim stOutWrite As String
             Dim clsAccount As New clsAccount()
             Dim msgData As String
@@ -173,17 +173,17 @@ Public Class clsRetriveMail
                             Dim inHeader As Boolean = True
                             While (stIn IsNot Nothing AndAlso stIn <> ".")
                                 If (stIn = "") Then inHeader = False
-                                If (inHeader) Then clsRetriveMail.proAppendReceiveMailTag(stIn, i)
+                                If (inHeader) Then clsRetrieveMail.proAppendReceiveMailTag(stIn, i)
                                 If (Mid(stIn, 1, 1) = ".") Then stIn = Mid(stIn, 2)
                                 msgData = msgData + stIn + vbLf
                                 stIn = sr.ReadLine()
                             End While
                             Console.WriteLine(msgData)
-                            clsRetriveMail.proAppendReceiveMailTag(msgData, i)
+                            clsRetrieveMail.proAppendReceiveMailTag(msgData, i)
 
                             Exit While
                         End If
-                        clsRetriveMail.proAppendReceiveMailTag(stIn, i)
+                        clsRetrieveMail.proAppendReceiveMailTag(stIn, i)
                         stIn = sr.ReadLine()
 
                     End While
@@ -195,7 +195,7 @@ Public Class clsRetriveMail
                 '***************************************************
                 ' Passing the parameter to XML Write Method
                 '****************************************************
-                clsRetriveMail.proAppenedEmailIPPortXML(totalMail)
+                clsRetrieveMail.proAppendReceiveMailXML(totalMail)
                 ' dragging onto Xml Data
                 '**************************
                 ' Quit the Mail port
@@ -233,8 +233,8 @@ Public Class clsRetriveMail
             getMailID = clsSEtReceive.Get_EmailAddress
             Dim nodeSub As XmlNode
             ' The account name goes through fnXPathLiteral so quotes in it cannot break the XPath.
-            Dim mod1 As String = "ACCOUNT_NAME[@Name=" + fnXPathLiteral(Trim(G_Account_Name)) + "]/MailBox"
-            nodeSub = xDocReceive.DocumentElement.SelectSingleNode(mod1)
+            Dim mailBoxPath As String = "ACCOUNT_NAME[@Name=" + fnXPathLiteral(Trim(G_Account_Name)) + "]/MailBox"
+            nodeSub = xDocReceive.DocumentElement.SelectSingleNode(mailBoxPath)
             postReceive = xDocReceive.CreateElement("EMAIL")
             postReceive.Attributes.Append(xDocReceive.CreateAttribute("folder"))
             postReceive.Attributes.GetNamedItem("folder").Value = "Receive"
@@ -244,8 +244,8 @@ Public Class clsRetriveMail
             postReceive.Attributes.GetNamedItem("SetDel").Value = "0"
             nodeSub.AppendChild(postReceive)
 
-        Catch ExeptErr As Exception
-            Console.WriteLine(ExeptErr.Message)
+        Catch ExceptErr As Exception
+            Console.WriteLine(ExceptErr.Message)
             Throw
         End Try
     End Sub
@@ -323,7 +323,7 @@ Public Class clsRetriveMail
     ''' new message gets a fresh EMAIL and its own save, so the reload in proOpenMailXML keeps the
     ''' earlier ones.
     ''' </summary>
-    Sub proAppenedEmailIPPortXML(ByVal totalMail As Integer)
+    Sub proAppendReceiveMailXML(ByVal totalMail As Integer)
         Dim iCount As Integer
 
         For iCount = 1 To totalMail

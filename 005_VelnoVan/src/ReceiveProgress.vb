@@ -11,7 +11,7 @@ Public Class ReceiveProgress
     'Receives the current account's mail (the main window runs this on a new thread)
     '*****************************
     Public Shared Sub proReceive()
-        clsRetriveMail.proReceiveMail()
+        clsRetrieveMail.proReceiveMail()
         RaiseEvent ReceiveComplete()
     End Sub
 

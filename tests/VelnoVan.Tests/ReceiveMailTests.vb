@@ -83,7 +83,7 @@ Public Class ReceiveMailTests
     <Fact>
     Public Sub HeaderLinesFillTheMessageSlotCaseSensitively()
         proRedimArray(1)
-        Dim receiver As New clsRetriveMail
+        Dim receiver As New clsRetrieveMail
         For Each line As String In {"+OK 200 octets", "Message-Id: <id@x>", "From: Ann <ann@x>", "Date: Mon, 5 Jan 2026", _
                                     "To: tester@example.org", "Subject: Hi", "message-id: <low@x>", "SUBJECT: Low", "X-Other: y"}
             receiver.proAppendReceiveMailTag(line, 1)
@@ -101,7 +101,7 @@ Public Class ReceiveMailTests
     <Fact>
     Public Sub BodyIsTheHtmlPartOrNothing()
         proRedimArray(2)
-        Dim receiver As New clsRetriveMail
+        Dim receiver As New clsRetrieveMail
         receiver.proAppendReceiveMailTag("Content-Type: text/html<html><b>x</b></html>", 1)
         receiver.proAppendReceiveMailTag("Content-Type: text/plainplain words", 2)
 

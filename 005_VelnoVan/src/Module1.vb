@@ -38,7 +38,7 @@ Module Module1
     Public mail As System.Web.Mail.MailMessage
 
     ' The preview pane of the main window.
-    Public objDislpayLayOut As New DisplayLayOut
+    Public objDisplayLayOut As New DisplayLayOut
 
     '*****************************
     'Gives every mail array the upper bound Count (the values are dropped)

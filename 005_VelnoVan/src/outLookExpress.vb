@@ -25,11 +25,11 @@ Public Class outLookExpress
 
         Try
 
-            objDislpayLayOut.HtmlEditor1.Refresh()
-            objDislpayLayOut.HtmlEditor1.InnerHtml = ""
-            objDislpayLayOut.lblFrom.Text = ""
-            objDislpayLayOut.lblSubject.Text = ""
-            objDislpayLayOut.lblTo.Text = ""
+            objDisplayLayOut.HtmlEditor1.Refresh()
+            objDisplayLayOut.HtmlEditor1.InnerHtml = ""
+            objDisplayLayOut.lblFrom.Text = ""
+            objDisplayLayOut.lblSubject.Text = ""
+            objDisplayLayOut.lblTo.Text = ""
 
 
             vcountMailID = clsFunction.fnGetMailID()
@@ -45,9 +45,9 @@ Public Class outLookExpress
             lvwMailDetail.Items.Clear()
 
             If eNodeName = "ndInbox" Then
-                objDislpayLayOut.lblFrom1.Text = "From :"
+                objDisplayLayOut.lblFrom1.Text = "From :"
                 lvwMailDetail.Columns.Item(1).Text = "From"
-                objDislpayLayOut.lblReceiveDate.Text = "Received Date :"
+                objDisplayLayOut.lblReceiveDate.Text = "Received Date :"
 
                 vcountMailID = clsFunction.fnCountMail("SendTO", "Receive", 0)
                 vCountMail = clsFunction.fnCountMail("msgBody", "Receive", 0)
@@ -57,8 +57,8 @@ Public Class outLookExpress
 
             ElseIf eNodeName = "ndOutBox" Then
                 lvwMailDetail.Columns.Item(1).Text = "Send TO :"
-                objDislpayLayOut.lblFrom1.Text = "To :"
-                objDislpayLayOut.lblReceiveDate.Text = "Date :"
+                objDisplayLayOut.lblFrom1.Text = "To :"
+                objDisplayLayOut.lblReceiveDate.Text = "Date :"
 
                 vcountMailID = clsFunction.fnCountMail("SendTO", "OutBox", 0)
                 vcountMailID = clsFunction.fnCountMail("SendBC", "OutBox", 0)
@@ -69,8 +69,8 @@ Public Class outLookExpress
 
             ElseIf eNodeName = "ndSentItem" Then
                 lvwMailDetail.Columns.Item(1).Text = "Send TO :"
-                objDislpayLayOut.lblFrom1.Text = "To :"
-                objDislpayLayOut.lblReceiveDate.Text = "Date :"
+                objDisplayLayOut.lblFrom1.Text = "To :"
+                objDisplayLayOut.lblReceiveDate.Text = "Date :"
 
                 vcountMailID = clsFunction.fnCountMail("SendTO", "Sent", 0)
                 vcountMailID = clsFunction.fnCountMail("SendBC", "Sent", 0)
@@ -80,9 +80,9 @@ Public Class outLookExpress
                 vCountMail = clsFunction.fnCountMail("Date", "Sent", 0)
 
             ElseIf eNodeName = "ndInboxDel" Then
-                objDislpayLayOut.lblFrom1.Text = "From :"
+                objDisplayLayOut.lblFrom1.Text = "From :"
                 lvwMailDetail.Columns.Item(1).Text = "From"
-                objDislpayLayOut.lblReceiveDate.Text = "Received Date :"
+                objDisplayLayOut.lblReceiveDate.Text = "Received Date :"
 
                 vcountMailID = clsFunction.fnCountMail("SendTO", "Receive", 1)
                 vcountMailID = clsFunction.fnCountMail("SendBC", "Receive", 1)
@@ -94,8 +94,8 @@ Public Class outLookExpress
 
             ElseIf eNodeName = "ndSentItemDel" Then
                 lvwMailDetail.Columns.Item(1).Text = "Send TO"
-                objDislpayLayOut.lblFrom1.Text = "To :"
-                objDislpayLayOut.lblReceiveDate.Text = "Date :"
+                objDisplayLayOut.lblFrom1.Text = "To :"
+                objDisplayLayOut.lblReceiveDate.Text = "Date :"
 
                 vcountMailID = clsFunction.fnCountMail("SendTO", "Sent", 1)
                 vcountMailID = clsFunction.fnCountMail("SendBC", "Sent", 1)
@@ -107,8 +107,8 @@ Public Class outLookExpress
 
             ElseIf eNodeName = "ndOutBoxDel" Then
                 lvwMailDetail.Columns.Item(1).Text = "Send TO"
-                objDislpayLayOut.lblFrom1.Text = "To :"
-                objDislpayLayOut.lblReceiveDate.Text = "Date :"
+                objDisplayLayOut.lblFrom1.Text = "To :"
+                objDisplayLayOut.lblReceiveDate.Text = "Date :"
 
                 vcountMailID = clsFunction.fnCountMail("SendTO", "OutBox", 1)
                 vcountMailID = clsFunction.fnCountMail("SendBC", "OutBox", 1)
@@ -119,8 +119,8 @@ Public Class outLookExpress
 
             ElseIf eNodeName = "ndDraft" Then
                 lvwMailDetail.Columns.Item(1).Text = "Send TO"
-                objDislpayLayOut.lblFrom1.Text = "To :"
-                objDislpayLayOut.lblReceiveDate.Text = "Date :"
+                objDisplayLayOut.lblFrom1.Text = "To :"
+                objDisplayLayOut.lblReceiveDate.Text = "Date :"
                 vcountMailID = clsFunction.fnCountMail("SendTO", "Draft", 0)
                 vcountMailID = clsFunction.fnCountMail("SendBC", "Draft", 0)
                 vcountMailID = clsFunction.fnCountMail("SendCC", "Draft", 0)
@@ -166,14 +166,14 @@ Public Class outLookExpress
         Try
             If e.Item.Text = "" Then Exit Sub
             Console.WriteLine(e.ItemIndex)
-            objDislpayLayOut.HtmlEditor1.InnerHtml = G_ArrmsgBody(e.ItemIndex)
+            objDisplayLayOut.HtmlEditor1.InnerHtml = G_ArrmsgBody(e.ItemIndex)
             If G_ArrFrom(0) <> "" Then
-                objDislpayLayOut.lblFrom.Text = G_ArrFrom(e.ItemIndex)
+                objDisplayLayOut.lblFrom.Text = G_ArrFrom(e.ItemIndex)
             Else
-                objDislpayLayOut.lblFrom.Text = G_ArrSendTO(e.ItemIndex)
+                objDisplayLayOut.lblFrom.Text = G_ArrSendTO(e.ItemIndex)
             End If
-            objDislpayLayOut.lblTo.Text = G_ArrDate(e.ItemIndex)
-            objDislpayLayOut.lblSubject.Text = G_ArrSubject(e.ItemIndex)
+            objDisplayLayOut.lblTo.Text = G_ArrDate(e.ItemIndex)
+            objDisplayLayOut.lblSubject.Text = G_ArrSubject(e.ItemIndex)
         Catch ex As Exception
         End Try
 
@@ -186,7 +186,7 @@ Public Class outLookExpress
         proSetting()
 
 
-        objDislpayLayOut.HtmlEditor1.SnapEnabled = True
+        objDisplayLayOut.HtmlEditor1.SnapEnabled = True
         ToolStripButton3.Enabled = False
         G_flagUpdate = "False"
         lblAccountOpen.Text = clsFunction.fnSelectAccountDetail()
@@ -214,7 +214,7 @@ Public Class outLookExpress
         Try
             If Trim(lvwMailDetail.FocusedItem.Text) <> "" Then
 
-                clsFunction.pro_OutMailSend(Trim(lvwMailDetail.FocusedItem.Text), objDislpayLayOut.HtmlEditor1.InnerHtml)
+                clsFunction.pro_OutMailSend(Trim(lvwMailDetail.FocusedItem.Text), objDisplayLayOut.HtmlEditor1.InnerHtml)
                 lvwMailDetail.Items.Clear()
                 proShowMails("ndOutBox")
             End If
@@ -260,7 +260,7 @@ Public Class outLookExpress
 
 
     Private Sub SplitContainer3_Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles SplitContainer3.Panel2.Paint
-        SplitContainer3.Panel2.Controls.Add(objDislpayLayOut)
+        SplitContainer3.Panel2.Controls.Add(objDisplayLayOut)
     End Sub
 
     Private Sub SplitContainer2_Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles SplitContainer2.Panel2.Paint
@@ -268,10 +268,10 @@ Public Class outLookExpress
     End Sub
 
     Private Sub outLookExpress_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        objDislpayLayOut.Width = SplitContainer3.Panel2.Width
-        objDislpayLayOut.Height = SplitContainer3.Panel2.Height
-        objDislpayLayOut.SplitContainer1.Width = SplitContainer3.Panel2.Width
-        objDislpayLayOut.SplitContainer1.Height = SplitContainer3.Panel2.Height
+        objDisplayLayOut.Width = SplitContainer3.Panel2.Width
+        objDisplayLayOut.Height = SplitContainer3.Panel2.Height
+        objDisplayLayOut.SplitContainer1.Width = SplitContainer3.Panel2.Width
+        objDisplayLayOut.SplitContainer1.Height = SplitContainer3.Panel2.Height
         objAddressBookControl.Width = SplitContainer2.Panel2.Width
         objAddressBookControl.Height = SplitContainer2.Panel2.Height
 
@@ -280,10 +280,10 @@ Public Class outLookExpress
 
 
     Private Sub SplitContainer3_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer3.SplitterMoved
-        objDislpayLayOut.Width = SplitContainer3.Panel2.Width
-        objDislpayLayOut.Height = SplitContainer3.Panel2.Height
-        objDislpayLayOut.SplitContainer1.Width = SplitContainer3.Panel2.Width
-        objDislpayLayOut.SplitContainer1.Height = SplitContainer3.Panel2.Height
+        objDisplayLayOut.Width = SplitContainer3.Panel2.Width
+        objDisplayLayOut.Height = SplitContainer3.Panel2.Height
+        objDisplayLayOut.SplitContainer1.Width = SplitContainer3.Panel2.Width
+        objDisplayLayOut.SplitContainer1.Height = SplitContainer3.Panel2.Height
 
     End Sub
 
@@ -295,10 +295,10 @@ Public Class outLookExpress
     End Sub
 
     Private Sub SplitContainer1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer1.SplitterMoved
-        objDislpayLayOut.Width = SplitContainer3.Panel2.Width
-        objDislpayLayOut.Height = SplitContainer3.Panel2.Height
-        objDislpayLayOut.SplitContainer1.Width = SplitContainer3.Panel2.Width
-        objDislpayLayOut.SplitContainer1.Height = SplitContainer3.Panel2.Height
+        objDisplayLayOut.Width = SplitContainer3.Panel2.Width
+        objDisplayLayOut.Height = SplitContainer3.Panel2.Height
+        objDisplayLayOut.SplitContainer1.Width = SplitContainer3.Panel2.Width
+        objDisplayLayOut.SplitContainer1.Height = SplitContainer3.Panel2.Height
         objAddressBookControl.Width = SplitContainer2.Panel2.Width
         objAddressBookControl.Height = SplitContainer2.Panel2.Height
         objAddressBookControl.SplitContainer1.Width = SplitContainer2.Panel2.Width
@@ -306,39 +306,39 @@ Public Class outLookExpress
     End Sub
 
     Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.Undo()
+        objDisplayLayOut.HtmlEditor1.Undo()
     End Sub
 
     Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.Redo()
+        objDisplayLayOut.HtmlEditor1.Redo()
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.Cut()
+        objDisplayLayOut.HtmlEditor1.Cut()
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.Copy()
+        objDisplayLayOut.HtmlEditor1.Copy()
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.Paste()
+        objDisplayLayOut.HtmlEditor1.Paste()
     End Sub
 
     Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.TextFormatting.SelectAll()
+        objDisplayLayOut.HtmlEditor1.TextFormatting.SelectAll()
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.PrintImmediately()
+        objDisplayLayOut.HtmlEditor1.PrintImmediately()
     End Sub
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.PrintWithPreview()
+        objDisplayLayOut.HtmlEditor1.PrintWithPreview()
     End Sub
 
     Private Sub PrintSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintSetupToolStripMenuItem.Click
-        objDislpayLayOut.HtmlEditor1.PrintPageSetup()
+        objDisplayLayOut.HtmlEditor1.PrintPageSetup()
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -359,7 +359,7 @@ Public Class outLookExpress
 
             Dim strm As New System.IO.StreamWriter(SaveFileDialog1.FileName)
 
-            strm.Write(objDislpayLayOut.HtmlEditor1.InnerHtml)
+            strm.Write(objDisplayLayOut.HtmlEditor1.InnerHtml)
 
             V_SaveAsFileName = SaveFileDialog1.FileName
             strm.Close()
@@ -416,8 +416,8 @@ Public Class outLookExpress
     End Sub
 
     Private Sub NatureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        objDislpayLayOut.HtmlEditor1.SnapEnabled = True
-        objDislpayLayOut.HtmlEditor1.BackgroundImage = ImageList2.Images(0)
+        objDisplayLayOut.HtmlEditor1.SnapEnabled = True
+        objDisplayLayOut.HtmlEditor1.BackgroundImage = ImageList2.Images(0)
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
@@ -442,9 +442,9 @@ Public Class outLookExpress
 
         Try
             VstrFind = InputBox("Input Find String", "Find")
-            objDislpayLayOut.Focus()
+            objDisplayLayOut.Focus()
 
-            objDislpayLayOut.HtmlEditor1.Find(VstrFind, VboFindCaseSensistive, VboFindWholeWordOnly, VboFindBackwards)
+            objDisplayLayOut.HtmlEditor1.Find(VstrFind, VboFindCaseSensistive, VboFindWholeWordOnly, VboFindBackwards)
 
 
         Catch ex As Exception
@@ -489,7 +489,7 @@ Public Class outLookExpress
             Dim fst As New System.IO.FileStream(V_SaveAsFileName, IO.FileMode.Create, IO.FileAccess.Write)
             Dim strm As New System.IO.StreamWriter(fst)
             strm.BaseStream.Seek(0, IO.SeekOrigin.End)
-            strm.WriteLine(objDislpayLayOut.HtmlEditor1.InnerHtml)
+            strm.WriteLine(objDisplayLayOut.HtmlEditor1.InnerHtml)
             strm.Close()
 
         End If
@@ -503,7 +503,7 @@ Public Class outLookExpress
 
             Dim tr As New System.IO.StringReader(strmPath)
 
-            objDislpayLayOut.HtmlEditor1.InnerHtml = tr.ReadToEnd
+            objDisplayLayOut.HtmlEditor1.InnerHtml = tr.ReadToEnd
 
         End If
     End Sub
@@ -521,7 +521,7 @@ Public Class outLookExpress
 
             tr.Close()
 
-            objDislpayLayOut.HtmlEditor1.InnerHtml = bodyHTML
+            objDisplayLayOut.HtmlEditor1.InnerHtml = bodyHTML
 
         End If
     End Sub
@@ -540,7 +540,7 @@ Public Class outLookExpress
 
             tr.Close()
 
-            objDislpayLayOut.HtmlEditor1.InnerHtml = bodyHTML
+            objDisplayLayOut.HtmlEditor1.InnerHtml = bodyHTML
 
         End If
     End Sub
@@ -567,7 +567,7 @@ Public Class outLookExpress
         Try
             If Trim(lvwMailDetail.FocusedItem.Text) <> "" Then
 
-                clsFunction.pro_OutMailSend(Trim(lvwMailDetail.FocusedItem.Text), objDislpayLayOut.HtmlEditor1.InnerHtml)
+                clsFunction.pro_OutMailSend(Trim(lvwMailDetail.FocusedItem.Text), objDisplayLayOut.HtmlEditor1.InnerHtml)
                 lvwMailDetail.Items.Clear()
                 proShowMails("ndOutBox")
             End If

@@ -30,11 +30,11 @@ Public Class FolderTests
                                           Next
                                           fnListedSubjects(frm, "ndSentItem")
                                           proChooseMail(frm, 0)
-                                          Dim sentPreview As String = objDislpayLayOut.lblFrom.Text
+                                          Dim sentPreview As String = objDisplayLayOut.lblFrom.Text
                                           fnListedSubjects(frm, "ndInbox")
                                           proChooseMail(frm, 1)
-                                          Dim inboxPreview As String() = {objDislpayLayOut.lblFrom.Text, objDislpayLayOut.lblTo.Text, _
-                                                                          objDislpayLayOut.lblSubject.Text, objDislpayLayOut.HtmlEditor1.InnerHtml}
+                                          Dim inboxPreview As String() = {objDisplayLayOut.lblFrom.Text, objDisplayLayOut.lblTo.Text, _
+                                                                          objDisplayLayOut.lblSubject.Text, objDisplayLayOut.HtmlEditor1.InnerHtml}
                                           Answer(Press("OK"), Press("OK"))
                                           frm.ToolStripButton3.PerformClick()
                                           Done()

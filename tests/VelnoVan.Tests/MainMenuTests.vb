@@ -16,7 +16,7 @@ Public Class MainMenuTests
         Return ui.Run(Function()
             Dim frm As New outLookExpress
             frm.Show()
-            objDislpayLayOut.HtmlEditor1.InnerHtml = html
+            objDisplayLayOut.HtmlEditor1.InnerHtml = html
             Dim result As T = steps(frm)
             Dialogs.Done()
             frm.Hide()
@@ -34,10 +34,10 @@ Public Class MainMenuTests
         Dim r = fnWithMain("", Function(frm)
             Dialogs.Answer(Dialogs.PickFile(opened), Dialogs.PickFile(saved))
             frm.OpenToolStripMenuItem.PerformClick()
-            Dim shown As String = objDislpayLayOut.HtmlEditor1.InnerHtml
+            Dim shown As String = objDisplayLayOut.HtmlEditor1.InnerHtml
             frm.SaveAsToolStripMenuItem.PerformClick()
             Dim first As String = File.ReadAllText(saved)
-            objDislpayLayOut.HtmlEditor1.InnerHtml = "<p>three</p>"
+            objDisplayLayOut.HtmlEditor1.InnerHtml = "<p>three</p>"
             frm.SaveToolStripMenuItem.PerformClick()
             Return Tuple.Create(shown, first)
         End Function)
@@ -52,20 +52,20 @@ Public Class MainMenuTests
     Public Sub EditMenuAndFindActOnThePreview()
         Dim steps As List(Of String) = fnWithMain("one two", Function(frm)
             Dim seen As New List(Of String)
-            Dim editor As RichTextBox = DirectCast(objDislpayLayOut.HtmlEditor1.Controls(0), RichTextBox)
+            Dim editor As RichTextBox = DirectCast(objDisplayLayOut.HtmlEditor1.Controls(0), RichTextBox)
             editor.Select(0, 0)
             Dialogs.Answer(Dialogs.TypeIn("two"))
             frm.ToolStripDropDownButton1.PerformClick()
             seen.Add(editor.SelectedText)
             frm.CutToolStripMenuItem.PerformClick()
-            seen.Add(objDislpayLayOut.HtmlEditor1.InnerHtml)
+            seen.Add(objDisplayLayOut.HtmlEditor1.InnerHtml)
             frm.UndoToolStripMenuItem.PerformClick()
-            seen.Add(objDislpayLayOut.HtmlEditor1.InnerHtml)
+            seen.Add(objDisplayLayOut.HtmlEditor1.InnerHtml)
             frm.RedoToolStripMenuItem.PerformClick()
-            seen.Add(objDislpayLayOut.HtmlEditor1.InnerHtml)
+            seen.Add(objDisplayLayOut.HtmlEditor1.InnerHtml)
             frm.PasteToolStripMenuItem.PerformClick()
             frm.PasteToolStripMenuItem.PerformClick()
-            seen.Add(objDislpayLayOut.HtmlEditor1.InnerHtml)
+            seen.Add(objDisplayLayOut.HtmlEditor1.InnerHtml)
             frm.SelectAllToolStripMenuItem.PerformClick()
             frm.CopyToolStripMenuItem.PerformClick()
             seen.Add(Clipboard.GetText())

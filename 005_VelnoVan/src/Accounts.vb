@@ -25,8 +25,8 @@ Public Class Accounts
                 Dim objEmailClass As New clsSetEmailAccount
                 clsFunction.fnSetExistAccountCurrent(lvwAccountName.FocusedItem.Text)
                 clsWriteXml.fnWriteCurrentAccount(objEmailClass.Get_Account_Name, objEmailClass.Get_UserName, _
-                                                  objEmailClass.Get_Password, objEmailClass.Get_SMPT_Server, _
-                                                  objEmailClass.Get_POP3_Server, objEmailClass.Get_SMPT_Port, _
+                                                  objEmailClass.Get_Password, objEmailClass.Get_SMTP_Server, _
+                                                  objEmailClass.Get_POP3_Server, objEmailClass.Get_SMTP_Port, _
                                                   objEmailClass.Get_POP3_Port, objEmailClass.Get_EmailAddress)
                 outLookExpress.lblAccountOpen.Text = clsFunction.fnSelectAccountDetail()
                 MsgBox("New account is set on : " & lvwAccountName.FocusedItem.Text)

@@ -12,9 +12,9 @@ Module Module1
     Public G_UserName As String
     Public G_Password As String
     Public G_EmailAddress As String
-    Public G_SMPT_Server As String
+    Public G_SMTP_Server As String
     Public G_POP3_Server As String
-    Public G_SMPT_Port As String
+    Public G_SMTP_Port As String
     Public G_POP3_Port As String
     Public G_Message_Id As String
     ' "True" while NewAccounts edits an existing account, "False" when it adds one.

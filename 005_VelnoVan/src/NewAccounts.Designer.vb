@@ -27,7 +27,7 @@ Partial Class NewAccounts
         Me.txtUserName = New System.Windows.Forms.TextBox()
         Me.txtPassword = New System.Windows.Forms.TextBox()
         Me.txtEmail = New System.Windows.Forms.TextBox()
-        Me.txtSmptServer = New System.Windows.Forms.TextBox()
+        Me.txtSmtpServer = New System.Windows.Forms.TextBox()
         Me.txtPOP3 = New System.Windows.Forms.TextBox()
         Me.txtSmtpPort = New System.Windows.Forms.TextBox()
         Me.txtPop3Port = New System.Windows.Forms.TextBox()
@@ -111,13 +111,13 @@ Partial Class NewAccounts
         Me.txtEmail.Size = New System.Drawing.Size(308, 20)
         Me.txtEmail.TabIndex = 9
         '
-        'txtSmptServer
+        'txtSmtpServer
         '
-        Me.txtSmptServer.Location = New System.Drawing.Point(99, 190)
-        Me.txtSmptServer.MaxLength = 50
-        Me.txtSmptServer.Name = "txtSmptServer"
-        Me.txtSmptServer.Size = New System.Drawing.Size(195, 20)
-        Me.txtSmptServer.TabIndex = 11
+        Me.txtSmtpServer.Location = New System.Drawing.Point(99, 190)
+        Me.txtSmtpServer.MaxLength = 50
+        Me.txtSmtpServer.Name = "txtSmtpServer"
+        Me.txtSmtpServer.Size = New System.Drawing.Size(195, 20)
+        Me.txtSmtpServer.TabIndex = 11
         '
         'txtPOP3
         '
@@ -232,7 +232,7 @@ Partial Class NewAccounts
         Me.Controls.Add(Me.txtUserName)
         Me.Controls.Add(Me.txtPassword)
         Me.Controls.Add(Me.txtEmail)
-        Me.Controls.Add(Me.txtSmptServer)
+        Me.Controls.Add(Me.txtSmtpServer)
         Me.Controls.Add(Me.txtPOP3)
         Me.Controls.Add(Me.txtSmtpPort)
         Me.Controls.Add(Me.txtPop3Port)
@@ -260,7 +260,7 @@ Partial Class NewAccounts
     Public WithEvents txtUserName As System.Windows.Forms.TextBox
     Public WithEvents txtPassword As System.Windows.Forms.TextBox
     Public WithEvents txtEmail As System.Windows.Forms.TextBox
-    Public WithEvents txtSmptServer As System.Windows.Forms.TextBox
+    Public WithEvents txtSmtpServer As System.Windows.Forms.TextBox
     Public WithEvents txtPOP3 As System.Windows.Forms.TextBox
     Public WithEvents txtSmtpPort As System.Windows.Forms.TextBox
     Public WithEvents txtPop3Port As System.Windows.Forms.TextBox

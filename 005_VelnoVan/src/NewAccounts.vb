@@ -14,9 +14,9 @@ Public Class NewAccounts
 
                 ' The account is appended first, then written as the current account, so a new
                 ' account becomes the active one at once.
-                clsFunction.proAppendNEWAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtEmail.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text)
+                clsFunction.proAppendNEWAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtEmail.Text, Me.txtSmtpServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text)
                 'update the current account config
-                If clsWriteXml.fnWriteCurrentAccount(Me.txtEmail.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text, Me.txtEmail.Text) = True Then
+                If clsWriteXml.fnWriteCurrentAccount(Me.txtEmail.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtSmtpServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text, Me.txtEmail.Text) = True Then
                     MsgBox("Newly Created Current Account is Activated")
                 End If
                 outLookExpress.lblAccountOpen.Text = clsFunction.fnSelectAccountDetail()
@@ -28,7 +28,7 @@ Public Class NewAccounts
 
         ElseIf G_flagUpdate = "True" Then 'to update an account
             If fn_Validation() = True Then
-                clsFunction.proUpdateSelectedAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtEmail.Text, Me.txtSmptServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text)
+                clsFunction.proUpdateSelectedAccount(Me.txtAccountName.Text, Me.txtUserName.Text, Me.txtPassword.Text, Me.txtEmail.Text, Me.txtSmtpServer.Text, Me.txtPOP3.Text, Me.txtSmtpPort.Text, Me.txtPop3Port.Text)
                 G_flagUpdate = False
                 Me.Hide()
             Else : Exit Sub
@@ -46,7 +46,7 @@ Public Class NewAccounts
         Me.txtPassword.Text = ""
         Me.txtPOP3.Text = ""
         Me.txtPop3Port.Text = ""
-        Me.txtSmptServer.Text = ""
+        Me.txtSmtpServer.Text = ""
         Me.txtSmtpPort.Text = ""
         Me.txtUserName.Text = ""
         Me.txtRETypePassword.Text = ""
@@ -57,7 +57,7 @@ Public Class NewAccounts
     ''' is shorter than five characters or, for a new account, the retyped password differs.
     ''' </summary>
     Private Function fn_Validation() As Boolean
-        If Trim(Me.txtAccountName.Text) = "" Or Trim(Me.txtEmail.Text) = "" Or Trim(Me.txtPassword.Text) = "" Or Trim(Me.txtPOP3.Text) = "" Or Trim(Me.txtPop3Port.Text) = "" Or Trim(Me.txtSmptServer.Text) = "" Or Trim(Me.txtSmtpPort.Text) = "" Or Trim(Me.txtUserName.Text) = "" Then
+        If Trim(Me.txtAccountName.Text) = "" Or Trim(Me.txtEmail.Text) = "" Or Trim(Me.txtPassword.Text) = "" Or Trim(Me.txtPOP3.Text) = "" Or Trim(Me.txtPop3Port.Text) = "" Or Trim(Me.txtSmtpServer.Text) = "" Or Trim(Me.txtSmtpPort.Text) = "" Or Trim(Me.txtUserName.Text) = "" Then
             MsgBox("Please fill in every field")
             Return False
         ElseIf Len(Me.txtPassword.Text) < 5 Then
@@ -124,7 +124,7 @@ Public Class NewAccounts
         pro_sendKey(e.KeyChar)
     End Sub
 
-    Private Sub txtSmptServer_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSmptServer.KeyPress
+    Private Sub txtSmtpServer_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSmtpServer.KeyPress
         pro_sendKey(e.KeyChar)
     End Sub
     ''' <summary>

@@ -41,7 +41,7 @@ Public Class clsFunction
                     End With
 
                     ' Send mail
-                    Web.Mail.SmtpMail.SmtpServer = G_SMPT_Server
+                    Web.Mail.SmtpMail.SmtpServer = G_SMTP_Server
                     Web.Mail.SmtpMail.Send(mail)
 
                 End If
@@ -253,7 +253,7 @@ Public Class clsFunction
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
-                    clssetAcount.Set_SMPT_Server(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
+                    clssetAcount.Set_SMTP_Server(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).Name)
@@ -263,7 +263,7 @@ Public Class clsFunction
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).InnerText)
-                    clssetAcount.Set_SMPT_Port(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).InnerText)
+                    clssetAcount.Set_SMTP_Port(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).InnerText)
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(6).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(6).InnerText)
@@ -510,7 +510,7 @@ Public Class clsFunction
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
-                    newAccount.txtSmptServer.Text = (xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
+                    newAccount.txtSmtpServer.Text = (xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).Name)
@@ -585,11 +585,11 @@ Public Class clsFunction
                         Case "EMAIL"
                             clscurrentAccount.Set_EmailAddress(reader.Value)
                         Case "SMTP_SERVER"
-                            clscurrentAccount.Set_SMPT_Server(reader.Value)
+                            clscurrentAccount.Set_SMTP_Server(reader.Value)
                         Case "POP_SERVER"
                             clscurrentAccount.Set_POP3_Server(reader.Value)
                         Case "SMTP_PORT"
-                            clscurrentAccount.Set_SMPT_Port(reader.Value)
+                            clscurrentAccount.Set_SMTP_Port(reader.Value)
                         Case "POP_PORT"
                             clscurrentAccount.Set_POP3_Port(reader.Value)
                     End Select
@@ -863,7 +863,7 @@ Public Class clsFunction
     ByVal UserName As String, _
     ByVal Password As String, _
     ByVal Email As String, _
-    ByVal SmptServer As String, _
+    ByVal SmtpServer As String, _
     ByVal POP3Server As String, _
     ByVal SmtpPort As String, _
     ByVal Pop3Port As String) As Boolean
@@ -905,7 +905,7 @@ Public Class clsFunction
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
-                    xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText = SmptServer
+                    xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText = SmtpServer
 
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).Name)

@@ -39,8 +39,8 @@ Public Class clsSetEmailAccount
     Public Sub Set_EmailAddress(ByVal emailAddress As String)
         G_EmailAddress = emailAddress
     End Sub
-    Public Sub Set_SMPT_Server(ByVal SMTP_Server As String)
-        G_SMPT_Server = SMTP_Server
+    Public Sub Set_SMTP_Server(ByVal SMTP_Server As String)
+        G_SMTP_Server = SMTP_Server
     End Sub
     Public Sub Set_POP3_Server(ByVal pop3_Server As String)
         G_POP3_Server = pop3_Server
@@ -48,8 +48,8 @@ Public Class clsSetEmailAccount
     ''' <summary>
     ''' Ports are kept as text and only converted where a connection is made.
     ''' </summary>
-    Public Sub Set_SMPT_Port(ByVal smtp_Port As String)
-        G_SMPT_Port = smtp_Port
+    Public Sub Set_SMTP_Port(ByVal smtp_Port As String)
+        G_SMTP_Port = smtp_Port
     End Sub
     Public Sub Set_POP3_Port(ByVal pop3Port As String)
         G_POP3_Port = pop3Port
@@ -69,14 +69,14 @@ Public Class clsSetEmailAccount
     Public Function Get_EmailAddress() As String
         Return G_EmailAddress
     End Function
-    Public Function Get_SMPT_Server() As String
-        Return G_SMPT_Server
+    Public Function Get_SMTP_Server() As String
+        Return G_SMTP_Server
     End Function
     Public Function Get_POP3_Server() As String
         Return G_POP3_Server
     End Function
-    Public Function Get_SMPT_Port() As String
-        Return G_SMPT_Port
+    Public Function Get_SMTP_Port() As String
+        Return G_SMTP_Port
     End Function
     Public Function Get_POP3_Port() As String
         Return G_POP3_Port

@@ -198,8 +198,8 @@ Public Class outLookExpress
         Console.WriteLine("Password=" & "********")
         Console.WriteLine("POP3_Port=" & G_POP3_Port)
         Console.WriteLine("POP3_Server=" & G_POP3_Server)
-        Console.WriteLine("SMPT_Port=" & G_SMPT_Port)
-        Console.WriteLine("SMTP SERVER=" & G_SMPT_Server)
+        Console.WriteLine("SMPT_Port=" & G_SMTP_Port)
+        Console.WriteLine("SMTP SERVER=" & G_SMTP_Server)
         Console.WriteLine("USER NAME=" & G_UserName)
     End Sub
 

@@ -21,7 +21,7 @@ Public Class AccountTests
         frm.txtPassword.Text = "secret1"
         frm.txtRETypePassword.Text = "secret1"
         frm.txtEmail.Text = Email
-        frm.txtSmptServer.Text = "127.0.0.1"
+        frm.txtSmtpServer.Text = "127.0.0.1"
         frm.txtPOP3.Text = "127.0.0.1"
         frm.txtSmtpPort.Text = "25"
         frm.txtPop3Port.Text = "1110"
@@ -83,17 +83,17 @@ Public Class AccountTests
             Dim frm As NewAccounts = DirectCast(dlg, NewAccounts)
             proFill(frm, "nowhere")
             frm.txtEmail.Focus()
-            frm.txtSmptServer.Focus()
+            frm.txtSmtpServer.Focus()
             email = frm.txtEmail.Text
             frm.txtPassword.Text = "abc"
             frm.txtRETypePassword.Focus()
-            frm.txtSmptServer.Focus()
+            frm.txtSmtpServer.Focus()
             ' The short password is kept and the caret sent back to it.
             afterShort = frm.txtPassword.Text & " " & frm.ActiveControl.Name
             frm.txtPassword.Text = "secret1"
             frm.txtRETypePassword.Text = "secret2"
             frm.txtRETypePassword.Focus()
-            frm.txtSmptServer.Focus()
+            frm.txtSmtpServer.Focus()
             afterMismatch = frm.txtPassword.Text & frm.txtRETypePassword.Text
             ' The address was emptied, so OK says so, stores nothing and keeps the window open.
             frm.txtPassword.Text = "secret1"
@@ -146,7 +146,7 @@ Public Class AccountTests
                 lvw.Items(1).Focused = True
                 Dialogs.Press("BTN_EDIT")(dlg)
                 Dim edit As NewAccounts = Application.OpenForms.OfType(Of NewAccounts)().Last()
-                edit.txtSmptServer.Text = "localhost"
+                edit.txtSmtpServer.Text = "localhost"
                 Dialogs.Press("BTN_OK")(edit)
                 Dialogs.Press("BTN_OK")(dlg)
             End Sub, Dialogs.Press("OK"), Dialogs.Press("OK"))
@@ -160,7 +160,7 @@ Public Class AccountTests
         Assert.Equal("localhost", fnAccount("work@example.org")("SMTP_SERVER").InnerText)
         Assert.Equal("work@example.org", label)
         Assert.Equal("worker", G_UserName)
-        Assert.Equal("localhost", G_SMPT_Server)
+        Assert.Equal("localhost", G_SMTP_Server)
     End Sub
 
 End Class

@@ -205,7 +205,7 @@ Public Class clsFunction
 
         Try
 
-            Dim clssetAcount As New clsSetEmailAccount
+            Dim clsSetAccount As New clsSetEmailAccount
             Dim XDocInput As New System.Xml.XmlDocument
 
             Try
@@ -232,43 +232,43 @@ Public Class clsFunction
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(2).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(2).InnerText)
-                    clssetAcount.Set_Account_Name(xEmail_Accounts.ChildNodes.Item(i).Attributes.Item(0).Value)
+                    clsSetAccount.Set_Account_Name(xEmail_Accounts.ChildNodes.Item(i).Attributes.Item(0).Value)
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(0).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(0).InnerText)
 
-                    clssetAcount.Set_UserName(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(0).InnerText)
+                    clsSetAccount.Set_UserName(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(0).InnerText)
 
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(1).Name)
                     Console.WriteLine("********")
 
-                    clssetAcount.Set_Password(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(1).InnerText)
+                    clsSetAccount.Set_Password(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(1).InnerText)
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(2).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(2).InnerText)
 
-                    clssetAcount.Set_EmailAddress(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(2).InnerText)
+                    clsSetAccount.Set_EmailAddress(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(2).InnerText)
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
-                    clssetAcount.Set_SMTP_Server(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
+                    clsSetAccount.Set_SMTP_Server(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(3).InnerText)
 
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).InnerText)
 
-                    clssetAcount.Set_POP3_Server(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).InnerText)
+                    clsSetAccount.Set_POP3_Server(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(4).InnerText)
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).InnerText)
-                    clssetAcount.Set_SMTP_Port(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).InnerText)
+                    clsSetAccount.Set_SMTP_Port(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(5).InnerText)
 
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(6).Name)
                     Console.WriteLine(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(6).InnerText)
 
-                    clssetAcount.Set_POP3_Port(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(6).InnerText)
+                    clsSetAccount.Set_POP3_Port(xEmail_Accounts.ChildNodes.Item(i).ChildNodes(6).InnerText)
                     ' EXIST account set currect Value
 
                 End If
@@ -476,7 +476,7 @@ Public Class clsFunction
             newAccount.Show()
             G_flagUpdate = "True"
 
-            Dim clssetAcount As New clsSetEmailAccount
+            Dim clsSetAccount As New clsSetEmailAccount
             Dim XDocInput As New System.Xml.XmlDocument
 
             XDocInput.Load(Application.StartupPath & "\MailReader.xml") 'Load XML file from disc
@@ -871,7 +871,7 @@ Public Class clsFunction
 
         Try
 
-            Dim clssetAcount As New clsSetEmailAccount
+            Dim clsSetAccount As New clsSetEmailAccount
 
             Dim XDocInput As New System.Xml.XmlDocument
             Dim UrlXMLFile As String = Application.StartupPath & "\MailReader.xml"

@@ -435,7 +435,7 @@ Public Class outLookExpress
 
     Private Sub ToolStripDropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDropDownButton1.Click
         Dim VstrFind As String
-        Dim VboFindCaseSensistive As Boolean
+        Dim VboFindCaseSensitive As Boolean
         Dim VboFindWholeWordOnly As Boolean
         Dim VboFindBackwards As Boolean
 
@@ -444,7 +444,7 @@ Public Class outLookExpress
             VstrFind = InputBox("Input Find String", "Find")
             objDisplayLayOut.Focus()
 
-            objDisplayLayOut.HtmlEditor1.Find(VstrFind, VboFindCaseSensistive, VboFindWholeWordOnly, VboFindBackwards)
+            objDisplayLayOut.HtmlEditor1.Find(VstrFind, VboFindCaseSensitive, VboFindWholeWordOnly, VboFindBackwards)
 
 
         Catch ex As Exception

@@ -3,8 +3,7 @@ Public Class Accounts
         ' Clearing first means the list holds only the rows added by this load, so pressing the
         ' button again does not stack duplicates.
         lvwAccountName.Items.Clear()
-        Dim objFunctionClass As New clsFunction
-        Call objFunctionClass.proCountAccount(lvwAccountName)
+        Call clsFunction.proCountAccount(lvwAccountName)
     End Sub
 
     Private Sub BTN_EDIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_EDIT.Click

@@ -101,9 +101,7 @@ Public Class NewAccounts
     End Sub
 
     Private Sub txtEmail_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmail.LostFocus
-        Dim cc As Boolean
-        cc = clsFunction.fnCheckEmailID(Me.txtEmail.Text)
-        If cc = False Then
+        If clsFunction.fnCheckEmailID(Me.txtEmail.Text) = False Then
             MsgBox("Please enter valid email address")
             ' An invalid address is emptied so the blank-field check also rejects it.
             Me.txtEmail.Text = ""

@@ -66,12 +66,7 @@ Public Class clsRetrieveMail
             '******************** 
             ' USER 
             '********************    
-            Dim prop_UserName As String
-
-            prop_UserName = G_EmailAddress
-
-
-            stOutWrite = "USER " + prop_UserName + vbCrLf
+            stOutWrite = "USER " + G_EmailAddress + vbCrLf
 
             ' ASCII turns any non-ASCII character in the user name or password into '?'.
             Dim sendBytes As [Byte]() = System.Text.Encoding.ASCII.GetBytes(stOutWrite.ToCharArray())
@@ -81,11 +76,7 @@ Public Class clsRetrieveMail
             '********************
             ' PASSWORD
             '********************
-            Dim prop_Password As String
-            prop_Password = G_Password
-
-
-            stOutWrite = "PASS " + prop_Password + vbCrLf
+            stOutWrite = "PASS " + G_Password + vbCrLf
 
             sendBytes = System.Text.Encoding.ASCII.GetBytes(stOutWrite.ToCharArray())
             st.Write(sendBytes, 0, sendBytes.Length)

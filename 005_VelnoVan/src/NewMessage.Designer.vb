@@ -135,8 +135,8 @@ Partial Class NewMessage
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
         Me.btnNumberBullet = New System.Windows.Forms.ToolStripButton
         Me.btnDotBullet = New System.Windows.Forms.ToolStripButton
-        Me.btnRightMove = New System.Windows.Forms.ToolStripButton
-        Me.btnLeftMove = New System.Windows.Forms.ToolStripButton
+        Me.btnDecreaseIndent = New System.Windows.Forms.ToolStripButton
+        Me.btnIncreaseIndent = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
         Me.btnLeftAlign = New System.Windows.Forms.ToolStripButton
         Me.btnCenterAlign = New System.Windows.Forms.ToolStripButton
@@ -869,7 +869,7 @@ Partial Class NewMessage
         '
         'ToolStrip2
         '
-        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cboFontStyle, Me.cboFontSize, Me.ToolStripSeparator3, Me.ToolStripMenuItem4Style, Me.ToolStripSeparator8, Me.btnBold, Me.btnItalic, Me.btnUnderLine, Me.ToolStripSplitButton2, Me.ToolStripSeparator4, Me.btnNumberBullet, Me.btnDotBullet, Me.btnRightMove, Me.btnLeftMove, Me.ToolStripSeparator5, Me.btnLeftAlign, Me.btnCenterAlign, Me.btnRightAlign, Me.btnJustified, Me.ToolStripSeparator6, Me.BTN_InsertLine, Me.BTN_InsertPicture})
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cboFontStyle, Me.cboFontSize, Me.ToolStripSeparator3, Me.ToolStripMenuItem4Style, Me.ToolStripSeparator8, Me.btnBold, Me.btnItalic, Me.btnUnderLine, Me.ToolStripSplitButton2, Me.ToolStripSeparator4, Me.btnNumberBullet, Me.btnDotBullet, Me.btnDecreaseIndent, Me.btnIncreaseIndent, Me.ToolStripSeparator5, Me.btnLeftAlign, Me.btnCenterAlign, Me.btnRightAlign, Me.btnJustified, Me.ToolStripSeparator6, Me.BTN_InsertLine, Me.BTN_InsertPicture})
         Me.ToolStrip2.Location = New System.Drawing.Point(3, 16)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(722, 25)
@@ -1147,25 +1147,25 @@ Partial Class NewMessage
         Me.btnDotBullet.Text = "ToolStripButton4"
         Me.btnDotBullet.ToolTipText = "Dot Bullet"
         '
-        'btnRightMove
+        'btnDecreaseIndent
         '
-        Me.btnRightMove.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.btnRightMove.Image = CType(resources.GetObject("btnRightMove.Image"), System.Drawing.Image)
-        Me.btnRightMove.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btnRightMove.Name = "btnRightMove"
-        Me.btnRightMove.Size = New System.Drawing.Size(23, 22)
-        Me.btnRightMove.Text = "987"
-        Me.btnRightMove.ToolTipText = "Left"
+        Me.btnDecreaseIndent.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnDecreaseIndent.Image = CType(resources.GetObject("btnDecreaseIndent.Image"), System.Drawing.Image)
+        Me.btnDecreaseIndent.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnDecreaseIndent.Name = "btnDecreaseIndent"
+        Me.btnDecreaseIndent.Size = New System.Drawing.Size(23, 22)
+        Me.btnDecreaseIndent.Text = "987"
+        Me.btnDecreaseIndent.ToolTipText = "Left"
         '
-        'btnLeftMove
+        'btnIncreaseIndent
         '
-        Me.btnLeftMove.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.btnLeftMove.Image = CType(resources.GetObject("btnLeftMove.Image"), System.Drawing.Image)
-        Me.btnLeftMove.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btnLeftMove.Name = "btnLeftMove"
-        Me.btnLeftMove.Size = New System.Drawing.Size(23, 22)
-        Me.btnLeftMove.Text = "ToolStripButton5"
-        Me.btnLeftMove.ToolTipText = "Right"
+        Me.btnIncreaseIndent.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnIncreaseIndent.Image = CType(resources.GetObject("btnIncreaseIndent.Image"), System.Drawing.Image)
+        Me.btnIncreaseIndent.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnIncreaseIndent.Name = "btnIncreaseIndent"
+        Me.btnIncreaseIndent.Size = New System.Drawing.Size(23, 22)
+        Me.btnIncreaseIndent.Text = "ToolStripButton5"
+        Me.btnIncreaseIndent.ToolTipText = "Right"
         '
         'ToolStripSeparator5
         '

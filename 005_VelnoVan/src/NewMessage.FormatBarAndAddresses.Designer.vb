@@ -3,7 +3,7 @@ Partial Class NewMessage
 
     Friend WithEvents cboFontStyle As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents cboFontSize As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents btnRightMove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDecreaseIndent As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnBold As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnItalic As System.Windows.Forms.ToolStripButton
@@ -24,7 +24,7 @@ Partial Class NewMessage
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnNumberBullet As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnDotBullet As System.Windows.Forms.ToolStripButton
-    Friend WithEvents btnLeftMove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnIncreaseIndent As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnLeftAlign As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnCenterAlign As System.Windows.Forms.ToolStripButton

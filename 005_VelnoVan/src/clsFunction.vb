@@ -755,9 +755,9 @@ Public Class clsFunction
             From = XDocInput.CreateElement("From")
             From.InnerText = MailFrom
 
-            Dim FromTO As System.Xml.XmlElement
-            FromTO = XDocInput.CreateElement("SendTO")
-            FromTO.InnerText = SENDTO
+            Dim sendToElement As System.Xml.XmlElement
+            sendToElement = XDocInput.CreateElement("SendTO")
+            sendToElement.InnerText = SENDTO
 
             Dim bc As System.Xml.XmlElement
             bc = XDocInput.CreateElement("SendBC")
@@ -787,7 +787,7 @@ Public Class clsFunction
 
             xmlMailBox.AppendChild(messageIdElement)
             xmlMailBox.AppendChild(From)
-            xmlMailBox.AppendChild(FromTO)
+            xmlMailBox.AppendChild(sendToElement)
             xmlMailBox.AppendChild(bc)
             xmlMailBox.AppendChild(cc)
             xmlMailBox.AppendChild(subject)

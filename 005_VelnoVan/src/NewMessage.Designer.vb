@@ -8,19 +8,19 @@ Partial Class NewMessage
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(NewMessage))
-        Me.SaveAsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.SaveAsWebPageToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.FileSearchToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveAttachmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.NewToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.CloseToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.SaveToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.SendMessageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SendLaterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem
         Me.PageSetUpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.PrintPreviewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PrintToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.VersionsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintLayOutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolBarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OutlineToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SelectAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -48,7 +48,7 @@ Partial Class NewMessage
         Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.AttachmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PictToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TextFromFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PictureToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HorizontalLineToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
@@ -182,27 +182,27 @@ Partial Class NewMessage
         Me.TabPage1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'SaveAsToolStripMenuItem1
+        'SaveToolStripMenuItem
         '
-        Me.SaveAsToolStripMenuItem1.Name = "SaveAsToolStripMenuItem1"
-        Me.SaveAsToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.SaveAsToolStripMenuItem1.Text = "Save"
+        Me.SaveToolStripMenuItem.Name = "SaveToolStripMenuItem"
+        Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.SaveToolStripMenuItem.Text = "Save"
         '
-        'SaveAsWebPageToolStripMenuItem1
+        'SaveAsToolStripMenuItem
         '
-        Me.SaveAsWebPageToolStripMenuItem1.Name = "SaveAsWebPageToolStripMenuItem1"
-        Me.SaveAsWebPageToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.SaveAsWebPageToolStripMenuItem1.Text = "Save As"
+        Me.SaveAsToolStripMenuItem.Name = "SaveAsToolStripMenuItem"
+        Me.SaveAsToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.SaveAsToolStripMenuItem.Text = "Save As"
         '
-        'FileSearchToolStripMenuItem1
+        'SaveAttachmentToolStripMenuItem
         '
-        Me.FileSearchToolStripMenuItem1.Name = "FileSearchToolStripMenuItem1"
-        Me.FileSearchToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.FileSearchToolStripMenuItem1.Text = "Save Attachment"
+        Me.SaveAttachmentToolStripMenuItem.Name = "SaveAttachmentToolStripMenuItem"
+        Me.SaveAttachmentToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.SaveAttachmentToolStripMenuItem.Text = "Save Attachment"
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem1, Me.CloseToolStripMenuItem1, Me.SaveToolStripMenuItem1, Me.ToolStripMenuItem5, Me.SaveAsToolStripMenuItem1, Me.SaveAsWebPageToolStripMenuItem1, Me.FileSearchToolStripMenuItem1, Me.PageSetUpToolStripMenuItem1, Me.PrintPreviewToolStripMenuItem, Me.PrintToolStripMenuItem1, Me.VersionsToolStripMenuItem1})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem1, Me.SendMessageToolStripMenuItem, Me.SendLaterToolStripMenuItem, Me.ToolStripMenuItem5, Me.SaveToolStripMenuItem, Me.SaveAsToolStripMenuItem, Me.SaveAttachmentToolStripMenuItem, Me.PageSetUpToolStripMenuItem1, Me.PrintPreviewToolStripMenuItem, Me.PrintToolStripMenuItem1, Me.CloseToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
         Me.FileToolStripMenuItem.Text = "&File"
@@ -213,17 +213,17 @@ Partial Class NewMessage
         Me.NewToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
         Me.NewToolStripMenuItem1.Text = "New"
         '
-        'CloseToolStripMenuItem1
+        'SendMessageToolStripMenuItem
         '
-        Me.CloseToolStripMenuItem1.Name = "CloseToolStripMenuItem1"
-        Me.CloseToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.CloseToolStripMenuItem1.Text = "Send Message"
+        Me.SendMessageToolStripMenuItem.Name = "SendMessageToolStripMenuItem"
+        Me.SendMessageToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.SendMessageToolStripMenuItem.Text = "Send Message"
         '
-        'SaveToolStripMenuItem1
+        'SendLaterToolStripMenuItem
         '
-        Me.SaveToolStripMenuItem1.Name = "SaveToolStripMenuItem1"
-        Me.SaveToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.SaveToolStripMenuItem1.Text = "Send Latter"
+        Me.SendLaterToolStripMenuItem.Name = "SendLaterToolStripMenuItem"
+        Me.SendLaterToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.SendLaterToolStripMenuItem.Text = "Send Latter"
         '
         'ToolStripMenuItem5
         '
@@ -249,24 +249,24 @@ Partial Class NewMessage
         Me.PrintToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
         Me.PrintToolStripMenuItem1.Text = "Print"
         '
-        'VersionsToolStripMenuItem1
+        'CloseToolStripMenuItem
         '
-        Me.VersionsToolStripMenuItem1.Name = "VersionsToolStripMenuItem1"
-        Me.VersionsToolStripMenuItem1.Size = New System.Drawing.Size(168, 22)
-        Me.VersionsToolStripMenuItem1.Text = "Close"
+        Me.CloseToolStripMenuItem.Name = "CloseToolStripMenuItem"
+        Me.CloseToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.CloseToolStripMenuItem.Text = "Close"
         '
-        'PrintLayOutToolStripMenuItem
+        'ToolBarToolStripMenuItem
         '
-        Me.PrintLayOutToolStripMenuItem.AccessibleRole = System.Windows.Forms.AccessibleRole.CheckButton
-        Me.PrintLayOutToolStripMenuItem.Checked = True
-        Me.PrintLayOutToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.PrintLayOutToolStripMenuItem.Name = "PrintLayOutToolStripMenuItem"
-        Me.PrintLayOutToolStripMenuItem.Size = New System.Drawing.Size(139, 22)
-        Me.PrintLayOutToolStripMenuItem.Text = "ToolBar"
+        Me.ToolBarToolStripMenuItem.AccessibleRole = System.Windows.Forms.AccessibleRole.CheckButton
+        Me.ToolBarToolStripMenuItem.Checked = True
+        Me.ToolBarToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.ToolBarToolStripMenuItem.Name = "ToolBarToolStripMenuItem"
+        Me.ToolBarToolStripMenuItem.Size = New System.Drawing.Size(139, 22)
+        Me.ToolBarToolStripMenuItem.Text = "ToolBar"
         '
         'ViewToolStripMenuItem
         '
-        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrintLayOutToolStripMenuItem, Me.OutlineToolStripMenuItem})
+        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolBarToolStripMenuItem, Me.OutlineToolStripMenuItem})
         Me.ViewToolStripMenuItem.Name = "ViewToolStripMenuItem"
         Me.ViewToolStripMenuItem.Size = New System.Drawing.Size(41, 20)
         Me.ViewToolStripMenuItem.Text = "&View"
@@ -497,7 +497,7 @@ Partial Class NewMessage
         '
         'ToolStripMenuItem2
         '
-        Me.ToolStripMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AttachmentToolStripMenuItem, Me.PictToolStripMenuItem, Me.PictureToolStripMenuItem, Me.HorizontalLineToolStripMenuItem})
+        Me.ToolStripMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AttachmentToolStripMenuItem, Me.TextFromFileToolStripMenuItem, Me.PictureToolStripMenuItem, Me.HorizontalLineToolStripMenuItem})
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(48, 20)
         Me.ToolStripMenuItem2.Text = "Insert"
@@ -508,11 +508,11 @@ Partial Class NewMessage
         Me.AttachmentToolStripMenuItem.Size = New System.Drawing.Size(160, 22)
         Me.AttachmentToolStripMenuItem.Text = "File Attachment"
         '
-        'PictToolStripMenuItem
+        'TextFromFileToolStripMenuItem
         '
-        Me.PictToolStripMenuItem.Name = "PictToolStripMenuItem"
-        Me.PictToolStripMenuItem.Size = New System.Drawing.Size(160, 22)
-        Me.PictToolStripMenuItem.Text = "Text form File"
+        Me.TextFromFileToolStripMenuItem.Name = "TextFromFileToolStripMenuItem"
+        Me.TextFromFileToolStripMenuItem.Size = New System.Drawing.Size(160, 22)
+        Me.TextFromFileToolStripMenuItem.Text = "Text form File"
         '
         'PictureToolStripMenuItem
         '

@@ -1,16 +1,16 @@
 Partial Class NewMessage
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents SaveAsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveAsWebPageToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FileSearchToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAttachmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CloseToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendMessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendLaterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PermissionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents VersionsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WebPagePreviewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PageSetUpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -19,7 +19,7 @@ Partial Class NewMessage
     Friend WithEvents PropertiesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NormalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WebLayoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintLayOutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolBarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReadingLayoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OutlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

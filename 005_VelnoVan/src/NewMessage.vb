@@ -32,7 +32,7 @@ Partial Public Class NewMessage
     Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AttachmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PictToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextFromFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PictureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HorizontalLineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NormalToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem

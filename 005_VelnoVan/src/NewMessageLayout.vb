@@ -17,7 +17,7 @@ Partial Public Class NewMessage
         lblAttach.Text = ""
         AttachFileName = ""
         MailPriority = ""
-        FileSearchToolStripMenuItem1.Enabled = False
+        SaveAttachmentToolStripMenuItem.Enabled = False
     End Sub
 
     '*****************************

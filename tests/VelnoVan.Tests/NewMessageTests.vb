@@ -35,9 +35,9 @@ Public Class NewMessageTests
             frm.Size = New Drawing.Size(900, 700)
             Dim top As Integer = frm.GroupBox1.Top
             Dim fits As Boolean = frm.TabControl1.Right = frm.ClientSize.Width AndAlso frm.TabControl1.Bottom = frm.ClientSize.Height
-            frm.PrintLayOutToolStripMenuItem.PerformClick()
+            frm.ToolBarToolStripMenuItem.PerformClick()
             Dim hiddenTop As Integer = frm.GroupBox1.Top
-            frm.PrintLayOutToolStripMenuItem.PerformClick()
+            frm.ToolBarToolStripMenuItem.PerformClick()
             Dim menus As Boolean = frm.HtmlEditor1.ContextMenu Is frm.contextMenu1 AndAlso frm.HtmlEditor2.ContextMenu Is frm.ContextMenu2
             Dim result = Tuple.Create(frm.lblAttach.Text, fits, hiddenTop, frm.GroupBox1.Top - top, menus)
             frm.Close()
@@ -230,8 +230,8 @@ Public Class NewMessageTests
             Dialogs.Answer(Dialogs.PickFile(first), Dialogs.PickFile(second), Dialogs.Press("OK"))
             frm.BTNStrip_Attachment.PerformClick()
             frm.AttachmentToolStripMenuItem.PerformClick()
-            Dim canSave As Boolean = frm.FileSearchToolStripMenuItem1.Enabled
-            frm.FileSearchToolStripMenuItem1.PerformClick()
+            Dim canSave As Boolean = frm.SaveAttachmentToolStripMenuItem.Enabled
+            frm.SaveAttachmentToolStripMenuItem.PerformClick()
             Dialogs.Done()
             Dim result = Tuple.Create(frm.lblAttach.Text, frm.AttachFileName, canSave)
             frm.Close()
@@ -270,7 +270,7 @@ Public Class NewMessageTests
         ui.Run(Sub()
             Dim frm As NewMessage = fnCompose("<b>Dear</b> friend")
             Dialogs.Answer(Dialogs.Press("No"), Dialogs.PickFile(saved))
-            frm.SaveAsWebPageToolStripMenuItem1.PerformClick()
+            frm.SaveAsToolStripMenuItem.PerformClick()
             Dialogs.Done()
             frm.Close()
         End Sub)
@@ -286,7 +286,7 @@ Public Class NewMessageTests
             frm.NewToolStripMenuItem1.PerformClick()
             Dim after As Integer = Application.OpenForms.OfType(Of NewMessage)().Count(Function(m) m.Visible)
             Application.OpenForms.OfType(Of NewMessage)().Last().Close()
-            frm.VersionsToolStripMenuItem1.PerformClick()
+            frm.CloseToolStripMenuItem.PerformClick()
             Return Tuple.Create(after - before, frm.IsDisposed)
         End Function)
 

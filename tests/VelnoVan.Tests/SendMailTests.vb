@@ -32,7 +32,7 @@ Public Class SendMailTests
                                                    ' A picked file, listed as proAttachment lists it.
                                                    msg.AttachFileName = attachment & ","
                                                    Answer(Press("OK"))
-                                                   msg.CloseToolStripMenuItem1.PerformClick()
+                                                   msg.SendMessageToolStripMenuItem.PerformClick()
                                                    Done()
                                                    frm.Hide()
                                                    Return msg
@@ -71,12 +71,12 @@ Public Class SendMailTests
                                                  msg.Show()
                                                  Answer(Press("Yes"), Press("Yes"), Press("OK"))
                                                  proCompose(msg, "Saved draft")
-                                                 msg.SaveAsToolStripMenuItem1.PerformClick()
+                                                 msg.SaveToolStripMenuItem.PerformClick()
                                                  proCompose(msg, "Saved as draft")
-                                                 msg.SaveAsWebPageToolStripMenuItem1.PerformClick()
+                                                 msg.SaveAsToolStripMenuItem.PerformClick()
                                                  Done()
                                                  proCompose(msg, "Later")
-                                                 msg.SaveToolStripMenuItem1.PerformClick()
+                                                 msg.SendLaterToolStripMenuItem.PerformClick()
                                                  msg.Close()
 
                                                  Dim drafts As String() = fnListedSubjects(frm, "ndDraft")
@@ -118,7 +118,7 @@ Public Class SendMailTests
                            proCompose(msg, If(attached = "", "Second", If(attached = attachment, "Third", "First")))
                            msg.AttachFileName = attached
                            Answer(Press("OK"))
-                           msg.CloseToolStripMenuItem1.PerformClick()
+                           msg.SendMessageToolStripMenuItem.PerformClick()
                            Done()
                        Next
                        frm.Hide()

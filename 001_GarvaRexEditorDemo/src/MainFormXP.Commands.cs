@@ -117,7 +117,7 @@ namespace GarvaRex.EditorDemo
             EditorDocument.HtmlEditor.GlyphKind = GlyphKind.WordParaDivBr;
         }
 
-        private void cmdGlphsAlignedSite_Click(object sender, EventArgs e)
+        private void cmdGlyphsAlignedSite_Click(object sender, EventArgs e)
         {
             EditorDocument.HtmlEditor.GlyphKind = GlyphKind.AlignedSite;
         }
@@ -132,12 +132,12 @@ namespace GarvaRex.EditorDemo
             EditorDocument.HtmlEditor.GlyphKind = GlyphKind.CommandTags;
         }
 
-        private void cmdGlphsAreaTags_Click(object sender, EventArgs e)
+        private void cmdGlyphsAreaTags_Click(object sender, EventArgs e)
         {
             EditorDocument.HtmlEditor.GlyphKind = GlyphKind.AreaTags;
         }
 
-        private void cmdGlphsAllTags_Click(object sender, EventArgs e)
+        private void cmdGlyphsAllTags_Click(object sender, EventArgs e)
         {
             EditorDocument.HtmlEditor.GlyphKind = GlyphKind.AllTags;
         }

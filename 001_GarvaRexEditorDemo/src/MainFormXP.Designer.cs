@@ -47,7 +47,7 @@ namespace GarvaRex.EditorDemo
         private System.Windows.Forms.RibbonButton cmdButtonViewSource;
         private System.Windows.Forms.RibbonSeparator ribbonSeparator1;
         private System.Windows.Forms.RibbonButton cmdbuttonGlyphs;
-        private System.Windows.Forms.RibbonButton cmdcmdGlyphVariantNone;
+        private System.Windows.Forms.RibbonButton cmdGlyphVariantNone;
         private System.Windows.Forms.RibbonButton cmdGlyphVariantStandard;
         private System.Windows.Forms.RibbonButton cmdGlyphVariantColored;
         private System.Windows.Forms.RibbonButton cmdGlyphsKind;
@@ -55,11 +55,11 @@ namespace GarvaRex.EditorDemo
         private System.Windows.Forms.RibbonButton cmdbuttonGlyphsTableTag;
         private System.Windows.Forms.RibbonButton cmdGlyphsWordPara;
         private System.Windows.Forms.RibbonButton cmdGlyphsWordParaDivBr;
-        private System.Windows.Forms.RibbonButton cmdGlphsAlignedSite;
+        private System.Windows.Forms.RibbonButton cmdGlyphsAlignedSite;
         private System.Windows.Forms.RibbonButton cmdGlyphsScriptTags;
         private System.Windows.Forms.RibbonButton cmdGlyphsCommandTags;
-        private System.Windows.Forms.RibbonButton cmdGlphsAreaTags;
-        private System.Windows.Forms.RibbonButton cmdGlphsAllTags;
+        private System.Windows.Forms.RibbonButton cmdGlyphsAreaTags;
+        private System.Windows.Forms.RibbonButton cmdGlyphsAllTags;
         private System.Windows.Forms.RibbonPanel ribbonPanel4;
         private System.Windows.Forms.RibbonButton cmdButtonSearch;
         private System.Windows.Forms.RibbonButton cmdButtonReplace;
@@ -188,7 +188,7 @@ namespace GarvaRex.EditorDemo
         private System.Windows.Forms.RibbonButton ribbonButton175;
         private System.Windows.Forms.RibbonButton ribbonButton176;
         private System.Windows.Forms.RibbonButton ribbonButton177;
-        private System.Windows.Forms.RibbonButton Cmdbutongridstyle;
+        private System.Windows.Forms.RibbonButton cmdButtonGridStyle;
         private System.Windows.Forms.RibbonButton cmdButtonstylePoint;
         private System.Windows.Forms.RibbonButton cmdbuttonstyleLine;
         private System.Windows.Forms.RibbonButton cmdbuttonstyleCross;
@@ -372,7 +372,7 @@ namespace GarvaRex.EditorDemo
         private System.Windows.Forms.RibbonButton ribbonButton6;
         private System.Windows.Forms.RibbonButton cmdDouble;
         private System.Windows.Forms.RibbonButton cmdWords;
-        private System.Windows.Forms.RibbonButton cmdDoted;
+        private System.Windows.Forms.RibbonButton cmdDotted;
         private System.Windows.Forms.RibbonButton cmdThick;
         private System.Windows.Forms.RibbonButton cmdWave;
         private System.Windows.Forms.RibbonButton ribbonButton9;

@@ -32,9 +32,9 @@ namespace GarvaRex.EditorDemo
         private void InitializeEditFormatAndInsertTabs()
         {
             System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainFormXP));
-            this.cmdcmdGlyphVariantNone.ToolTip = null;
-            this.cmdcmdGlyphVariantNone.ToolTipImage = null;
-            this.cmdcmdGlyphVariantNone.ToolTipTitle = null;
+            this.cmdGlyphVariantNone.ToolTip = null;
+            this.cmdGlyphVariantNone.ToolTipImage = null;
+            this.cmdGlyphVariantNone.ToolTipTitle = null;
             // 
             // cmdGlyphVariantStandard
             // 
@@ -61,11 +61,11 @@ namespace GarvaRex.EditorDemo
                     this.cmdbuttonGlyphsTableTag,
                     this.cmdGlyphsWordPara,
                     this.cmdGlyphsWordParaDivBr,
-                    this.cmdGlphsAlignedSite,
+                    this.cmdGlyphsAlignedSite,
                     this.cmdGlyphsScriptTags,
                     this.cmdGlyphsCommandTags,
-                    this.cmdGlphsAreaTags,
-                    this.cmdGlphsAllTags});
+                    this.cmdGlyphsAreaTags,
+                    this.cmdGlyphsAllTags});
             this.cmdGlyphsKind.Image = global::GarvaRex.EditorDemo.Properties.Resources.marker1;
             this.cmdGlyphsKind.MaxSizeMode = System.Windows.Forms.RibbonElementSizeMode.Medium;
             this.cmdGlyphsKind.MinSizeMode = System.Windows.Forms.RibbonElementSizeMode.Medium;
@@ -105,13 +105,13 @@ namespace GarvaRex.EditorDemo
             this.cmdGlyphsWordParaDivBr.Text = "WordParaDivBr";
             this.cmdGlyphsWordParaDivBr.Click += new System.EventHandler(this.cmdGlyphsWordParaDivBr_Click);
             // 
-            // cmdGlphsAlignedSite
+            // cmdGlyphsAlignedSite
             // 
-            this.cmdGlphsAlignedSite.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
-            this.cmdGlphsAlignedSite.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlphsAlignedSite.Image")));
-            this.cmdGlphsAlignedSite.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlphsAlignedSite.SmallImage")));
-            this.cmdGlphsAlignedSite.Text = "AlignedSite";
-            this.cmdGlphsAlignedSite.Click += new System.EventHandler(this.cmdGlphsAlignedSite_Click);
+            this.cmdGlyphsAlignedSite.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
+            this.cmdGlyphsAlignedSite.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlyphsAlignedSite.Image")));
+            this.cmdGlyphsAlignedSite.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlyphsAlignedSite.SmallImage")));
+            this.cmdGlyphsAlignedSite.Text = "AlignedSite";
+            this.cmdGlyphsAlignedSite.Click += new System.EventHandler(this.cmdGlyphsAlignedSite_Click);
             // 
             // cmdGlyphsScriptTags
             // 
@@ -129,21 +129,21 @@ namespace GarvaRex.EditorDemo
             this.cmdGlyphsCommandTags.Text = "CommandTags";
             this.cmdGlyphsCommandTags.Click += new System.EventHandler(this.cmdGlyphsCommandTags_Click);
             // 
-            // cmdGlphsAreaTags
+            // cmdGlyphsAreaTags
             // 
-            this.cmdGlphsAreaTags.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
-            this.cmdGlphsAreaTags.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlphsAreaTags.Image")));
-            this.cmdGlphsAreaTags.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlphsAreaTags.SmallImage")));
-            this.cmdGlphsAreaTags.Text = "AreaTags";
-            this.cmdGlphsAreaTags.Click += new System.EventHandler(this.cmdGlphsAreaTags_Click);
+            this.cmdGlyphsAreaTags.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
+            this.cmdGlyphsAreaTags.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlyphsAreaTags.Image")));
+            this.cmdGlyphsAreaTags.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlyphsAreaTags.SmallImage")));
+            this.cmdGlyphsAreaTags.Text = "AreaTags";
+            this.cmdGlyphsAreaTags.Click += new System.EventHandler(this.cmdGlyphsAreaTags_Click);
             // 
-            // cmdGlphsAllTags
+            // cmdGlyphsAllTags
             // 
-            this.cmdGlphsAllTags.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
-            this.cmdGlphsAllTags.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlphsAllTags.Image")));
-            this.cmdGlphsAllTags.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlphsAllTags.SmallImage")));
-            this.cmdGlphsAllTags.Text = "AllTags";
-            this.cmdGlphsAllTags.Click += new System.EventHandler(this.cmdGlphsAllTags_Click);
+            this.cmdGlyphsAllTags.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
+            this.cmdGlyphsAllTags.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlyphsAllTags.Image")));
+            this.cmdGlyphsAllTags.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlyphsAllTags.SmallImage")));
+            this.cmdGlyphsAllTags.Text = "AllTags";
+            this.cmdGlyphsAllTags.Click += new System.EventHandler(this.cmdGlyphsAllTags_Click);
 
 
             this.ribbonPanel4.Items.AddRange(

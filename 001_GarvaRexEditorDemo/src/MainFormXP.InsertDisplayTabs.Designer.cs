@@ -403,7 +403,7 @@ namespace GarvaRex.EditorDemo {
             this.cmdButtonGrid,
             this.ribbonSeparator6,
             this.ribbonItemGroup6,
-            this.Cmdbutongridstyle});
+            this.cmdButtonGridStyle});
             this.ribbonPanel10.Tag = null;
             this.ribbonPanel10.Text = "Grid";
             // 

@@ -239,7 +239,7 @@ namespace GarvaRex.EditorDemo
             this.ribbonButton6.DropDownArrowSize = new System.Drawing.Size(5, 3);
             this.ribbonButton6.DropDownItems.Add(this.cmdDouble);
             this.ribbonButton6.DropDownItems.Add(this.cmdWords);
-            this.ribbonButton6.DropDownItems.Add(this.cmdDoted);
+            this.ribbonButton6.DropDownItems.Add(this.cmdDotted);
             this.ribbonButton6.DropDownItems.Add(this.cmdThick);
             this.ribbonButton6.DropDownItems.Add(this.cmdWave);
             this.ribbonButton6.DropDownItems.Add(this.cmdThickDash);
@@ -284,20 +284,20 @@ namespace GarvaRex.EditorDemo
             this.cmdWords.ToolTipTitle = null;
             this.cmdWords.Click += new System.EventHandler(this.cmdWords_Clicked);
             // 
-            // cmdDoted
+            // cmdDotted
             // 
-            this.cmdDoted.AltKey = null;
-            this.cmdDoted.DropDownArrowDirection = RibbonArrowDirection.Left;
-            this.cmdDoted.DropDownArrowSize = new System.Drawing.Size(5, 3);
-            this.cmdDoted.Image = ((System.Drawing.Image)(resources.GetObject("cmdDoted.Image")));
-            this.cmdDoted.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdDoted.SmallImage")));
-            this.cmdDoted.Style = RibbonButtonStyle.Normal;
-            this.cmdDoted.Tag = null;
-            this.cmdDoted.Text = "Dotted";
-            this.cmdDoted.ToolTip = null;
-            this.cmdDoted.ToolTipImage = null;
-            this.cmdDoted.ToolTipTitle = null;
-            this.cmdDoted.Click += new System.EventHandler(this.cmdDoted_Click);
+            this.cmdDotted.AltKey = null;
+            this.cmdDotted.DropDownArrowDirection = RibbonArrowDirection.Left;
+            this.cmdDotted.DropDownArrowSize = new System.Drawing.Size(5, 3);
+            this.cmdDotted.Image = ((System.Drawing.Image)(resources.GetObject("cmdDotted.Image")));
+            this.cmdDotted.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdDotted.SmallImage")));
+            this.cmdDotted.Style = RibbonButtonStyle.Normal;
+            this.cmdDotted.Tag = null;
+            this.cmdDotted.Text = "Dotted";
+            this.cmdDotted.ToolTip = null;
+            this.cmdDotted.ToolTipImage = null;
+            this.cmdDotted.ToolTipTitle = null;
+            this.cmdDotted.Click += new System.EventHandler(this.cmdDotted_Click);
             // 
             // cmdThick
             // 

@@ -386,7 +386,7 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonScrollbarDown.Text = "Down";
             this.cmdbuttonScrollbarRight.Text = "Right";
             // The Glyphs drop-down's "No Glyphs" runs the handler named for it.
-            this.cmdcmdGlyphVariantNone.Click += new System.EventHandler(this.cmdbuttonGlyphVariantNone_Click);
+            this.cmdGlyphVariantNone.Click += new System.EventHandler(this.cmdbuttonGlyphVariantNone_Click);
             // The IMG handler reads Checked, as the Anchor one does.
             this.cmdIMG.CheckOnClick = true;
             // After the outline handler has opened or closed the window the button shows which.

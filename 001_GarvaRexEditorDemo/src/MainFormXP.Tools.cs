@@ -36,7 +36,7 @@ namespace GarvaRex.EditorDemo
             EditorDocument.HtmlEditor.Grid.GridVisible = this.cmdButtonGrid.Checked;
             ribbonButton28.Enabled = this.cmdButtonGrid.Checked;
             ribbonButton12.Enabled = this.cmdButtonGrid.Checked;
-            Cmdbutongridstyle.Enabled = this.cmdButtonGrid.Checked;
+            cmdButtonGridStyle.Enabled = this.cmdButtonGrid.Checked;
             colorPickerUserControl1.Enabled = this.cmdButtonGrid.Checked;
         }
 
@@ -218,7 +218,7 @@ namespace GarvaRex.EditorDemo
             SetSpellerLineStyle(UnderlineStyle.Words);
         }
 
-        private void cmdDoted_Click(object sender, EventArgs e)
+        private void cmdDotted_Click(object sender, EventArgs e)
         {
             SetSpellerLineStyle(UnderlineStyle.Dotted);
         }
@@ -315,7 +315,7 @@ namespace GarvaRex.EditorDemo
         /// </summary>
         private void ribbon_PlaceExtraControls(object sender, EventArgs e)
         {
-            PlaceBeside(colorPickerUserControl1, Cmdbutongridstyle, true);
+            PlaceBeside(colorPickerUserControl1, cmdButtonGridStyle, true);
             PlaceBeside(txtSearch, comboboxTextHighLightText, false);
             PlaceBeside(pixelEditor1, ribbonButton1, false);
             PlaceBeside(pixelEditor2, ribbonButton11, false);

@@ -35,7 +35,7 @@ namespace GarvaRex.EditorDemo
             this.cmdButtonViewSource = new System.Windows.Forms.RibbonButton();
             this.ribbonSeparator1 = new System.Windows.Forms.RibbonSeparator();
             this.cmdbuttonGlyphs = new System.Windows.Forms.RibbonButton();
-            this.cmdcmdGlyphVariantNone = new System.Windows.Forms.RibbonButton();
+            this.cmdGlyphVariantNone = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphVariantStandard = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphVariantColored = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphsKind = new System.Windows.Forms.RibbonButton();
@@ -43,11 +43,11 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonGlyphsTableTag = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphsWordPara = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphsWordParaDivBr = new System.Windows.Forms.RibbonButton();
-            this.cmdGlphsAlignedSite = new System.Windows.Forms.RibbonButton();
+            this.cmdGlyphsAlignedSite = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphsScriptTags = new System.Windows.Forms.RibbonButton();
             this.cmdGlyphsCommandTags = new System.Windows.Forms.RibbonButton();
-            this.cmdGlphsAreaTags = new System.Windows.Forms.RibbonButton();
-            this.cmdGlphsAllTags = new System.Windows.Forms.RibbonButton();
+            this.cmdGlyphsAreaTags = new System.Windows.Forms.RibbonButton();
+            this.cmdGlyphsAllTags = new System.Windows.Forms.RibbonButton();
             this.ribbonPanel4 = new System.Windows.Forms.RibbonPanel();
             this.cmdButtonSearch = new System.Windows.Forms.RibbonButton();
             this.cmdButtonReplace = new System.Windows.Forms.RibbonButton();
@@ -201,7 +201,7 @@ namespace GarvaRex.EditorDemo
             this.ribbonButton175 = new System.Windows.Forms.RibbonButton();
             this.ribbonButton176 = new System.Windows.Forms.RibbonButton();
             this.ribbonButton177 = new System.Windows.Forms.RibbonButton();
-            this.Cmdbutongridstyle = new System.Windows.Forms.RibbonButton();
+            this.cmdButtonGridStyle = new System.Windows.Forms.RibbonButton();
             this.cmdButtonstylePoint = new System.Windows.Forms.RibbonButton();
             this.cmdbuttonstyleLine = new System.Windows.Forms.RibbonButton();
             this.cmdbuttonstyleCross = new System.Windows.Forms.RibbonButton();
@@ -311,7 +311,7 @@ namespace GarvaRex.EditorDemo
             this.ribbonButton6 = new System.Windows.Forms.RibbonButton();
             this.cmdDouble = new System.Windows.Forms.RibbonButton();
             this.cmdWords = new System.Windows.Forms.RibbonButton();
-            this.cmdDoted = new System.Windows.Forms.RibbonButton();
+            this.cmdDotted = new System.Windows.Forms.RibbonButton();
             this.cmdThick = new System.Windows.Forms.RibbonButton();
             this.cmdWave = new System.Windows.Forms.RibbonButton();
             this.cmdThickDash = new System.Windows.Forms.RibbonButton();
@@ -761,7 +761,7 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonGlyphs.AltKey = null;
             this.cmdbuttonGlyphs.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Down;
             this.cmdbuttonGlyphs.DropDownArrowSize = new System.Drawing.Size(5, 3);
-            this.cmdbuttonGlyphs.DropDownItems.Add(this.cmdcmdGlyphVariantNone);
+            this.cmdbuttonGlyphs.DropDownItems.Add(this.cmdGlyphVariantNone);
             this.cmdbuttonGlyphs.DropDownItems.Add(this.cmdGlyphVariantStandard);
             this.cmdbuttonGlyphs.DropDownItems.Add(this.cmdGlyphVariantColored);
             this.cmdbuttonGlyphs.Image = global::GarvaRex.EditorDemo.Properties.Resources.TabControl1;
@@ -775,16 +775,16 @@ namespace GarvaRex.EditorDemo
             this.cmdbuttonGlyphs.ToolTipImage = null;
             this.cmdbuttonGlyphs.ToolTipTitle = null;
             // 
-            // cmdcmdGlyphVariantNone
+            // cmdGlyphVariantNone
             // 
-            this.cmdcmdGlyphVariantNone.AltKey = null;
-            this.cmdcmdGlyphVariantNone.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
-            this.cmdcmdGlyphVariantNone.DropDownArrowSize = new System.Drawing.Size(5, 3);
-            this.cmdcmdGlyphVariantNone.Image = ((System.Drawing.Image)(resources.GetObject("cmdcmdGlyphVariantNone.Image")));
-            this.cmdcmdGlyphVariantNone.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdcmdGlyphVariantNone.SmallImage")));
-            this.cmdcmdGlyphVariantNone.Style = System.Windows.Forms.RibbonButtonStyle.Normal;
-            this.cmdcmdGlyphVariantNone.Tag = null;
-            this.cmdcmdGlyphVariantNone.Text = "No Glyphs";
+            this.cmdGlyphVariantNone.AltKey = null;
+            this.cmdGlyphVariantNone.DropDownArrowDirection = System.Windows.Forms.RibbonArrowDirection.Left;
+            this.cmdGlyphVariantNone.DropDownArrowSize = new System.Drawing.Size(5, 3);
+            this.cmdGlyphVariantNone.Image = ((System.Drawing.Image)(resources.GetObject("cmdGlyphVariantNone.Image")));
+            this.cmdGlyphVariantNone.SmallImage = ((System.Drawing.Image)(resources.GetObject("cmdGlyphVariantNone.SmallImage")));
+            this.cmdGlyphVariantNone.Style = System.Windows.Forms.RibbonButtonStyle.Normal;
+            this.cmdGlyphVariantNone.Tag = null;
+            this.cmdGlyphVariantNone.Text = "No Glyphs";
             this.InitializeEditFormatAndInsertTabs();
             this.InitializeInsertAndDisplayTabs();
             this.InitializeGridSizeItems();

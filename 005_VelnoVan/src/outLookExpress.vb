@@ -231,6 +231,7 @@ Public Class outLookExpress
     Private Sub NewAccountToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewAccountToolStripMenuItem.Click
         Dim ofrmNewAccounts As New NewAccounts
         ofrmNewAccounts.ShowDialog()
+        ofrmNewAccounts.Dispose()
 
     End Sub
 

@@ -34,14 +34,21 @@ Public Class AccountTests
     End Function
 
     ' Opens Tools > New Account in a main window and lets the steps answer it; True when the main
-    ' window takes input again afterwards.
+    ' window takes input again afterwards and the closed account window is disposed (on Mono the
+    ' finalizer of an undisposed one fails and ends the program).
     Private Function fnAnswerNewAccount(ByVal ParamArray steps() As Action(Of Form)) As Boolean
         Return ui.Run(Function()
             Dim frm As New outLookExpress
             frm.Show()
+            Dim account As Form = Nothing
+            Dim fill As Action(Of Form) = steps(0)
+            steps(0) = Sub(dlg)
+                           account = dlg
+                           fill(dlg)
+                       End Sub
             Dialogs.Answer(steps)
             frm.NewAccountToolStripMenuItem.PerformClick()
-            Dim enabled As Boolean = frm.Enabled
+            Dim enabled As Boolean = frm.Enabled AndAlso account.IsDisposed
             frm.Hide()
             Dialogs.Done()
             Return enabled

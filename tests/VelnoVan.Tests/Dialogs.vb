@@ -8,8 +8,8 @@ Public Module Dialogs
 
     ' The steps still waiting from the last call; a new call drops them.
     Private poll As Timer
-    ' Closed dialogs leave the open forms and are never disposed by the program: Done does it (on
-    ' Mono the finalizer of an undisposed form fails).
+    ' Closed dialogs leave the open forms, and the program disposes few of them (message boxes
+    ' never): Done does it (on Mono the finalizer of an undisposed form fails).
     Private ReadOnly answered As New List(Of Form)
 
     Public Sub Answer(ByVal ParamArray steps() As Action(Of Form))
